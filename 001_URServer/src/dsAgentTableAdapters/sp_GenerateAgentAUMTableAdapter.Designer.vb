@@ -1,0 +1,7 @@
+Namespace dsAgentTableAdapters
+
+    Friend Class sp_GenerateAgentAUMTableAdapter
+
+    End Class
+
+End Namespace
