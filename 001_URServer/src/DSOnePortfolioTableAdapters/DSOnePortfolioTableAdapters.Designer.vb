@@ -17,13 +17,6 @@ Namespace DSOnePortfolioTableAdapters
         
         Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
         
-        Private _clearBeforeFill As Boolean
-        
-        Public Sub New()
-            MyBase.New
-            Me.ClearBeforeFill = true
-        End Sub
-        
         Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
             Get
                 If (Me._adapter Is Nothing) Then
@@ -68,15 +61,6 @@ Namespace DSOnePortfolioTableAdapters
                 End If
                 Return Me._commandCollection
             End Get
-        End Property
-        
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set
-                Me._clearBeforeFill = value
-            End Set
         End Property
         
         Private Sub InitAdapter()
@@ -178,13 +162,6 @@ Namespace DSOnePortfolioTableAdapters
         
         Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
         
-        Private _clearBeforeFill As Boolean
-        
-        Public Sub New()
-            MyBase.New
-            Me.ClearBeforeFill = true
-        End Sub
-        
         Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
             Get
                 If (Me._adapter Is Nothing) Then
@@ -229,15 +206,6 @@ Namespace DSOnePortfolioTableAdapters
                 End If
                 Return Me._commandCollection
             End Get
-        End Property
-        
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set
-                Me._clearBeforeFill = value
-            End Set
         End Property
         
         Private Sub InitAdapter()
@@ -377,13 +345,6 @@ Namespace DSOnePortfolioTableAdapters
         
         Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
         
-        Private _clearBeforeFill As Boolean
-        
-        Public Sub New()
-            MyBase.New
-            Me.ClearBeforeFill = true
-        End Sub
-        
         Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
             Get
                 If (Me._adapter Is Nothing) Then
@@ -428,15 +389,6 @@ Namespace DSOnePortfolioTableAdapters
                 End If
                 Return Me._commandCollection
             End Get
-        End Property
-        
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set
-                Me._clearBeforeFill = value
-            End Set
         End Property
         
         Private Sub InitAdapter()
@@ -591,13 +543,6 @@ Namespace DSOnePortfolioTableAdapters
         
         Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
         
-        Private _clearBeforeFill As Boolean
-        
-        Public Sub New()
-            MyBase.New
-            Me.ClearBeforeFill = true
-        End Sub
-        
         Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
             Get
                 If (Me._adapter Is Nothing) Then
@@ -642,15 +587,6 @@ Namespace DSOnePortfolioTableAdapters
                 End If
                 Return Me._commandCollection
             End Get
-        End Property
-        
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set
-                Me._clearBeforeFill = value
-            End Set
         End Property
         
         Private Sub InitAdapter()
@@ -696,13 +632,6 @@ Namespace DSOnePortfolioTableAdapters
         
         Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
         
-        Private _clearBeforeFill As Boolean
-        
-        Public Sub New()
-            MyBase.New
-            Me.ClearBeforeFill = true
-        End Sub
-        
         Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
             Get
                 If (Me._adapter Is Nothing) Then
@@ -747,15 +676,6 @@ Namespace DSOnePortfolioTableAdapters
                 End If
                 Return Me._commandCollection
             End Get
-        End Property
-        
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set
-                Me._clearBeforeFill = value
-            End Set
         End Property
         
         Private Sub InitAdapter()
