@@ -310,7 +310,7 @@ Public Class AgentService
         ' ServiceSecurityContext.Current is Nothing when the binding carries no security context,
         ' and this line then throws. The returned table is discarded, so the call is made only for
         ' the procedure's side effects.
-        daCommChart.GetData(System.ServiceModel.ServiceSecurityContext.Current.PrimaryIdentity.Name)
+        daCommChart.GetData(ServiceSecurityContext.Current.PrimaryIdentity.Name)
     End Sub
     Sub UpdateAgentPmtReference(ByVal v_DT As DataTable) Implements IAgentService.UpdateAgentPmtReference
         Dim oClass As New ClassAgent

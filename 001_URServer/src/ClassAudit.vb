@@ -106,8 +106,8 @@ Public Class ClassAudit
     End Sub
     Public Shared Sub AuditLog(ByVal v_category As Category, ByVal v_tableAdapter As System.ComponentModel.Component, ByVal v_remark As String, Optional ByVal v_datatable As System.Data.DataTable = Nothing, Optional ByVal v_values() As String = Nothing)
         Dim strUserID = "FENDAREN"
-        If System.ServiceModel.ServiceSecurityContext.Current IsNot Nothing Then
-            strUserID = System.ServiceModel.ServiceSecurityContext.Current.PrimaryIdentity.Name
+        If ServiceSecurityContext.Current IsNot Nothing Then
+            strUserID = ServiceSecurityContext.Current.PrimaryIdentity.Name
         End If
 
         AuditLog2(strUserID, v_category, v_tableAdapter, v_remark, v_datatable, v_values)
@@ -133,7 +133,7 @@ Public Class ClassAudit
         End If
         dr.Category = v_category.ToString()
         dr.TableName = v_sTableName
-        dr.UserID = System.ServiceModel.ServiceSecurityContext.Current.PrimaryIdentity.Name
+        dr.UserID = ServiceSecurityContext.Current.PrimaryIdentity.Name
         dr.remark = ""
         dr.IPAddress = GetIPAddress
         dt.Rows.Add(dr)

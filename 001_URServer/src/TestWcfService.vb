@@ -206,6 +206,10 @@ Public Class FendarenURServer
         ' address with a DNS identity, so clients must expect the identity name that matches
         ' the service certificate's subject.
         SH.AddServiceEndpoint(ServiceInterface, customBinding1, "").Address = New EndpointAddress(New Uri(Address), EndpointIdentity.CreateDnsIdentity("FendarenCA"))
+        ' Mono ignores IContractBehavior attributes on the contract interface (ExceptionShielding): add them to the endpoint.
+        For Each behavior As IContractBehavior In ServiceInterface.GetCustomAttributes(GetType(IContractBehavior), True)
+            If Not SH.Description.Endpoints(0).Contract.Behaviors.Contains(behavior.GetType()) Then SH.Description.Endpoints(0).Contract.Behaviors.Add(behavior)
+        Next
 
         SH.Credentials.UserNameAuthentication.UserNamePasswordValidationMode = System.ServiceModel.Security.UserNamePasswordValidationMode.Custom
         SH.Credentials.UserNameAuthentication.CustomUserNamePasswordValidator = Va
@@ -226,6 +230,8 @@ Public Class FendarenURServer
             System.Security.Cryptography.X509Certificates.StoreName.My,
             System.Security.Cryptography.X509Certificates.X509FindType.FindBySubjectName,
             "FendarenCA")
+        ' Mono does not put Credentials among the description's behaviors, so message security finds no certificate.
+        If SH.Description.Behaviors.Find(Of ServiceCredentials)() Is Nothing Then SH.Description.Behaviors.Add(SH.Credentials)
 
         ' A throttling behavior already on the description is reused, but its limits are
         ' always overwritten below; the field ends up holding only the last host's behavior.
@@ -294,6 +300,10 @@ Public Class FendarenURServer
             transportBinding.MaxReceivedMessageSize = 67108864
 
             customBinding1.Elements.Add(transportBinding)
+            ' Mono ignores the configuration name (so no security element) and fixes the scheme at construction, so
+            ' AddServiceEndpoint finds no base address: rebuild from the elements, with FendarenBinding's security element.
+            If customBinding1.Elements.Find(Of SecurityBindingElement)() Is Nothing Then customBinding1.Elements.Insert(0, SecurityBindingElement.CreateUserNameForCertificateBindingElement())
+            customBinding1 = New CustomBinding(customBinding1.Name, customBinding1.Namespace, customBinding1.Elements.ToArray())
 
             'Timeout in minutes
             Dim tmp_dblTimeout As UInt32 = My.Settings.ServiceTimeout
@@ -344,6 +354,10 @@ Public Class FendarenURServer
             svSecurityService.Description.Behaviors.Add(Ba)
 
             svSecurityService.AddServiceEndpoint(GetType(ISecurityService), BasicHttpBinding, "")
+            ' Mono ignores IContractBehavior attributes on the contract interface (ExceptionShielding): add them to the endpoint.
+            For Each behavior As IContractBehavior In GetType(ISecurityService).GetCustomAttributes(GetType(IContractBehavior), True)
+                If Not svSecurityService.Description.Endpoints(0).Contract.Behaviors.Contains(behavior.GetType()) Then svSecurityService.Description.Endpoints(0).Contract.Behaviors.Add(behavior)
+            Next
 
             If _HttpsEnabled Then
                 svSecurityService.AddServiceEndpoint(GetType(IMetadataExchange), MetadataExchangeBindings.CreateMexHttpsBinding(), "MEX")

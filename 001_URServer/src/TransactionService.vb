@@ -406,7 +406,7 @@ Public Class TransactionService
         TableAdapter.Connection = FendarenCommon.GetConnection
         ' The caller's WCF identity name is passed to the procedure. This call must run with a
         ' service security context; without one, ServiceSecurityContext.Current is Nothing.
-        TableAdapter.ResetIncomeDistribution(v_sEventID, v_sFund, v_dtExDate, System.ServiceModel.ServiceSecurityContext.Current.PrimaryIdentity.Name)
+        TableAdapter.ResetIncomeDistribution(v_sEventID, v_sFund, v_dtExDate, ServiceSecurityContext.Current.PrimaryIdentity.Name)
         ' Messages build up in the ByRef string, separated by ";". Resetting E1 and then E2 with
         ' the same string gives "E1 - Reversed and Status Reset to N!;E2 - Reversed and Status
         ' Reset to N!".

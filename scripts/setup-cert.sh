@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Puts the service certificate "FendarenCA" (self-signed, with its private key) into Mono's LocalMachine My store,
+# where FendarenURServer looks it up by subject name. Does nothing when it is already there.
+set -euo pipefail
+if certmgr -list -c -m My 2>/dev/null | grep -q "CN=FendarenCA"; then exit 0; fi
+dir=$(mktemp -d)
+trap 'rm -rf "$dir"' EXIT
+openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=FendarenCA" \
+  -keyout "$dir/key.pem" -out "$dir/cert.pem" 2>/dev/null
+# PBE-SHA1-3DES and a SHA-1 MAC: the PKCS#12 forms that Mono reads.
+openssl pkcs12 -export -in "$dir/cert.pem" -inkey "$dir/key.pem" -name FendarenCA -passout pass:FendarenCA \
+  -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -out "$dir/FendarenCA.pfx"
+certmgr -add -c -m -p FendarenCA My "$dir/FendarenCA.pfx" >/dev/null
