@@ -1,0 +1,523 @@
+-- ==== dsAgent ====
+-- Agents and agencies, their types and commission categories, the commission, override and trailer
+-- set-up, the month-end agent history (account, override, AUM, trailer) and the agent payment
+-- statements. Tables of other sections read here: UnitTrn, UnitPricesTrn, AccountSdf, FundSdf,
+-- AccountCATSdf, FundComCategorySdf, ClosingDateHst.
+
+CREATE TABLE dbo.AgentSdf (
+    qAgentCode nvarchar(15) NOT NULL PRIMARY KEY,
+    AgentName nvarchar(50) NOT NULL,
+    qAgencyCode nvarchar(15) NOT NULL,
+    qAgentType nvarchar(15) NOT NULL,
+    qSubAgentType nvarchar(15) NOT NULL,
+    qAgentComCategory nvarchar(15) NOT NULL,
+    Rank int NOT NULL DEFAULT (0),
+    qMasterAgentCode nvarchar(15) NULL,
+    Status nvarchar(2) NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL
+)
+GO
+
+CREATE TABLE dbo.AgentSdfHst (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ActionDate datetime NOT NULL,
+    qAgentCode nvarchar(15) NOT NULL,
+    AgentName nvarchar(50) NOT NULL,
+    qAgencyCode nvarchar(15) NOT NULL,
+    qAgentType nvarchar(15) NOT NULL,
+    qSubAgentType nvarchar(15) NOT NULL,
+    qAgentComCategory nvarchar(15) NOT NULL,
+    Rank int NOT NULL DEFAULT (0),
+    qMasterAgentCode nvarchar(15) NULL,
+    Status nvarchar(2) NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL
+)
+GO
+
+CREATE TABLE dbo.AgencySdf (
+    qAgencyCode nvarchar(15) NOT NULL PRIMARY KEY,
+    AgencyName nvarchar(50) NOT NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL
+)
+GO
+
+CREATE TABLE dbo.AgentComCategorySdf (
+    qAgentComCategory nvarchar(15) NOT NULL PRIMARY KEY,
+    Description nvarchar(100) NOT NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL
+)
+GO
+
+CREATE TABLE dbo.AgentTypeSdf (
+    qAgentType nvarchar(15) NOT NULL PRIMARY KEY,
+    Description nvarchar(100) NOT NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL
+)
+GO
+
+CREATE TABLE dbo.SubAgentTypeSdf (
+    qSubAgentType nvarchar(15) NOT NULL PRIMARY KEY,
+    Description nvarchar(100) NOT NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL
+)
+GO
+
+-- Commission rate (percent of the gross proceed) by fund, agent and account category.
+CREATE TABLE dbo.CommChartSdf (
+    qFundComCategory nvarchar(15) NOT NULL,
+    qAgentComCategory nvarchar(15) NOT NULL,
+    AccountCAT nvarchar(8) NOT NULL,
+    CommRate float NOT NULL DEFAULT (0),
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL,
+    CONSTRAINT PK_CommChartSdf PRIMARY KEY (qFundComCategory, qAgentComCategory, AccountCAT)
+)
+GO
+
+-- Override rate (percent of the sub-agent's sales) that a master agent of one rank earns on a
+-- sub-agent of another rank.
+CREATE TABLE dbo.CommRelationshipSdf (
+    MstRank int NOT NULL,
+    SubRank int NOT NULL,
+    qAgentComCategory nvarchar(15) NOT NULL,
+    OverrideRate float NOT NULL DEFAULT (0),
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL,
+    CONSTRAINT PK_CommRelationshipSdf PRIMARY KEY (MstRank, SubRank, qAgentComCategory)
+)
+GO
+
+CREATE TABLE dbo.AgentGroupSdf (
+    qAgentGrpCode nvarchar(15) NOT NULL PRIMARY KEY,
+    Description nvarchar(100) NOT NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL
+)
+GO
+
+CREATE TABLE dbo.AgentGroupAssignSdf (
+    qAgentGrpCode nvarchar(15) NOT NULL,
+    qAgentCode nvarchar(15) NOT NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL,
+    CONSTRAINT PK_AgentGroupAssignSdf PRIMARY KEY (qAgentGrpCode, qAgentCode)
+)
+GO
+
+-- Yearly trailer rate (percent of AUM) of an agent group for one fund; it comes before TrailerCommSdf.
+CREATE TABLE dbo.AgentFundTrailerSdf (
+    qAgentGrpCode nvarchar(15) NOT NULL,
+    qFundCode nvarchar(15) NOT NULL,
+    TrailerRate float NOT NULL DEFAULT (0),
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL,
+    CONSTRAINT PK_AgentFundTrailerSdf PRIMARY KEY (qAgentGrpCode, qFundCode)
+)
+GO
+
+-- Yearly trailer rate (percent of AUM) by fund and agent category and agent rank, from its effective date.
+CREATE TABLE dbo.TrailerCommSdf (
+    qFundComCategory nvarchar(15) NOT NULL,
+    qAgentComCategory nvarchar(15) NOT NULL,
+    Rank nvarchar(10) NOT NULL,
+    EffectiveDate datetime NOT NULL,
+    TrailerRate float NOT NULL DEFAULT (0),
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL,
+    CONSTRAINT PK_TrailerCommSdf PRIMARY KEY (qFundComCategory, qAgentComCategory, Rank, EffectiveDate)
+)
+GO
+
+-- Master and sub-agent pairs as they stood at a date, with the override rate of the pair.
+CREATE TABLE dbo.MasterAgentHst (
+    HistDate datetime NOT NULL,
+    qAgentCode nvarchar(15) NOT NULL,
+    qSubAgentCode nvarchar(15) NOT NULL,
+    MstRank int NOT NULL,
+    SubRank int NOT NULL,
+    qAgentComCategory nvarchar(15) NOT NULL,
+    OverrideRate float NOT NULL DEFAULT (0),
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL,
+    CONSTRAINT PK_MasterAgentHst PRIMARY KEY (HistDate, qAgentCode, qSubAgentCode)
+)
+GO
+
+-- Each agent's transactions of a closing period, with the commission they earned.
+CREATE TABLE dbo.AgentAccountHst (
+    CloseDate datetime NOT NULL,
+    qTranID nvarchar(19) NOT NULL,
+    qAgentCode nvarchar(15) NOT NULL,
+    qAccountCode nvarchar(15) NOT NULL,
+    qFundCode nvarchar(15) NOT NULL,
+    qTrnCode nvarchar(5) NOT NULL,
+    AccDate datetime NOT NULL,
+    GrossProceed decimal(18,2) NOT NULL DEFAULT (0),
+    CommAmt decimal(18,2) NOT NULL DEFAULT (0),
+    CONSTRAINT PK_AgentAccountHst PRIMARY KEY (CloseDate, qTranID)
+)
+GO
+
+-- A master agent's override on each sub-agent's purchases of a closing period.
+CREATE TABLE dbo.AgentOverrideHst (
+    CloseDate datetime NOT NULL,
+    qAgentCode nvarchar(15) NOT NULL,
+    qSubAgentCode nvarchar(15) NOT NULL,
+    SalesAmt decimal(18,2) NOT NULL DEFAULT (0),
+    OverrideRate float NOT NULL DEFAULT (0),
+    OverrideAmt decimal(18,2) NOT NULL DEFAULT (0),
+    CONSTRAINT PK_AgentOverrideHst PRIMARY KEY (CloseDate, qAgentCode, qSubAgentCode)
+)
+GO
+
+-- Units and value held under each agent, account and fund at a closing date.
+CREATE TABLE dbo.AgentAUMListing (
+    CloseDate datetime NOT NULL,
+    qAgentCode nvarchar(15) NOT NULL,
+    qAccountCode nvarchar(15) NOT NULL,
+    qFundCode nvarchar(15) NOT NULL,
+    Units decimal(18,4) NOT NULL DEFAULT (0),
+    Price float NOT NULL DEFAULT (0),
+    AUM decimal(18,2) NOT NULL DEFAULT (0),
+    CONSTRAINT PK_AgentAUMListing PRIMARY KEY (CloseDate, qAgentCode, qAccountCode, qFundCode)
+)
+GO
+
+-- The month's trailer fee on each AUM line: AUM * yearly rate / 100 / 12.
+CREATE TABLE dbo.AgentTrailerHst (
+    CloseDate datetime NOT NULL,
+    qAgentCode nvarchar(15) NOT NULL,
+    qAccountCode nvarchar(15) NOT NULL,
+    qFundCode nvarchar(15) NOT NULL,
+    AUM decimal(18,2) NOT NULL DEFAULT (0),
+    TrailerRate float NOT NULL DEFAULT (0),
+    TrailerAmt decimal(18,2) NOT NULL DEFAULT (0),
+    CONSTRAINT PK_AgentTrailerHst PRIMARY KEY (CloseDate, qAgentCode, qAccountCode, qFundCode)
+)
+GO
+
+-- An agent's statement for a closing date: the balance brought forward (BF), the commission (COM),
+-- override (OVR) and trailer (TRL) earned, payments (PMT, negative) and their reversals (REV).
+-- The balance owed to the agent is the sum of Amount.
+CREATE TABLE dbo.AgentPaymentTrn (
+    qPaymentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    qAgentCode nvarchar(15) NOT NULL,
+    CloseDate datetime NOT NULL,
+    TrnType nvarchar(3) NOT NULL,
+    PaymentDate datetime NOT NULL,
+    Amount decimal(18,2) NOT NULL DEFAULT (0),
+    PaymentRef nvarchar(50) NULL,
+    RevFlag bit NOT NULL DEFAULT (0),
+    RevDate datetime NULL,
+    LastKeyInBy nvarchar(50) NULL,
+    LastKeyInDate datetime NULL
+)
+GO
+
+CREATE VIEW dbo.v_AgentAccountHst AS
+SELECT h.CloseDate, h.qTranID, h.qAgentCode, a.AgentName, h.qAccountCode, h.qFundCode, h.qTrnCode, h.AccDate,
+       h.GrossProceed, h.CommAmt
+FROM AgentAccountHst h
+LEFT JOIN AgentSdf a ON a.qAgentCode = h.qAgentCode
+GO
+
+CREATE VIEW dbo.v_AgentOverrideHistory AS
+SELECT o.CloseDate, o.qAgentCode, a.AgentName, o.qSubAgentCode, s.AgentName AS SubAgentName, o.SalesAmt,
+       o.OverrideRate, o.OverrideAmt
+FROM AgentOverrideHst o
+LEFT JOIN AgentSdf a ON a.qAgentCode = o.qAgentCode
+LEFT JOIN AgentSdf s ON s.qAgentCode = o.qSubAgentCode
+GO
+
+CREATE VIEW dbo.v_AgentTrailerHst AS
+SELECT t.CloseDate, t.qAgentCode, a.AgentName, t.qAccountCode, t.qFundCode, t.AUM, t.TrailerRate, t.TrailerAmt
+FROM AgentTrailerHst t
+LEFT JOIN AgentSdf a ON a.qAgentCode = t.qAgentCode
+GO
+
+-- The agent (or every agent, with '%%') with the agents directly under it.
+CREATE PROCEDURE dbo.spGetAgentListing
+    @AgentCode nvarchar(15)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT a.qAgentCode, a.AgentName, a.Rank, a.qMasterAgentCode, m.AgentName AS MasterAgentName, a.qAgencyCode,
+           g.AgencyName, a.qAgentType, a.qSubAgentType, a.qAgentComCategory, a.Status
+    FROM AgentSdf a
+    LEFT JOIN AgentSdf m ON m.qAgentCode = a.qMasterAgentCode
+    LEFT JOIN AgencySdf g ON g.qAgencyCode = a.qAgencyCode
+    WHERE a.qAgentCode LIKE @AgentCode OR a.qMasterAgentCode LIKE @AgentCode
+    ORDER BY a.Rank, a.qAgentCode
+END
+GO
+
+CREATE PROCEDURE dbo.spGetAgentAccountCommSum
+    @CloseDate datetime,
+    @AgentCode nvarchar(15)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT h.qAgentCode, h.qAccountCode, MAX(ac.AccountName) AS AccountName,
+           CAST(SUM(h.GrossProceed) AS decimal(18,2)) AS GrossProceed, CAST(SUM(h.CommAmt) AS decimal(18,2)) AS CommAmt
+    FROM AgentAccountHst h
+    LEFT JOIN AccountSdf ac ON ac.qAccountCode = h.qAccountCode
+    WHERE h.CloseDate = @CloseDate AND h.qAgentCode LIKE @AgentCode
+    GROUP BY h.qAgentCode, h.qAccountCode
+    ORDER BY h.qAgentCode, h.qAccountCode
+END
+GO
+
+CREATE PROCEDURE dbo.spGetAgentAccountCommDetails
+    @CloseDate datetime,
+    @AgentCode nvarchar(15)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT h.qAgentCode, h.qAccountCode, ac.AccountName, h.qFundCode, h.qTranID, h.qTrnCode, h.AccDate,
+           h.GrossProceed, h.CommAmt
+    FROM AgentAccountHst h
+    LEFT JOIN AccountSdf ac ON ac.qAccountCode = h.qAccountCode
+    WHERE h.CloseDate = @CloseDate AND h.qAgentCode LIKE @AgentCode
+    ORDER BY h.qAgentCode, h.qAccountCode, h.AccDate, h.qTranID
+END
+GO
+
+-- Deletes a commission category with the rates set for it.
+CREATE PROCEDURE dbo.pDeleteAgentComCategorybyqAgentComCategory
+    @qAgentComCategory nvarchar(15)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM CommChartSdf WHERE qAgentComCategory = @qAgentComCategory
+    DELETE FROM CommRelationshipSdf WHERE qAgentComCategory = @qAgentComCategory
+    DELETE FROM TrailerCommSdf WHERE qAgentComCategory = @qAgentComCategory
+    DELETE FROM AgentComCategorySdf WHERE qAgentComCategory = @qAgentComCategory
+END
+GO
+
+-- Adds a commission chart line, at rate 0, for every fund, agent and account category that has none.
+CREATE PROCEDURE dbo.spBulkCreateCommChart
+    @User nvarchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO CommChartSdf (qFundComCategory, qAgentComCategory, AccountCAT, CommRate, LastKeyInBy, LastKeyInDate)
+    SELECT f.qFundComCategory, g.qAgentComCategory, c.AccountCAT, 0, @User, GETDATE()
+    FROM FundComCategorySdf f
+    JOIN AgentComCategorySdf g ON 1 = 1
+    JOIN AccountCATSdf c ON 1 = 1
+    WHERE NOT EXISTS (SELECT 1 FROM CommChartSdf x WHERE x.qFundComCategory = f.qFundComCategory
+                      AND x.qAgentComCategory = g.qAgentComCategory AND x.AccountCAT = c.AccountCAT)
+END
+GO
+
+-- Pairs each agent with its master agent at a date; pairs already there are kept as they are.
+CREATE PROCEDURE dbo.spCreateAgentPair
+    @HistDate datetime,
+    @AgentComCategory nvarchar(15),
+    @User nvarchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO MasterAgentHst (HistDate, qAgentCode, qSubAgentCode, MstRank, SubRank, qAgentComCategory, OverrideRate,
+                                LastKeyInBy, LastKeyInDate)
+    SELECT @HistDate, m.qAgentCode, s.qAgentCode, m.Rank, s.Rank, s.qAgentComCategory, ISNULL(r.OverrideRate, 0), @User, GETDATE()
+    FROM AgentSdf s
+    JOIN AgentSdf m ON m.qAgentCode = s.qMasterAgentCode
+    LEFT JOIN CommRelationshipSdf r ON r.MstRank = m.Rank AND r.SubRank = s.Rank AND r.qAgentComCategory = s.qAgentComCategory
+    WHERE s.qAgentComCategory LIKE @AgentComCategory
+      AND NOT EXISTS (SELECT 1 FROM MasterAgentHst x WHERE x.HistDate = @HistDate AND x.qAgentCode = m.qAgentCode
+                      AND x.qSubAgentCode = s.qAgentCode)
+END
+GO
+
+-- The period's transactions (after the last closing date, up to this one) with the commission on each.
+CREATE PROCEDURE dbo.spGenerateAgentAccHst
+    @CloseDate datetime,
+    @LastCloseDate datetime,
+    @AgentCode nvarchar(15),
+    @FundCode nvarchar(15),
+    @AccountCode nvarchar(15)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM AgentAccountHst
+    WHERE CloseDate = @CloseDate AND qAgentCode LIKE @AgentCode AND qFundCode LIKE @FundCode AND qAccountCode LIKE @AccountCode
+    INSERT INTO AgentAccountHst (CloseDate, qTranID, qAgentCode, qAccountCode, qFundCode, qTrnCode, AccDate, GrossProceed, CommAmt)
+    SELECT @CloseDate, t.qTranID, t.qAgentCode, t.qAccountCode, t.qFundCode, t.qTrnCode, t.AccDate, t.GrossProceed,
+           t.BaseCommAmt + t.CpgCommAmt + t.CommAdj
+    FROM UnitTrn t
+    WHERE t.AccDate > @LastCloseDate AND t.AccDate <= @CloseDate
+      AND t.qAgentCode LIKE @AgentCode AND t.qFundCode LIKE @FundCode AND t.qAccountCode LIKE @AccountCode
+END
+GO
+
+-- Each master agent's override on its sub-agents' purchases (UP) of the period, at the pair's rate.
+CREATE PROCEDURE dbo.spGenerateAgentOverrideHst
+    @CloseDate datetime,
+    @LastCloseDate datetime,
+    @AgentCode nvarchar(15)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM AgentOverrideHst WHERE CloseDate = @CloseDate AND qAgentCode LIKE @AgentCode
+    INSERT INTO AgentOverrideHst (CloseDate, qAgentCode, qSubAgentCode, SalesAmt, OverrideRate, OverrideAmt)
+    SELECT @CloseDate, p.qAgentCode, p.qSubAgentCode, SUM(h.GrossProceed), p.OverrideRate,
+           ROUND(SUM(h.GrossProceed) * p.OverrideRate / 100, 2)
+    FROM MasterAgentHst p
+    JOIN AgentAccountHst h ON h.qAgentCode = p.qSubAgentCode AND h.CloseDate = @CloseDate AND h.qTrnCode = 'UP'
+    WHERE p.HistDate = @CloseDate AND p.qAgentCode LIKE @AgentCode
+    GROUP BY p.qAgentCode, p.qSubAgentCode, p.OverrideRate
+END
+GO
+
+-- Units held under each agent, account and fund at the closing date, valued at the fund's last price.
+CREATE PROCEDURE dbo.sp_GenerateAgentAUM
+    @CloseDate datetime,
+    @LastCloseDate datetime,
+    @AgentCode nvarchar(15),
+    @FundCode nvarchar(15),
+    @AccountCode nvarchar(15)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM AgentAUMListing
+    WHERE CloseDate = @CloseDate AND qAgentCode LIKE @AgentCode AND qFundCode LIKE @FundCode AND qAccountCode LIKE @AccountCode
+    INSERT INTO AgentAUMListing (CloseDate, qAgentCode, qAccountCode, qFundCode, Units, Price, AUM)
+    SELECT @CloseDate, t.qAgentCode, t.qAccountCode, t.qFundCode, SUM(t.TranUnits), ISNULL(p.ValuePrice, 0),
+           ROUND(SUM(t.TranUnits) * ISNULL(p.ValuePrice, 0), 2)
+    FROM UnitTrn t
+    LEFT JOIN UnitPricesTrn p ON p.qFundCode = t.qFundCode
+         AND p.ValueDate = (SELECT MAX(p2.ValueDate) FROM UnitPricesTrn p2 WHERE p2.qFundCode = t.qFundCode AND p2.ValueDate <= @CloseDate)
+    WHERE t.AccDate <= @CloseDate
+      AND t.qAgentCode LIKE @AgentCode AND t.qFundCode LIKE @FundCode AND t.qAccountCode LIKE @AccountCode
+    GROUP BY t.qAgentCode, t.qAccountCode, t.qFundCode, p.ValuePrice
+    HAVING SUM(t.TranUnits) <> 0
+END
+GO
+
+-- The month's trailer fee on each AUM line of the closing date. The rate is the agent group's rate for
+-- the fund where there is one, else the TrailerCommSdf rate in force at the closing date.
+CREATE PROCEDURE dbo.spGenerateAgentTrailerHst
+    @CloseDate datetime,
+    @LastCloseDate datetime,
+    @AgentCode nvarchar(15),
+    @FundCode nvarchar(15),
+    @AccountCode nvarchar(15)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM AgentTrailerHst
+    WHERE CloseDate = @CloseDate AND qAgentCode LIKE @AgentCode AND qFundCode LIKE @FundCode AND qAccountCode LIKE @AccountCode
+    INSERT INTO AgentTrailerHst (CloseDate, qAgentCode, qAccountCode, qFundCode, AUM, TrailerRate, TrailerAmt)
+    SELECT u.CloseDate, u.qAgentCode, u.qAccountCode, u.qFundCode, u.AUM,
+           ISNULL((SELECT MAX(tc.TrailerRate) FROM TrailerCommSdf tc
+                   JOIN FundSdf f ON f.qFundComCategory = tc.qFundComCategory
+                   JOIN AgentSdf a ON a.qAgentComCategory = tc.qAgentComCategory AND tc.Rank = CAST(a.Rank AS nvarchar(10))
+                   WHERE f.qFundCode = u.qFundCode AND a.qAgentCode = u.qAgentCode
+                     AND tc.EffectiveDate = (SELECT MAX(t2.EffectiveDate) FROM TrailerCommSdf t2
+                                             WHERE t2.qFundComCategory = tc.qFundComCategory AND t2.qAgentComCategory = tc.qAgentComCategory
+                                               AND t2.Rank = tc.Rank AND t2.EffectiveDate <= @CloseDate)), 0),
+           0
+    FROM AgentAUMListing u
+    WHERE u.CloseDate = @CloseDate
+      AND u.qAgentCode LIKE @AgentCode AND u.qFundCode LIKE @FundCode AND u.qAccountCode LIKE @AccountCode
+    UPDATE AgentTrailerHst
+    SET TrailerRate = (SELECT MAX(ft.TrailerRate) FROM AgentFundTrailerSdf ft
+                       JOIN AgentGroupAssignSdf ga ON ga.qAgentGrpCode = ft.qAgentGrpCode
+                       WHERE ga.qAgentCode = AgentTrailerHst.qAgentCode AND ft.qFundCode = AgentTrailerHst.qFundCode)
+    WHERE CloseDate = @CloseDate
+      AND qAgentCode LIKE @AgentCode AND qFundCode LIKE @FundCode AND qAccountCode LIKE @AccountCode
+      AND EXISTS (SELECT 1 FROM AgentFundTrailerSdf ft
+                  JOIN AgentGroupAssignSdf ga ON ga.qAgentGrpCode = ft.qAgentGrpCode
+                  WHERE ga.qAgentCode = AgentTrailerHst.qAgentCode AND ft.qFundCode = AgentTrailerHst.qFundCode)
+    UPDATE AgentTrailerHst
+    SET TrailerAmt = ROUND(AUM * TrailerRate / 1200, 2)
+    WHERE CloseDate = @CloseDate
+      AND qAgentCode LIKE @AgentCode AND qFundCode LIKE @FundCode AND qAccountCode LIKE @AccountCode
+END
+GO
+
+-- Opens each agent's statement for the closing date: the balance of the last closing date's statement
+-- brought forward, and the commission, override and trailer earned in the period. Running it again
+-- replaces these lines and keeps the payments.
+CREATE PROCEDURE dbo.spRollAgentPayment
+    @CloseDate datetime,
+    @LastCloseDate datetime,
+    @AgentCode nvarchar(15),
+    @User nvarchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM AgentPaymentTrn
+    WHERE CloseDate = @CloseDate AND TrnType IN ('BF', 'COM', 'OVR', 'TRL') AND qAgentCode LIKE @AgentCode
+    INSERT INTO AgentPaymentTrn (qAgentCode, CloseDate, TrnType, PaymentDate, Amount, PaymentRef, RevFlag, LastKeyInBy, LastKeyInDate)
+    SELECT qAgentCode, @CloseDate, 'BF', @CloseDate, SUM(Amount), '', 0, @User, GETDATE()
+    FROM AgentPaymentTrn
+    WHERE CloseDate = @LastCloseDate AND qAgentCode LIKE @AgentCode
+    GROUP BY qAgentCode
+    HAVING SUM(Amount) <> 0
+    INSERT INTO AgentPaymentTrn (qAgentCode, CloseDate, TrnType, PaymentDate, Amount, PaymentRef, RevFlag, LastKeyInBy, LastKeyInDate)
+    SELECT qAgentCode, @CloseDate, 'COM', @CloseDate, SUM(CommAmt), '', 0, @User, GETDATE()
+    FROM AgentAccountHst
+    WHERE CloseDate = @CloseDate AND qAgentCode LIKE @AgentCode
+    GROUP BY qAgentCode
+    HAVING SUM(CommAmt) <> 0
+    INSERT INTO AgentPaymentTrn (qAgentCode, CloseDate, TrnType, PaymentDate, Amount, PaymentRef, RevFlag, LastKeyInBy, LastKeyInDate)
+    SELECT qAgentCode, @CloseDate, 'OVR', @CloseDate, SUM(OverrideAmt), '', 0, @User, GETDATE()
+    FROM AgentOverrideHst
+    WHERE CloseDate = @CloseDate AND qAgentCode LIKE @AgentCode
+    GROUP BY qAgentCode
+    HAVING SUM(OverrideAmt) <> 0
+    INSERT INTO AgentPaymentTrn (qAgentCode, CloseDate, TrnType, PaymentDate, Amount, PaymentRef, RevFlag, LastKeyInBy, LastKeyInDate)
+    SELECT qAgentCode, @CloseDate, 'TRL', @CloseDate, SUM(TrailerAmt), '', 0, @User, GETDATE()
+    FROM AgentTrailerHst
+    WHERE CloseDate = @CloseDate AND qAgentCode LIKE @AgentCode
+    GROUP BY qAgentCode
+    HAVING SUM(TrailerAmt) <> 0
+END
+GO
+
+-- Reverses a payment: a REV line of the opposite amount on the same statement, so the statement's
+-- balance is what it was before the payment. A payment is reversed once.
+CREATE PROCEDURE dbo.spRevAgentPayment
+    @qPaymentID int,
+    @RevDate datetime,
+    @User nvarchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO AgentPaymentTrn (qAgentCode, CloseDate, TrnType, PaymentDate, Amount, PaymentRef, RevFlag, RevDate, LastKeyInBy, LastKeyInDate)
+    SELECT qAgentCode, CloseDate, 'REV', @RevDate, 0 - Amount, PaymentRef, 1, @RevDate, @User, GETDATE()
+    FROM AgentPaymentTrn
+    WHERE qPaymentID = @qPaymentID AND TrnType = 'PMT' AND RevFlag = 0
+    UPDATE AgentPaymentTrn
+    SET RevFlag = 1, RevDate = @RevDate, LastKeyInBy = @User, LastKeyInDate = GETDATE()
+    WHERE qPaymentID = @qPaymentID AND TrnType = 'PMT'
+END
+GO
+
+-- Seed rows: the head-office agency and its direct-sales agent, with the codes they need.
+INSERT INTO AgencySdf (qAgencyCode, AgencyName, LastKeyInBy, LastKeyInDate) VALUES
+    ('HQ', 'Head office', 'SYSTEM', NULL)
+GO
+INSERT INTO AgentTypeSdf (qAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES
+    ('IND', 'Individual agent', 'SYSTEM', NULL),
+    ('CORP', 'Corporate agent', 'SYSTEM', NULL)
+GO
+INSERT INTO SubAgentTypeSdf (qSubAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES
+    ('NONE', 'No sub-agent type', 'SYSTEM', NULL)
+GO
+INSERT INTO AgentComCategorySdf (qAgentComCategory, Description, LastKeyInBy, LastKeyInDate) VALUES
+    ('STD', 'Standard commission', 'SYSTEM', NULL)
+GO
+INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, qAgentComCategory, Rank, qMasterAgentCode,
+                      Status, LastKeyInBy, LastKeyInDate) VALUES
+    ('DIRECT', 'Direct sales', 'HQ', 'CORP', 'NONE', 'STD', 1, NULL, 'A', 'SYSTEM', NULL)
+GO
