@@ -12,7 +12,7 @@ Public Class SqlError
     ''' <summary>SQL Server error number and message for any failure.</summary>
     Public Shared Function From(ex As Exception) As SqlError
         If TypeOf ex Is SqlError Then Return ex
-        Dim msg = ex.Message.Replace("SQLite error", "").Trim()
+        Dim msg = ex.Message.Trim().Split(ChrW(10)).Last().Trim()
         If TypeOf ex Is SqliteException Then
             Dim code = CType(ex, SqliteException).ErrorCode
             If code = SQLiteErrorCode.Busy OrElse code = SQLiteErrorCode.Locked Then Return New SqlError(1222, "Lock request time out period exceeded. (" & msg & ")")
@@ -38,6 +38,7 @@ Public Class Session
     Public InTran As Boolean
     Private RowCount As Long
     Private Cols As New Dictionary(Of String, String)
+    Private ViewCols As New Dictionary(Of String, String) ' view expression columns: name → type from the view's CAST/SUM/…
     Private SchemaVersion As Long = -1
 
     Public Sub New(path As String)
@@ -92,6 +93,11 @@ Public Class Session
                     End While
                 End Using
             Next
+            ViewCols.Clear()
+            c.CommandText = "SELECT col, type FROM __viewcols"
+            Using r = c.ExecuteReader()
+                While r.Read() : ViewCols(r.GetString(0)) = r.GetString(1) : End While
+            End Using
         End Using
     End Sub
 
@@ -196,11 +202,31 @@ Public Class Session
             Else
                 c.ExecuteNonQuery()
                 w?.Done(doneTok, 0, 0, 0)
+                If f.IsW("CREATE") AndAlso st(1).IsW("VIEW") Then KeepViewTypes(ProcKey(st, 2), tr.ViewHints(st))
                 CheckSchema()
             End If
         End Using
         Return Nothing
     End Function
+
+    Private Sub KeepViewTypes(view As String, hints As List(Of String))
+        If hints Is Nothing Then Return
+        Using c = Cn.CreateCommand()
+            c.CommandText = "SELECT * FROM [" & view & "] LIMIT 0"
+            Dim found As New List(Of String())
+            Using r = c.ExecuteReader()
+                For i = 0 To Math.Min(r.FieldCount, hints.Count) - 1
+                    If String.IsNullOrEmpty(r.GetDataTypeName(i)) AndAlso hints(i) IsNot Nothing Then found.Add({r.GetName(i).ToLowerInvariant(), hints(i)})
+                Next
+            End Using
+            c.CommandText = "INSERT OR REPLACE INTO __viewcols (col, type) VALUES (@c, @t)"
+            For Each f In found
+                c.Parameters.Clear()
+                c.Parameters.Add(New SqliteParameter("@c", f(0))) : c.Parameters.Add(New SqliteParameter("@t", f(1)))
+                c.ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
 
     Private Function Eval(expr As List(Of Tok), vars As Dictionary(Of String, Var)) As Object
         Dim st As New List(Of Tok) From {New Tok("w"c, "SELECT")}
@@ -267,6 +293,8 @@ Public Class Session
                 ct = ColType.FromSql(decl(i))
             ElseIf hints IsNot Nothing AndAlso i < hints.Count AndAlso hints(i) IsNot Nothing Then
                 ct = ColType.FromSql(hints(i))
+            ElseIf ViewCols.ContainsKey(names(i).ToLowerInvariant()) Then
+                ct = ColType.FromSql(ViewCols(names(i).ToLowerInvariant()))
             Else
                 ct = Infer(rows, i)
             End If

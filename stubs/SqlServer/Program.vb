@@ -13,15 +13,16 @@ CREATE VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT m.name AS TABLE_NAME, p.name AS
   CASE WHEN p.type LIKE '%char%(%' THEN CAST(substr(p.type, instr(p.type, '(') + 1, instr(p.type, ')') - instr(p.type, '(') - 1) AS INTEGER)
        WHEN p.type LIKE '%text%' THEN 2147483647 END AS CHARACTER_MAXIMUM_LENGTH,
   CASE WHEN p.""notnull"" THEN 'NO' ELSE 'YES' END AS IS_NULLABLE
-  FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND m.name NOT LIKE 'sqlite%' AND m.name <> '__procs';
+  FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND m.name NOT LIKE 'sqlite%' AND m.name NOT IN ('__procs', '__viewcols');
 CREATE VIEW INFORMATION_SCHEMA_TABLES AS SELECT name AS TABLE_NAME, CASE type WHEN 'view' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE
-  FROM sqlite_master WHERE type IN ('table', 'view') AND name NOT LIKE 'sqlite%' AND name NOT LIKE '%\_\_%' ESCAPE '\';
+  FROM sqlite_master WHERE type IN ('table', 'view') AND name NOT LIKE 'sqlite%' AND name NOT IN ('__procs', '__viewcols');
 CREATE VIEW INFORMATION_SCHEMA_TABLE_CONSTRAINTS AS SELECT 'PK_' || m.name AS CONSTRAINT_NAME, m.name AS TABLE_NAME, 'PRIMARY KEY' AS CONSTRAINT_TYPE
-  FROM sqlite_master m WHERE m.type = 'table' AND EXISTS (SELECT 1 FROM pragma_table_info(m.name) WHERE pk > 0);
+  FROM sqlite_master m WHERE m.type = 'table' AND m.name NOT IN ('__procs', '__viewcols') AND EXISTS (SELECT 1 FROM pragma_table_info(m.name) WHERE pk > 0);
 CREATE VIEW INFORMATION_SCHEMA_CONSTRAINT_COLUMN_USAGE AS SELECT m.name AS TABLE_NAME, p.name AS COLUMN_NAME, 'PK_' || m.name AS CONSTRAINT_NAME
-  FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND p.pk > 0;
+  FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND m.name NOT IN ('__procs', '__viewcols') AND p.pk > 0;
 CREATE VIEW INFORMATION_SCHEMA_KEY_COLUMN_USAGE AS SELECT TABLE_NAME, COLUMN_NAME, CONSTRAINT_NAME FROM INFORMATION_SCHEMA_CONSTRAINT_COLUMN_USAGE;
-CREATE TABLE __procs (name TEXT PRIMARY KEY, body TEXT);"
+CREATE TABLE __procs (name TEXT PRIMARY KEY, body TEXT);
+CREATE TABLE __viewcols (col TEXT PRIMARY KEY, type TEXT);"
 
     Public Function Main(args As String()) As Integer
         If args.Length < 3 Then

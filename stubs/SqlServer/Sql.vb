@@ -202,6 +202,12 @@ Public Class Translator
         Return Emit(t, 0, t.Count)
     End Function
 
+    ''' <summary>Column type hints of a CREATE VIEW's SELECT.</summary>
+    Public Function ViewHints(src As List(Of Tok)) As List(Of String)
+        Dim sel = src.FindIndex(Function(k) k.IsW("SELECT"))
+        Return If(sel < 0, Nothing, SelectHints(Prepare(src.GetRange(sel, src.Count - sel))))
+    End Function
+
     Public Function Prepare(src As List(Of Tok)) As List(Of Tok)
         Dim t As New List(Of Tok)
         Dim i = 0
