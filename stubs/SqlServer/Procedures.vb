@@ -378,6 +378,7 @@ Public Class Session
             vars(pname) = v
         Next
         Dim bs = asI + 1, be = t.Count - 1
+        While be > bs AndAlso t(be).IsP(";") : be -= 1 : End While
         If bs < t.Count AndAlso t(bs).IsW("BEGIN") AndAlso t(be).IsW("END") Then bs += 1 : be -= 1
         Dim ret = 0
         If bs <= be Then ret = Run(body.Substring(t(bs).Pos, t(be).EndPos - t(bs).Pos), vars, w, &HFF)

@@ -14,6 +14,7 @@ Public Class SqlServerFixture
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
             If root Is Nothing Then Throw New InvalidOperationException("URServer.sln not found above " & AppDomain.CurrentDomain.BaseDirectory)
         End While
+        If PortAnswers() Then Throw New InvalidOperationException("Port " & Port & " is already taken (another SQL Server stand-in still running?)")
         DataDir = Path.Combine(Path.GetTempPath(), "urserver-sql-" & Guid.NewGuid().ToString("N"))
         Dim q = Function(p As String) """" & Path.Combine(root, p) & """"
         Dim psi As New ProcessStartInfo("mono", String.Join(" ", q("stubs/SqlServer/bin/Debug/net48/SqlServer.exe"), Port, """" & DataDir & """",
@@ -29,14 +30,24 @@ Public Class SqlServerFixture
                 Server.WaitForExit()
                 Throw New InvalidOperationException("SQL Server stand-in exited: " & Log.ToString())
             End If
-            Try
-                Using c As New Net.Sockets.TcpClient("127.0.0.1", Port) : End Using
-                Exit Do
-            Catch ex As Net.Sockets.SocketException When DateTime.Now < deadline
-                Threading.Thread.Sleep(200)
-            End Try
+            If PortAnswers() Then Exit Do
+            If DateTime.Now > deadline Then
+                Server.Kill()
+                Throw New TimeoutException("SQL Server stand-in did not open port " & Port)
+            End If
+            Threading.Thread.Sleep(200)
         Loop
     End Sub
+
+    Private Shared Function PortAnswers() As Boolean
+        Try
+            Using c As New Net.Sockets.TcpClient("127.0.0.1", Port)
+                Return True
+            End Using
+        Catch ex As Net.Sockets.SocketException
+            Return False
+        End Try
+    End Function
 
     Private Sub Logged(sender As Object, e As DataReceivedEventArgs)
         SyncLock Log
