@@ -370,13 +370,13 @@ GO
 CREATE PROCEDURE dbo.sp_AccountbyFundProcess @ValueDate datetime, @qFundCode nvarchar(15), @qAccountCode nvarchar(15), @qAgentCode nvarchar(15)
 AS
 BEGIN
-    SET NOCOUNT ON
+    SET NOCOUNT ON;
     SELECT qFundCode, qAccountCode, qAgentCode, CAST(SUM(TranUnits) AS decimal(18, 4)) AS TotalUnit,
         CAST(SUM(CASE WHEN TranUnits > 0 THEN TransCost ELSE 0 END) AS decimal(18, 4)) AS TotalCost,
         CAST(SUM(TransCost) AS decimal(18, 4)) AS TotalValue
     FROM dbo.UnitTrn
     WHERE qFundCode LIKE @qFundCode AND qAccountCode LIKE @qAccountCode AND qAgentCode LIKE @qAgentCode AND AccDate <= @ValueDate
-    GROUP BY qFundCode, qAccountCode, qAgentCode
+    GROUP BY qFundCode, qAccountCode, qAgentCode;
 END
 GO
 -- Rebuilds the lots of AccountByFundHst that match the filters ("%" for all) from the transactions up to the
@@ -386,17 +386,17 @@ CREATE PROCEDURE dbo.sp_EOMAccountbyFundProcess @ValueDate datetime, @qFundCode 
     @qAgentCode nvarchar(15), @qMasterID nvarchar(50), @qCompanyID nvarchar(5), @RollCost int
 AS
 BEGIN
-    SET NOCOUNT ON
+    SET NOCOUNT ON;
     DELETE FROM dbo.AccountByFundHst
     WHERE qFundCode LIKE @qFundCode AND qAccountCode LIKE @qAccountCode AND qAgentCode LIKE @qAgentCode AND qMasterID LIKE @qMasterID
-        AND qFundCode IN (SELECT qFundCode FROM dbo.FundSdf WHERE qCompanyID = @qCompanyID)
+        AND qFundCode IN (SELECT qFundCode FROM dbo.FundSdf WHERE qCompanyID = @qCompanyID);
     INSERT INTO dbo.AccountByFundHst (qFundCode, qAccountCode, qAgentCode, qMasterID, CloseDate, Units, Cost, Value, LastKeyInBy, LastKeyInDate)
     SELECT qFundCode, qAccountCode, qAgentCode, qMasterID, @ValueDate, SUM(TranUnits), SUM(CASE WHEN TranUnits > 0 THEN TransCost ELSE 0 END),
         SUM(TransCost), @UserName, GETDATE()
     FROM dbo.UnitTrn
     WHERE qFundCode LIKE @qFundCode AND qAccountCode LIKE @qAccountCode AND qAgentCode LIKE @qAgentCode AND qMasterID LIKE @qMasterID
         AND qFundCode IN (SELECT qFundCode FROM dbo.FundSdf WHERE qCompanyID = @qCompanyID) AND AccDate <= @ValueDate
-    GROUP BY qFundCode, qAccountCode, qAgentCode, qMasterID
+    GROUP BY qFundCode, qAccountCode, qAgentCode, qMasterID;
 END
 GO
 -- Active accounts ("A") registered over a year before the date with no transaction in that year become
@@ -404,34 +404,34 @@ GO
 CREATE PROCEDURE dbo.sp_UpdateAccountDormantStatus @ValueDate datetime, @qAccountCode nvarchar(15)
 AS
 BEGIN
-    SET NOCOUNT ON
+    SET NOCOUNT ON;
     SELECT qAccountCode AS qAccCode, CAST(' - Dormant' AS nvarchar(100)) AS Description
     FROM dbo.AccountSdf
     WHERE qAccountCode LIKE @qAccountCode AND Status = 'A' AND AccountRegDate <= DATEADD(year, -1, @ValueDate)
-        AND NOT EXISTS (SELECT 1 FROM dbo.UnitTrn t WHERE t.qAccountCode = AccountSdf.qAccountCode AND t.AccDate > DATEADD(year, -1, @ValueDate))
+        AND NOT EXISTS (SELECT 1 FROM dbo.UnitTrn t WHERE t.qAccountCode = AccountSdf.qAccountCode AND t.AccDate > DATEADD(year, -1, @ValueDate));
     UPDATE dbo.AccountSdf SET Status = 'D', LastKeyInDate = GETDATE()
     WHERE qAccountCode LIKE @qAccountCode AND Status = 'A' AND AccountRegDate <= DATEADD(year, -1, @ValueDate)
-        AND NOT EXISTS (SELECT 1 FROM dbo.UnitTrn t WHERE t.qAccountCode = AccountSdf.qAccountCode AND t.AccDate > DATEADD(year, -1, @ValueDate))
+        AND NOT EXISTS (SELECT 1 FROM dbo.UnitTrn t WHERE t.qAccountCode = AccountSdf.qAccountCode AND t.AccDate > DATEADD(year, -1, @ValueDate));
 END
 GO
 -- Records the EPF accounts (EPFFlag = 1) in the account history under the user who loads them.
 CREATE PROCEDURE dbo.EPF_LoadAccount @UserID nvarchar(50)
 AS
 BEGIN
-    SET NOCOUNT ON
+    SET NOCOUNT ON;
     INSERT INTO dbo.AccountSdfHst (ActionDate, qAccountCode, qClientCode, qAgentCode, qClientAddressCode, AccountCAT, AccountName, OriAccCode, BankAccountNo, BankAccountNo2, DistBankAccNo1, DistBankAccNo2, qCompanyID, AccountRegDate, InceptionDate, IndividualInstitutionRank, DistributionChannel, RegularPaymentMode, RegularPaymentDate, RegularPaymentAmount, RegularWDLDate, RegularWDLAmt, RegularWDL, Frequency, SignatoryMethod, WholesaleFlag, JointFlag, Status, DormantAlert, EPFInvestmentCode, NetWorthMillion, TimeHorizon, RiskAppetite, Cashflow, EPFFlag, LastKeyInBy, LastKeyInDate, LastApprovedBy, LastApprovedDate)
     SELECT GETDATE(), qAccountCode, qClientCode, qAgentCode, qClientAddressCode, AccountCAT, AccountName, OriAccCode, BankAccountNo, BankAccountNo2, DistBankAccNo1, DistBankAccNo2, qCompanyID, AccountRegDate, InceptionDate, IndividualInstitutionRank, DistributionChannel, RegularPaymentMode, RegularPaymentDate, RegularPaymentAmount, RegularWDLDate, RegularWDLAmt, RegularWDL, Frequency, SignatoryMethod, WholesaleFlag, JointFlag, Status, DormantAlert, EPFInvestmentCode, NetWorthMillion, TimeHorizon, RiskAppetite, Cashflow, EPFFlag, @UserID, GETDATE(), LastApprovedBy, LastApprovedDate
     FROM dbo.AccountSdf
-    WHERE EPFFlag = 1
+    WHERE EPFFlag = 1;
 END
 GO
 -- Seed rows: the lookups a first client, account and fund need.
-INSERT INTO dbo.ClientType (qClientType, Description, LastKeyInBy) VALUES ('I', 'Individual', 'SYSTEM'), ('C', 'Corporate', 'SYSTEM')
-INSERT INTO dbo.AccountCATSdf (AccountCAT, Description, Corporate, LastKeyInBy, DistWTHTaxFlag) VALUES ('IND', 'Individual', 0, 'SYSTEM', 0), ('CORP', 'Corporate', 1, 'SYSTEM', 0)
-INSERT INTO dbo.FundTypeSdf (qFundType, Description, LastKeyInBy) VALUES ('E', 'Equity', 'SYSTEM'), ('B', 'Bond', 'SYSTEM'), ('M', 'Money market', 'SYSTEM')
-INSERT INTO dbo.FundStructureSdf (qFundStructure, Description, LastKeyInBy) VALUES ('O', 'Open-ended', 'SYSTEM'), ('C', 'Closed-ended', 'SYSTEM')
-INSERT INTO dbo.FundClassSdf (qFundClassCode, Description, LastKeyInBy) VALUES ('RTL', 'Retail', 'SYSTEM'), ('WHS', 'Wholesale', 'SYSTEM')
-INSERT INTO dbo.FundComCategorySdf (qFundComCategory, Description, LastKeyInBy) VALUES ('STD', 'Standard', 'SYSTEM')
-INSERT INTO dbo.SwitchGroupSdf (qSwitchGroup, Description, LastKeyInBy) VALUES ('ALL', 'All funds', 'SYSTEM')
-INSERT INTO dbo.TrailerComTypeSdf (qTrailerComType, Description, LastKeyInBy) VALUES ('NONE', 'No trailer commission', 'SYSTEM')
+INSERT INTO dbo.ClientType (qClientType, Description, LastKeyInBy) VALUES ('I', 'Individual', 'SYSTEM'), ('C', 'Corporate', 'SYSTEM');
+INSERT INTO dbo.AccountCATSdf (AccountCAT, Description, Corporate, LastKeyInBy, DistWTHTaxFlag) VALUES ('IND', 'Individual', 0, 'SYSTEM', 0), ('CORP', 'Corporate', 1, 'SYSTEM', 0);
+INSERT INTO dbo.FundTypeSdf (qFundType, Description, LastKeyInBy) VALUES ('E', 'Equity', 'SYSTEM'), ('B', 'Bond', 'SYSTEM'), ('M', 'Money market', 'SYSTEM');
+INSERT INTO dbo.FundStructureSdf (qFundStructure, Description, LastKeyInBy) VALUES ('O', 'Open-ended', 'SYSTEM'), ('C', 'Closed-ended', 'SYSTEM');
+INSERT INTO dbo.FundClassSdf (qFundClassCode, Description, LastKeyInBy) VALUES ('RTL', 'Retail', 'SYSTEM'), ('WHS', 'Wholesale', 'SYSTEM');
+INSERT INTO dbo.FundComCategorySdf (qFundComCategory, Description, LastKeyInBy) VALUES ('STD', 'Standard', 'SYSTEM');
+INSERT INTO dbo.SwitchGroupSdf (qSwitchGroup, Description, LastKeyInBy) VALUES ('ALL', 'All funds', 'SYSTEM');
+INSERT INTO dbo.TrailerComTypeSdf (qTrailerComType, Description, LastKeyInBy) VALUES ('NONE', 'No trailer commission', 'SYSTEM');
 GO
