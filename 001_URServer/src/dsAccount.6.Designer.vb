@@ -593,24 +593,6 @@ Partial Public Class dsAccount
             End Get
         End Property
 
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
-
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
             Get
@@ -715,30 +697,6 @@ Partial Public Class dsAccount
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qFundStructureColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqFundStructure
-            End Get
-        End Property
-
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
 
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
@@ -845,30 +803,6 @@ Partial Public Class dsAccount
             Me.InitVars
         End Sub
 
-        Public ReadOnly Property qFundTypeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqFundType
-            End Get
-        End Property
-
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
-
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
             Get
@@ -973,30 +907,6 @@ Partial Public Class dsAccount
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qTrailerComTypeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqTrailerComType
-            End Get
-        End Property
-
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
 
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
@@ -1231,30 +1141,6 @@ Partial Public Class dsAccount
             Me.InitVars
         End Sub
 
-        Public ReadOnly Property qSwitchGroupColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqSwitchGroup
-            End Get
-        End Property
-
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
-
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
             Get
@@ -1365,30 +1251,6 @@ Partial Public Class dsAccount
         Public ReadOnly Property qBankAccountColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnqBankAccount
-            End Get
-        End Property
-
-        Public ReadOnly Property BankNameColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnBankName
-            End Get
-        End Property
-
-        Public ReadOnly Property BankAccountNameColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnBankAccountName
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
             End Get
         End Property
 
@@ -1504,36 +1366,6 @@ Partial Public Class dsAccount
             Me.InitVars
         End Sub
 
-        Public ReadOnly Property qAccountCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqAccountCode
-            End Get
-        End Property
-
-        Public ReadOnly Property qClientCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqClientCode
-            End Get
-        End Property
-
-        Public ReadOnly Property BeneficialFlagColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnBeneficialFlag
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
-
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
             Get
@@ -1646,33 +1478,9 @@ Partial Public Class dsAccount
             Me.InitVars
         End Sub
 
-        Public ReadOnly Property qFundCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqFundCode
-            End Get
-        End Property
-
-        Public ReadOnly Property qAccountCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqAccountCode
-            End Get
-        End Property
-
-        Public ReadOnly Property qAgentCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqAgentCode
-            End Get
-        End Property
-
         Public ReadOnly Property TotalUnitColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnTotalUnit
-            End Get
-        End Property
-
-        Public ReadOnly Property TotalCostColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnTotalCost
             End Get
         End Property
 
@@ -1789,12 +1597,6 @@ Partial Public Class dsAccount
             Me.InitVars
         End Sub
 
-        Public ReadOnly Property qAccountCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqAccountCode
-            End Get
-        End Property
-
         Public ReadOnly Property BankAccountNoColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnBankAccountNo
@@ -1892,30 +1694,6 @@ Partial Public Class dsAccount
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qFundClassCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqFundClassCode
-            End Get
-        End Property
-
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
 
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
@@ -2124,24 +1902,6 @@ Partial Public Class dsAccount
             End Get
         End Property
 
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
-
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
             Get
@@ -2335,27 +2095,9 @@ Partial Public Class dsAccount
             End Get
         End Property
 
-        Public ReadOnly Property qAccountCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqAccountCode
-            End Get
-        End Property
-
-        Public ReadOnly Property qAgentCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqAgentCode
-            End Get
-        End Property
-
         Public ReadOnly Property qMasterIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnqMasterID
-            End Get
-        End Property
-
-        Public ReadOnly Property CloseDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCloseDate
             End Get
         End Property
 
@@ -2365,27 +2107,9 @@ Partial Public Class dsAccount
             End Get
         End Property
 
-        Public ReadOnly Property CostColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCost
-            End Get
-        End Property
-
         Public ReadOnly Property ValueColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnValue
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
             End Get
         End Property
 
@@ -2519,30 +2243,6 @@ Partial Public Class dsAccount
             Me.InitVars
         End Sub
 
-        Public ReadOnly Property qFundGrpCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqFundGrpCode
-            End Get
-        End Property
-
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
-
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
             Get
@@ -2647,30 +2347,6 @@ Partial Public Class dsAccount
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qFundGrpCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqFundGrpCode
-            End Get
-        End Property
-
-        Public ReadOnly Property qFundCodeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqFundCode
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInByColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInBy
-            End Get
-        End Property
-
-        Public ReadOnly Property LastKeyInDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnLastKeyInDate
-            End Get
-        End Property
 
         <Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
