@@ -522,9 +522,9 @@ Public Class Translator
             Case "CONVERT"
                 Return "t_convert(" & A_(1) & ", '" & Raw(t, args(0)(0), args(0)(1)) & "'" & If(args.Count > 2, ", " & A_(2), "") & ")"
             Case "FN_GETLISTARRAY"
-                Return "(WITH RECURSIVE __s(Item, rest, n) AS (SELECT NULL, " & A_(0) & " || ',', 0 UNION ALL " &
+                Return "(WITH RECURSIVE __s(Item, rest, n) AS (SELECT NULL, replace(" & A_(0) & ", '|', ',') || ',', 0 UNION ALL " &
                        "SELECT trim(substr(rest, 1, instr(rest, ',') - 1)), substr(rest, instr(rest, ',') + 1), n + 1 FROM __s WHERE rest <> '') " &
-                       "SELECT Item FROM __s WHERE n > 0)"
+                       "SELECT Item FROM __s WHERE n > 0 AND Item <> '')"
         End Select
         Return Nothing
     End Function
