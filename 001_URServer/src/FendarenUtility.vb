@@ -39,7 +39,7 @@ Public Class FendarenUtility
     End Function
 
 
-    Public Shared Function FendarenRunNo(ByVal CompanyID As String, ByVal ModCode As String, ByVal v_sTrnCode As String) As String
+    Public Shared Function FendarenRunNo(ByVal CompanyID As String, ByVal ModCode As String, Optional ByVal v_sTrnCode As String = "") As String
         ' no query to TransactionCodeSdf table if v_sTrnCode not passing in
         Dim sVoucherMth As String = ""
         Dim sVoucherYr As String = ""
@@ -170,7 +170,7 @@ Public Class FendarenUtility
         Return taWeekDay.GetWeekDayMonthEndIncluded(v_iInterval, v_dtDate, g_CompanyID, v_bIncludeHoliday)(0).WeekDays
 
     End Function
-    Public Shared Function GetDesc(ByVal v_Field As String, ByVal v_Table As String, ByVal v_PKey As String, ByVal v_KeyRecord As String, ByVal v_ExtraCondition As String) As String
+    Public Shared Function GetDesc(ByVal v_Field As String, ByVal v_Table As String, ByVal v_PKey As String, ByVal v_KeyRecord As String, Optional ByVal v_ExtraCondition As String = "") As String
         Try
             Dim strSQL As String
             Dim dt As New DataTable()
