@@ -2,8 +2,9 @@ Option Strict Off
 Option Explicit On
 
 'Typed DataSet dsCISecurity: written by hand in the pattern of the Visual Studio generated code, with only
-'the tables, columns and members that the code uses. Tables filled from views and stored procedures
-'declare only the columns the code reads; Fill adds the rest. The schema is in database/UNITREG.sql.
+'the tables and members that the code uses. Each table declares every column of its database object
+'(database/UNITREG.sql), since Mono's DataTable drops undeclared columns when it reads a table sent over
+'WCF; only the columns the code reads or writes by name have typed members.
 Partial Public Class dsCISecurity
     Inherits Global.System.Data.DataSet
 
@@ -573,7 +574,6 @@ Partial Public Class dsCISecurity
             Me.columnEventUserID = New Global.System.Data.DataColumn("EventUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEventUserID)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqEventId}, true))
-            Me.columnqEventId.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -835,7 +835,6 @@ Partial Public Class dsCISecurity
             Me.columnRunNoLength = New Global.System.Data.DataColumn("RunNoLength", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRunNoLength)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqPrefix}, true))
-            Me.columnqPrefix.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -954,8 +953,6 @@ Partial Public Class dsCISecurity
     Partial Public Class SysDateDataTable
         Inherits Global.System.Data.TypedTableBase(Of SysDateRow)
 
-        Private columnSysDate As Global.System.Data.DataColumn
-
         Public Sub New()
             MyBase.New
             Me.TableName = "SysDate"
@@ -968,12 +965,6 @@ Partial Public Class dsCISecurity
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property SysDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnSysDate
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -1002,12 +993,10 @@ Partial Public Class dsCISecurity
         End Function
 
         Friend Sub InitVars()
-            Me.columnSysDate = MyBase.Columns("SysDate")
         End Sub
 
         Private Sub InitClass()
-            Me.columnSysDate = New Global.System.Data.DataColumn("SysDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnSysDate)
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("SysDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1035,15 +1024,6 @@ Partial Public Class dsCISecurity
             MyBase.New(rb)
             Me.tableSysDate = CType(Me.Table,SysDateDataTable)
         End Sub
-
-        Public Property SysDate() As Date
-            Get
-                Return CType(Me(Me.tableSysDate.SysDateColumn),Date)
-            End Get
-            Set
-                Me(Me.tableSysDate.SysDateColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -1057,10 +1037,6 @@ Partial Public Class dsCISecurity
         Private columnS_Name As Global.System.Data.DataColumn
 
         Private columnS_Value As Global.System.Data.DataColumn
-
-        Private columnS_Type As Global.System.Data.DataColumn
-
-        Private columnS_Desc As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New
@@ -1084,18 +1060,6 @@ Partial Public Class dsCISecurity
         Public ReadOnly Property S_ValueColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnS_Value
-            End Get
-        End Property
-
-        Public ReadOnly Property S_TypeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnS_Type
-            End Get
-        End Property
-
-        Public ReadOnly Property S_DescColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnS_Desc
             End Get
         End Property
 
@@ -1128,8 +1092,6 @@ Partial Public Class dsCISecurity
         Friend Sub InitVars()
             Me.columnS_Name = MyBase.Columns("S_Name")
             Me.columnS_Value = MyBase.Columns("S_Value")
-            Me.columnS_Type = MyBase.Columns("S_Type")
-            Me.columnS_Desc = MyBase.Columns("S_Desc")
         End Sub
 
         Private Sub InitClass()
@@ -1137,12 +1099,9 @@ Partial Public Class dsCISecurity
             MyBase.Columns.Add(Me.columnS_Name)
             Me.columnS_Value = New Global.System.Data.DataColumn("S_Value", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnS_Value)
-            Me.columnS_Type = New Global.System.Data.DataColumn("S_Type", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnS_Type)
-            Me.columnS_Desc = New Global.System.Data.DataColumn("S_Desc", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnS_Desc)
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("S_Type", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("S_Desc", GetType(String), Nothing, Global.System.Data.MappingType.Element))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnS_Name}, true))
-            Me.columnS_Name.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1188,24 +1147,6 @@ Partial Public Class dsCISecurity
                 Me(Me.table_Setting.S_ValueColumn) = value
             End Set
         End Property
-
-        Public Property S_Type() As String
-            Get
-                Return CType(Me(Me.table_Setting.S_TypeColumn),String)
-            End Get
-            Set
-                Me(Me.table_Setting.S_TypeColumn) = value
-            End Set
-        End Property
-
-        Public Property S_Desc() As String
-            Get
-                Return CType(Me(Me.table_Setting.S_DescColumn),String)
-            End Get
-            Set
-                Me(Me.table_Setting.S_DescColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -1215,10 +1156,6 @@ Partial Public Class dsCISecurity
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class _SettingCategoryDataTable
         Inherits Global.System.Data.TypedTableBase(Of _SettingCategoryRow)
-
-        Private columnS_Type As Global.System.Data.DataColumn
-
-        Private columnS_TypeDesc As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New
@@ -1232,18 +1169,6 @@ Partial Public Class dsCISecurity
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property S_TypeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnS_Type
-            End Get
-        End Property
-
-        Public ReadOnly Property S_TypeDescColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnS_TypeDesc
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -1272,17 +1197,12 @@ Partial Public Class dsCISecurity
         End Function
 
         Friend Sub InitVars()
-            Me.columnS_Type = MyBase.Columns("S_Type")
-            Me.columnS_TypeDesc = MyBase.Columns("S_TypeDesc")
         End Sub
 
         Private Sub InitClass()
-            Me.columnS_Type = New Global.System.Data.DataColumn("S_Type", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnS_Type)
-            Me.columnS_TypeDesc = New Global.System.Data.DataColumn("S_TypeDesc", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnS_TypeDesc)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnS_Type}, true))
-            Me.columnS_Type.AllowDBNull = false
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("S_Type", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("S_TypeDesc", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {MyBase.Columns("S_Type")}, true))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1310,24 +1230,6 @@ Partial Public Class dsCISecurity
             MyBase.New(rb)
             Me.table_SettingCategory = CType(Me.Table,_SettingCategoryDataTable)
         End Sub
-
-        Public Property S_Type() As String
-            Get
-                Return CType(Me(Me.table_SettingCategory.S_TypeColumn),String)
-            End Get
-            Set
-                Me(Me.table_SettingCategory.S_TypeColumn) = value
-            End Set
-        End Property
-
-        Public Property S_TypeDesc() As String
-            Get
-                Return CType(Me(Me.table_SettingCategory.S_TypeDescColumn),String)
-            End Get
-            Set
-                Me(Me.table_SettingCategory.S_TypeDescColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -1635,7 +1537,6 @@ Partial Public Class dsCISecurity
             Me.columnLastKeyInBy = New Global.System.Data.DataColumn("LastKeyInBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastKeyInBy)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqUserID}, true))
-            Me.columnqUserID.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2001,7 +1902,6 @@ Partial Public Class dsCISecurity
             Me.columnEvent_Details = New Global.System.Data.DataColumn("Event_Details", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEvent_Details)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqAutEvent_ID}, true))
-            Me.columnqAutEvent_ID.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2168,8 +2068,6 @@ Partial Public Class dsCISecurity
             Me.columnqRole = New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqRole)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqUserID, Me.columnqRole}, true))
-            Me.columnqUserID.AllowDBNull = false
-            Me.columnqRole.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2268,6 +2166,10 @@ Partial Public Class dsCISecurity
         End Sub
 
         Private Sub InitClass()
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Title", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2305,14 +2207,6 @@ Partial Public Class dsCISecurity
     Partial Public Class PermissionDataTable
         Inherits Global.System.Data.TypedTableBase(Of PermissionRow)
 
-        Private columnqPermission As Global.System.Data.DataColumn
-
-        Private columnFormName As Global.System.Data.DataColumn
-
-        Private columnControlName As Global.System.Data.DataColumn
-
-        Private columnCtrlDesc As Global.System.Data.DataColumn
-
         Public Sub New()
             MyBase.New
             Me.TableName = "Permission"
@@ -2325,30 +2219,6 @@ Partial Public Class dsCISecurity
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qPermissionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqPermission
-            End Get
-        End Property
-
-        Public ReadOnly Property FormNameColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnFormName
-            End Get
-        End Property
-
-        Public ReadOnly Property ControlNameColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnControlName
-            End Get
-        End Property
-
-        Public ReadOnly Property CtrlDescColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCtrlDesc
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -2377,23 +2247,14 @@ Partial Public Class dsCISecurity
         End Function
 
         Friend Sub InitVars()
-            Me.columnqPermission = MyBase.Columns("qPermission")
-            Me.columnFormName = MyBase.Columns("FormName")
-            Me.columnControlName = MyBase.Columns("ControlName")
-            Me.columnCtrlDesc = MyBase.Columns("CtrlDesc")
         End Sub
 
         Private Sub InitClass()
-            Me.columnqPermission = New Global.System.Data.DataColumn("qPermission", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqPermission)
-            Me.columnFormName = New Global.System.Data.DataColumn("FormName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnFormName)
-            Me.columnControlName = New Global.System.Data.DataColumn("ControlName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnControlName)
-            Me.columnCtrlDesc = New Global.System.Data.DataColumn("CtrlDesc", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCtrlDesc)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqPermission}, true))
-            Me.columnqPermission.AllowDBNull = false
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qPermission", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("FormName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ControlName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CtrlDesc", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {MyBase.Columns("qPermission")}, true))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2421,42 +2282,6 @@ Partial Public Class dsCISecurity
             MyBase.New(rb)
             Me.tablePermission = CType(Me.Table,PermissionDataTable)
         End Sub
-
-        Public Property qPermission() As String
-            Get
-                Return CType(Me(Me.tablePermission.qPermissionColumn),String)
-            End Get
-            Set
-                Me(Me.tablePermission.qPermissionColumn) = value
-            End Set
-        End Property
-
-        Public Property FormName() As String
-            Get
-                Return CType(Me(Me.tablePermission.FormNameColumn),String)
-            End Get
-            Set
-                Me(Me.tablePermission.FormNameColumn) = value
-            End Set
-        End Property
-
-        Public Property ControlName() As String
-            Get
-                Return CType(Me(Me.tablePermission.ControlNameColumn),String)
-            End Get
-            Set
-                Me(Me.tablePermission.ControlNameColumn) = value
-            End Set
-        End Property
-
-        Public Property CtrlDesc() As String
-            Get
-                Return CType(Me(Me.tablePermission.CtrlDescColumn),String)
-            End Get
-            Set
-                Me(Me.tablePermission.CtrlDescColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -2510,6 +2335,11 @@ Partial Public Class dsCISecurity
         End Sub
 
         Private Sub InitClass()
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qPermission", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("FormName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ControlName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CtrlDesc", GetType(String), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2547,12 +2377,6 @@ Partial Public Class dsCISecurity
     Partial Public Class RoleDataTable
         Inherits Global.System.Data.TypedTableBase(Of RoleRow)
 
-        Private columnqRole As Global.System.Data.DataColumn
-
-        Private columnTitle As Global.System.Data.DataColumn
-
-        Private columnDescription As Global.System.Data.DataColumn
-
         Public Sub New()
             MyBase.New
             Me.TableName = "Role"
@@ -2565,24 +2389,6 @@ Partial Public Class dsCISecurity
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qRoleColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqRole
-            End Get
-        End Property
-
-        Public ReadOnly Property TitleColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnTitle
-            End Get
-        End Property
-
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnDescription
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -2611,20 +2417,13 @@ Partial Public Class dsCISecurity
         End Function
 
         Friend Sub InitVars()
-            Me.columnqRole = MyBase.Columns("qRole")
-            Me.columnTitle = MyBase.Columns("Title")
-            Me.columnDescription = MyBase.Columns("Description")
         End Sub
 
         Private Sub InitClass()
-            Me.columnqRole = New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqRole)
-            Me.columnTitle = New Global.System.Data.DataColumn("Title", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnTitle)
-            Me.columnDescription = New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnDescription)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqRole}, true))
-            Me.columnqRole.AllowDBNull = false
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Title", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {MyBase.Columns("qRole")}, true))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2652,33 +2451,6 @@ Partial Public Class dsCISecurity
             MyBase.New(rb)
             Me.tableRole = CType(Me.Table,RoleDataTable)
         End Sub
-
-        Public Property qRole() As String
-            Get
-                Return CType(Me(Me.tableRole.qRoleColumn),String)
-            End Get
-            Set
-                Me(Me.tableRole.qRoleColumn) = value
-            End Set
-        End Property
-
-        Public Property Title() As String
-            Get
-                Return CType(Me(Me.tableRole.TitleColumn),String)
-            End Get
-            Set
-                Me(Me.tableRole.TitleColumn) = value
-            End Set
-        End Property
-
-        Public Property Description() As String
-            Get
-                Return CType(Me(Me.tableRole.DescriptionColumn),String)
-            End Get
-            Set
-                Me(Me.tableRole.DescriptionColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -2688,10 +2460,6 @@ Partial Public Class dsCISecurity
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class RolePermissionDataTable
         Inherits Global.System.Data.TypedTableBase(Of RolePermissionRow)
-
-        Private columnqRole As Global.System.Data.DataColumn
-
-        Private columnqPermission As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New
@@ -2705,18 +2473,6 @@ Partial Public Class dsCISecurity
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qRoleColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqRole
-            End Get
-        End Property
-
-        Public ReadOnly Property qPermissionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqPermission
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -2745,18 +2501,12 @@ Partial Public Class dsCISecurity
         End Function
 
         Friend Sub InitVars()
-            Me.columnqRole = MyBase.Columns("qRole")
-            Me.columnqPermission = MyBase.Columns("qPermission")
         End Sub
 
         Private Sub InitClass()
-            Me.columnqRole = New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqRole)
-            Me.columnqPermission = New Global.System.Data.DataColumn("qPermission", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqPermission)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqRole, Me.columnqPermission}, true))
-            Me.columnqRole.AllowDBNull = false
-            Me.columnqPermission.AllowDBNull = false
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qPermission", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {MyBase.Columns("qRole"), MyBase.Columns("qPermission")}, true))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2784,24 +2534,6 @@ Partial Public Class dsCISecurity
             MyBase.New(rb)
             Me.tableRolePermission = CType(Me.Table,RolePermissionDataTable)
         End Sub
-
-        Public Property qRole() As String
-            Get
-                Return CType(Me(Me.tableRolePermission.qRoleColumn),String)
-            End Get
-            Set
-                Me(Me.tableRolePermission.qRoleColumn) = value
-            End Set
-        End Property
-
-        Public Property qPermission() As String
-            Get
-                Return CType(Me(Me.tableRolePermission.qPermissionColumn),String)
-            End Get
-            Set
-                Me(Me.tableRolePermission.qPermissionColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -2811,12 +2543,6 @@ Partial Public Class dsCISecurity
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class RoleReportPermissionDataTable
         Inherits Global.System.Data.TypedTableBase(Of RoleReportPermissionRow)
-
-        Private columnqRole As Global.System.Data.DataColumn
-
-        Private columnqRepID As Global.System.Data.DataColumn
-
-        Private columnAllow As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New
@@ -2830,24 +2556,6 @@ Partial Public Class dsCISecurity
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qRoleColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqRole
-            End Get
-        End Property
-
-        Public ReadOnly Property qRepIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqRepID
-            End Get
-        End Property
-
-        Public ReadOnly Property AllowColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnAllow
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -2876,21 +2584,13 @@ Partial Public Class dsCISecurity
         End Function
 
         Friend Sub InitVars()
-            Me.columnqRole = MyBase.Columns("qRole")
-            Me.columnqRepID = MyBase.Columns("qRepID")
-            Me.columnAllow = MyBase.Columns("Allow")
         End Sub
 
         Private Sub InitClass()
-            Me.columnqRole = New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqRole)
-            Me.columnqRepID = New Global.System.Data.DataColumn("qRepID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqRepID)
-            Me.columnAllow = New Global.System.Data.DataColumn("Allow", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnAllow)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqRole, Me.columnqRepID}, true))
-            Me.columnqRole.AllowDBNull = false
-            Me.columnqRepID.AllowDBNull = false
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qRepID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Allow", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {MyBase.Columns("qRole"), MyBase.Columns("qRepID")}, true))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2918,33 +2618,6 @@ Partial Public Class dsCISecurity
             MyBase.New(rb)
             Me.tableRoleReportPermission = CType(Me.Table,RoleReportPermissionDataTable)
         End Sub
-
-        Public Property qRole() As String
-            Get
-                Return CType(Me(Me.tableRoleReportPermission.qRoleColumn),String)
-            End Get
-            Set
-                Me(Me.tableRoleReportPermission.qRoleColumn) = value
-            End Set
-        End Property
-
-        Public Property qRepID() As String
-            Get
-                Return CType(Me(Me.tableRoleReportPermission.qRepIDColumn),String)
-            End Get
-            Set
-                Me(Me.tableRoleReportPermission.qRepIDColumn) = value
-            End Set
-        End Property
-
-        Public Property Allow() As Boolean
-            Get
-                Return CType(Me(Me.tableRoleReportPermission.AllowColumn),Boolean)
-            End Get
-            Set
-                Me(Me.tableRoleReportPermission.AllowColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -2954,8 +2627,6 @@ Partial Public Class dsCISecurity
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class _UserRestrictedPasswordDataTable
         Inherits Global.System.Data.TypedTableBase(Of _UserRestrictedPasswordRow)
-
-        Private columnPassword As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New
@@ -2969,12 +2640,6 @@ Partial Public Class dsCISecurity
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property PasswordColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPassword
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -3003,14 +2668,11 @@ Partial Public Class dsCISecurity
         End Function
 
         Friend Sub InitVars()
-            Me.columnPassword = MyBase.Columns("Password")
         End Sub
 
         Private Sub InitClass()
-            Me.columnPassword = New Global.System.Data.DataColumn("Password", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPassword)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnPassword}, true))
-            Me.columnPassword.AllowDBNull = false
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Password", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {MyBase.Columns("Password")}, true))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -3038,15 +2700,6 @@ Partial Public Class dsCISecurity
             MyBase.New(rb)
             Me.table_UserRestrictedPassword = CType(Me.Table,_UserRestrictedPasswordDataTable)
         End Sub
-
-        Public Property Password() As String
-            Get
-                Return CType(Me(Me.table_UserRestrictedPassword.PasswordColumn),String)
-            End Get
-            Set
-                Me(Me.table_UserRestrictedPassword.PasswordColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -3056,12 +2709,6 @@ Partial Public Class dsCISecurity
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class _UserPasswordHstDataTable
         Inherits Global.System.Data.TypedTableBase(Of _UserPasswordHstRow)
-
-        Private columnqUserID As Global.System.Data.DataColumn
-
-        Private columnPassword As Global.System.Data.DataColumn
-
-        Private columnChangeDate As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New
@@ -3075,24 +2722,6 @@ Partial Public Class dsCISecurity
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qUserIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqUserID
-            End Get
-        End Property
-
-        Public ReadOnly Property PasswordColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPassword
-            End Get
-        End Property
-
-        Public ReadOnly Property ChangeDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnChangeDate
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -3121,21 +2750,13 @@ Partial Public Class dsCISecurity
         End Function
 
         Friend Sub InitVars()
-            Me.columnqUserID = MyBase.Columns("qUserID")
-            Me.columnPassword = MyBase.Columns("Password")
-            Me.columnChangeDate = MyBase.Columns("ChangeDate")
         End Sub
 
         Private Sub InitClass()
-            Me.columnqUserID = New Global.System.Data.DataColumn("qUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqUserID)
-            Me.columnPassword = New Global.System.Data.DataColumn("Password", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPassword)
-            Me.columnChangeDate = New Global.System.Data.DataColumn("ChangeDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnChangeDate)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqUserID, Me.columnChangeDate}, true))
-            Me.columnqUserID.AllowDBNull = false
-            Me.columnChangeDate.AllowDBNull = false
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ChangeDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Password", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {MyBase.Columns("qUserID"), MyBase.Columns("ChangeDate")}, true))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -3163,33 +2784,6 @@ Partial Public Class dsCISecurity
             MyBase.New(rb)
             Me.table_UserPasswordHst = CType(Me.Table,_UserPasswordHstDataTable)
         End Sub
-
-        Public Property qUserID() As String
-            Get
-                Return CType(Me(Me.table_UserPasswordHst.qUserIDColumn),String)
-            End Get
-            Set
-                Me(Me.table_UserPasswordHst.qUserIDColumn) = value
-            End Set
-        End Property
-
-        Public Property Password() As String
-            Get
-                Return CType(Me(Me.table_UserPasswordHst.PasswordColumn),String)
-            End Get
-            Set
-                Me(Me.table_UserPasswordHst.PasswordColumn) = value
-            End Set
-        End Property
-
-        Public Property ChangeDate() As Date
-            Get
-                Return CType(Me(Me.table_UserPasswordHst.ChangeDateColumn),Date)
-            End Get
-            Set
-                Me(Me.table_UserPasswordHst.ChangeDateColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -3243,6 +2837,12 @@ Partial Public Class dsCISecurity
         End Sub
 
         Private Sub InitClass()
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qRole", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qPermission", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("FormName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ControlName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CtrlDesc", GetType(String), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow

@@ -1912,12 +1912,12 @@ Namespace dsCISecurityTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
             Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
             Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[_UserPasswordHst] ([qUserID], [Password], [ChangeDate]) VALUE"& _ 
-                "S (@qUserID, @Password, @ChangeDate)"
+            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[_UserPasswordHst] ([qUserID], [ChangeDate], [Password]) VALUE"& _ 
+                "S (@qUserID, @ChangeDate, @Password)"
             Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
             Me._adapter.InsertCommand.Parameters.Add("@qUserID", Global.System.Data.SqlDbType.NVarChar, 0, "qUserID")
-            Me._adapter.InsertCommand.Parameters.Add("@Password", Global.System.Data.SqlDbType.NVarChar, 0, "Password")
             Me._adapter.InsertCommand.Parameters.Add("@ChangeDate", Global.System.Data.SqlDbType.DateTime, 0, "ChangeDate")
+            Me._adapter.InsertCommand.Parameters.Add("@Password", Global.System.Data.SqlDbType.NVarChar, 0, "Password")
             Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
             Me._adapter.DeleteCommand.Connection = Me.Connection
             Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[_UserPasswordHst] WHERE ([qUserID] = @Original_qUserID) AND ("& _ 
@@ -1927,13 +1927,13 @@ Namespace dsCISecurityTableAdapters
             Me._adapter.DeleteCommand.Parameters.Add("@Original_ChangeDate", Global.System.Data.SqlDbType.DateTime, 0, "ChangeDate").SourceVersion = Global.System.Data.DataRowVersion.Original
             Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
             Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[_UserPasswordHst] SET [qUserID] = @qUserID, [Password] = @Password"& _ 
-                ", [ChangeDate] = @ChangeDate WHERE ([qUserID] = @Original_qUserID) AND ([ChangeD"& _ 
+            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[_UserPasswordHst] SET [qUserID] = @qUserID, [ChangeDate] = @Change"& _ 
+                "Date, [Password] = @Password WHERE ([qUserID] = @Original_qUserID) AND ([ChangeD"& _ 
                 "ate] = @Original_ChangeDate)"
             Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
             Me._adapter.UpdateCommand.Parameters.Add("@qUserID", Global.System.Data.SqlDbType.NVarChar, 0, "qUserID")
-            Me._adapter.UpdateCommand.Parameters.Add("@Password", Global.System.Data.SqlDbType.NVarChar, 0, "Password")
             Me._adapter.UpdateCommand.Parameters.Add("@ChangeDate", Global.System.Data.SqlDbType.DateTime, 0, "ChangeDate")
+            Me._adapter.UpdateCommand.Parameters.Add("@Password", Global.System.Data.SqlDbType.NVarChar, 0, "Password")
             Me._adapter.UpdateCommand.Parameters.Add("@Original_qUserID", Global.System.Data.SqlDbType.NVarChar, 0, "qUserID").SourceVersion = Global.System.Data.DataRowVersion.Original
             Me._adapter.UpdateCommand.Parameters.Add("@Original_ChangeDate", Global.System.Data.SqlDbType.DateTime, 0, "ChangeDate").SourceVersion = Global.System.Data.DataRowVersion.Original
         End Sub

@@ -2,8 +2,9 @@ Option Strict Off
 Option Explicit On
 
 'Typed DataSet dsCommonSdf: written by hand in the pattern of the Visual Studio generated code, with only
-'the tables, columns and members that the code uses. Tables filled from views and stored procedures
-'declare only the columns the code reads; Fill adds the rest. The schema is in database/UNITREG.sql.
+'the tables and members that the code uses. Each table declares every column of its database object
+'(database/UNITREG.sql), since Mono's DataTable drops undeclared columns when it reads a table sent over
+'WCF; only the columns the code reads or writes by name have typed members.
 Partial Public Class dsCommonSdf
     Inherits Global.System.Data.DataSet
 
@@ -176,8 +177,6 @@ Partial Public Class dsCommonSdf
 
         Private columnRptPathStr As Global.System.Data.DataColumn
 
-        Private columnSkipWeekendHoliday As Global.System.Data.DataColumn
-
         Public Sub New()
             MyBase.New
             Me.TableName = "GlobalSdf"
@@ -257,12 +256,6 @@ Partial Public Class dsCommonSdf
             End Get
         End Property
 
-        Public ReadOnly Property SkipWeekendHolidayColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnSkipWeekendHoliday
-            End Get
-        End Property
-
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -301,7 +294,6 @@ Partial Public Class dsCommonSdf
             Me.columnGlobalCurrency = MyBase.Columns("GlobalCurrency")
             Me.columnProcessType = MyBase.Columns("ProcessType")
             Me.columnRptPathStr = MyBase.Columns("RptPathStr")
-            Me.columnSkipWeekendHoliday = MyBase.Columns("SkipWeekendHoliday")
         End Sub
 
         Private Sub InitClass()
@@ -327,10 +319,8 @@ Partial Public Class dsCommonSdf
             MyBase.Columns.Add(Me.columnProcessType)
             Me.columnRptPathStr = New Global.System.Data.DataColumn("RptPathStr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRptPathStr)
-            Me.columnSkipWeekendHoliday = New Global.System.Data.DataColumn("SkipWeekendHoliday", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnSkipWeekendHoliday)
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("SkipWeekendHoliday", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqCompanyID}, true))
-            Me.columnqCompanyID.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -457,15 +447,6 @@ Partial Public Class dsCommonSdf
                 Me(Me.tableGlobalSdf.RptPathStrColumn) = value
             End Set
         End Property
-
-        Public Property SkipWeekendHoliday() As Boolean
-            Get
-                Return CType(Me(Me.tableGlobalSdf.SkipWeekendHolidayColumn),Boolean)
-            End Get
-            Set
-                Me(Me.tableGlobalSdf.SkipWeekendHolidayColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -531,7 +512,6 @@ Partial Public Class dsCommonSdf
             Me.columnClosingDate = New Global.System.Data.DataColumn("ClosingDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnClosingDate)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnClosingDate}, true))
-            Me.columnClosingDate.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -580,10 +560,6 @@ Partial Public Class dsCommonSdf
 
         Private columnqScriptID As Global.System.Data.DataColumn
 
-        Private columnRootScript As Global.System.Data.DataColumn
-
-        Private columnScriptDesc As Global.System.Data.DataColumn
-
         Private columnSequence As Global.System.Data.DataColumn
 
         Private columnLastKeyInDate As Global.System.Data.DataColumn
@@ -606,18 +582,6 @@ Partial Public Class dsCommonSdf
         Public ReadOnly Property qScriptIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnqScriptID
-            End Get
-        End Property
-
-        Public ReadOnly Property RootScriptColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnRootScript
-            End Get
-        End Property
-
-        Public ReadOnly Property ScriptDescColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnScriptDesc
             End Get
         End Property
 
@@ -667,8 +631,6 @@ Partial Public Class dsCommonSdf
 
         Friend Sub InitVars()
             Me.columnqScriptID = MyBase.Columns("qScriptID")
-            Me.columnRootScript = MyBase.Columns("RootScript")
-            Me.columnScriptDesc = MyBase.Columns("ScriptDesc")
             Me.columnSequence = MyBase.Columns("Sequence")
             Me.columnLastKeyInDate = MyBase.Columns("LastKeyInDate")
             Me.columnLastKeyInBy = MyBase.Columns("LastKeyInBy")
@@ -677,18 +639,15 @@ Partial Public Class dsCommonSdf
         Private Sub InitClass()
             Me.columnqScriptID = New Global.System.Data.DataColumn("qScriptID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqScriptID)
-            Me.columnRootScript = New Global.System.Data.DataColumn("RootScript", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRootScript)
-            Me.columnScriptDesc = New Global.System.Data.DataColumn("ScriptDesc", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnScriptDesc)
             Me.columnSequence = New Global.System.Data.DataColumn("Sequence", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSequence)
             Me.columnLastKeyInDate = New Global.System.Data.DataColumn("LastKeyInDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastKeyInDate)
             Me.columnLastKeyInBy = New Global.System.Data.DataColumn("LastKeyInBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastKeyInBy)
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("RootScript", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ScriptDesc", GetType(String), Nothing, Global.System.Data.MappingType.Element))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqScriptID}, true))
-            Me.columnqScriptID.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -723,24 +682,6 @@ Partial Public Class dsCommonSdf
             End Get
             Set
                 Me(Me.tableProcessSequenceSdf.qScriptIDColumn) = value
-            End Set
-        End Property
-
-        Public Property RootScript() As String
-            Get
-                Return CType(Me(Me.tableProcessSequenceSdf.RootScriptColumn),String)
-            End Get
-            Set
-                Me(Me.tableProcessSequenceSdf.RootScriptColumn) = value
-            End Set
-        End Property
-
-        Public Property ScriptDesc() As String
-            Get
-                Return CType(Me(Me.tableProcessSequenceSdf.ScriptDescColumn),String)
-            End Get
-            Set
-                Me(Me.tableProcessSequenceSdf.ScriptDescColumn) = value
             End Set
         End Property
 
@@ -1123,6 +1064,8 @@ Partial Public Class dsCommonSdf
         End Sub
 
         Private Sub InitClass()
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Code", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1203,6 +1146,9 @@ Partial Public Class dsCommonSdf
         End Sub
 
         Private Sub InitClass()
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("TableName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Code", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1283,6 +1229,8 @@ Partial Public Class dsCommonSdf
         End Sub
 
         Private Sub InitClass()
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ClosingDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ClosingDateString", GetType(String), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1320,20 +1268,6 @@ Partial Public Class dsCommonSdf
     Partial Public Class aaAAACompanySdfDataTable
         Inherits Global.System.Data.TypedTableBase(Of aaAAACompanySdfRow)
 
-        Private columnqCompanyID As Global.System.Data.DataColumn
-
-        Private columnCompanyName As Global.System.Data.DataColumn
-
-        Private columnRegNo As Global.System.Data.DataColumn
-
-        Private columnAddress As Global.System.Data.DataColumn
-
-        Private columnTel As Global.System.Data.DataColumn
-
-        Private columnEmail As Global.System.Data.DataColumn
-
-        Private columnqCountryID As Global.System.Data.DataColumn
-
         Public Sub New()
             MyBase.New
             Me.TableName = "aaAAACompanySdf"
@@ -1346,48 +1280,6 @@ Partial Public Class dsCommonSdf
             MyBase.New(info, context)
             Me.InitVars
         End Sub
-
-        Public ReadOnly Property qCompanyIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqCompanyID
-            End Get
-        End Property
-
-        Public ReadOnly Property CompanyNameColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCompanyName
-            End Get
-        End Property
-
-        Public ReadOnly Property RegNoColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnRegNo
-            End Get
-        End Property
-
-        Public ReadOnly Property AddressColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnAddress
-            End Get
-        End Property
-
-        Public ReadOnly Property TelColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnTel
-            End Get
-        End Property
-
-        Public ReadOnly Property EmailColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnEmail
-            End Get
-        End Property
-
-        Public ReadOnly Property qCountryIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnqCountryID
-            End Get
-        End Property
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -1416,32 +1308,17 @@ Partial Public Class dsCommonSdf
         End Function
 
         Friend Sub InitVars()
-            Me.columnqCompanyID = MyBase.Columns("qCompanyID")
-            Me.columnCompanyName = MyBase.Columns("CompanyName")
-            Me.columnRegNo = MyBase.Columns("RegNo")
-            Me.columnAddress = MyBase.Columns("Address")
-            Me.columnTel = MyBase.Columns("Tel")
-            Me.columnEmail = MyBase.Columns("Email")
-            Me.columnqCountryID = MyBase.Columns("qCountryID")
         End Sub
 
         Private Sub InitClass()
-            Me.columnqCompanyID = New Global.System.Data.DataColumn("qCompanyID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqCompanyID)
-            Me.columnCompanyName = New Global.System.Data.DataColumn("CompanyName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCompanyName)
-            Me.columnRegNo = New Global.System.Data.DataColumn("RegNo", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRegNo)
-            Me.columnAddress = New Global.System.Data.DataColumn("Address", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnAddress)
-            Me.columnTel = New Global.System.Data.DataColumn("Tel", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnTel)
-            Me.columnEmail = New Global.System.Data.DataColumn("Email", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnEmail)
-            Me.columnqCountryID = New Global.System.Data.DataColumn("qCountryID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnqCountryID)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqCompanyID}, true))
-            Me.columnqCompanyID.AllowDBNull = false
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qCompanyID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CompanyName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("RegNo", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Address", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Tel", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Email", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qCountryID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {MyBase.Columns("qCompanyID")}, true))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1469,69 +1346,6 @@ Partial Public Class dsCommonSdf
             MyBase.New(rb)
             Me.tableaaAAACompanySdf = CType(Me.Table,aaAAACompanySdfDataTable)
         End Sub
-
-        Public Property qCompanyID() As String
-            Get
-                Return CType(Me(Me.tableaaAAACompanySdf.qCompanyIDColumn),String)
-            End Get
-            Set
-                Me(Me.tableaaAAACompanySdf.qCompanyIDColumn) = value
-            End Set
-        End Property
-
-        Public Property CompanyName() As String
-            Get
-                Return CType(Me(Me.tableaaAAACompanySdf.CompanyNameColumn),String)
-            End Get
-            Set
-                Me(Me.tableaaAAACompanySdf.CompanyNameColumn) = value
-            End Set
-        End Property
-
-        Public Property RegNo() As String
-            Get
-                Return CType(Me(Me.tableaaAAACompanySdf.RegNoColumn),String)
-            End Get
-            Set
-                Me(Me.tableaaAAACompanySdf.RegNoColumn) = value
-            End Set
-        End Property
-
-        Public Property Address() As String
-            Get
-                Return CType(Me(Me.tableaaAAACompanySdf.AddressColumn),String)
-            End Get
-            Set
-                Me(Me.tableaaAAACompanySdf.AddressColumn) = value
-            End Set
-        End Property
-
-        Public Property Tel() As String
-            Get
-                Return CType(Me(Me.tableaaAAACompanySdf.TelColumn),String)
-            End Get
-            Set
-                Me(Me.tableaaAAACompanySdf.TelColumn) = value
-            End Set
-        End Property
-
-        Public Property Email() As String
-            Get
-                Return CType(Me(Me.tableaaAAACompanySdf.EmailColumn),String)
-            End Get
-            Set
-                Me(Me.tableaaAAACompanySdf.EmailColumn) = value
-            End Set
-        End Property
-
-        Public Property qCountryID() As String
-            Get
-                Return CType(Me(Me.tableaaAAACompanySdf.qCountryIDColumn),String)
-            End Get
-            Set
-                Me(Me.tableaaAAACompanySdf.qCountryIDColumn) = value
-            End Set
-        End Property
     End Class
 
     '''<summary>
@@ -1585,6 +1399,15 @@ Partial Public Class dsCommonSdf
         End Sub
 
         Private Sub InitClass()
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qCompanyID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CompanyName", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("BizDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("LstBizDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CloseDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ProcessType", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("GlobalCurrency", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("GSTRate", GetType(Double), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("RptPathStr", GetType(String), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1665,6 +1488,14 @@ Partial Public Class dsCommonSdf
         End Sub
 
         Private Sub InitClass()
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("qCompanyID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("BizDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("EODLock", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CurrSequence", GetType(Integer), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CurrScriptID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CurrRootScript", GetType(String), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CurrCloseSequence", GetType(Integer), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CurrCloseScriptID", GetType(String), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -1812,7 +1643,6 @@ Partial Public Class dsCommonSdf
             Me.columnKeyInBy = New Global.System.Data.DataColumn("KeyInBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKeyInBy)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqComHolidayID}, true))
-            Me.columnqComHolidayID.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
@@ -2025,7 +1855,6 @@ Partial Public Class dsCommonSdf
             Me.columnKeyInBy = New Global.System.Data.DataColumn("KeyInBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKeyInBy)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqHolidayCodeID}, true))
-            Me.columnqHolidayCodeID.AllowDBNull = false
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow

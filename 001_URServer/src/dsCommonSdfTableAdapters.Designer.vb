@@ -367,17 +367,17 @@ Namespace dsCommonSdfTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
             Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
             Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[ProcessSequenceSdf] SET [qScriptID] = @qScriptID, [RootScript] = @"& _ 
-                "RootScript, [ScriptDesc] = @ScriptDesc, [Sequence] = @Sequence, [LastKeyInDate] "& _ 
-                "= @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qScriptID] = @Original_qS"& _ 
+            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[ProcessSequenceSdf] SET [qScriptID] = @qScriptID, [Sequence] = @Se"& _ 
+                "quence, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy, [RootScr"& _ 
+                "ipt] = @RootScript, [ScriptDesc] = @ScriptDesc WHERE ([qScriptID] = @Original_qS"& _ 
                 "criptID)"
             Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
             Me._adapter.UpdateCommand.Parameters.Add("@qScriptID", Global.System.Data.SqlDbType.NVarChar, 0, "qScriptID")
-            Me._adapter.UpdateCommand.Parameters.Add("@RootScript", Global.System.Data.SqlDbType.NVarChar, 0, "RootScript")
-            Me._adapter.UpdateCommand.Parameters.Add("@ScriptDesc", Global.System.Data.SqlDbType.NVarChar, 0, "ScriptDesc")
             Me._adapter.UpdateCommand.Parameters.Add("@Sequence", Global.System.Data.SqlDbType.Int, 0, "Sequence")
             Me._adapter.UpdateCommand.Parameters.Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate")
             Me._adapter.UpdateCommand.Parameters.Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy")
+            Me._adapter.UpdateCommand.Parameters.Add("@RootScript", Global.System.Data.SqlDbType.NVarChar, 0, "RootScript")
+            Me._adapter.UpdateCommand.Parameters.Add("@ScriptDesc", Global.System.Data.SqlDbType.NVarChar, 0, "ScriptDesc")
             Me._adapter.UpdateCommand.Parameters.Add("@Original_qScriptID", Global.System.Data.SqlDbType.NVarChar, 0, "qScriptID").SourceVersion = Global.System.Data.DataRowVersion.Original
         End Sub
 
