@@ -335,15 +335,9 @@ CREATE PROCEDURE dbo.sp_ClosingDateHstFormat @Filter nvarchar(50) = NULL
 AS
 BEGIN
     SET NOCOUNT ON
-    SELECT ClosingDate, CAST(CONCAT(DAY(ClosingDate), '-',
-            CASE MONTH(ClosingDate) WHEN 1 THEN 'Jan' WHEN 2 THEN 'Feb' WHEN 3 THEN 'Mar' WHEN 4 THEN 'Apr' WHEN 5 THEN 'May' WHEN 6 THEN 'Jun'
-                WHEN 7 THEN 'Jul' WHEN 8 THEN 'Aug' WHEN 9 THEN 'Sep' WHEN 10 THEN 'Oct' WHEN 11 THEN 'Nov' ELSE 'Dec' END,
-            '-', YEAR(ClosingDate)) AS nvarchar(20)) AS ClosingDateString
+    SELECT ClosingDate, CAST(CONCAT(DAY(ClosingDate), '-', SUBSTRING('JanFebMarAprMayJunJulAugSepOctNovDec', MONTH(ClosingDate) * 3 - 2, 3), '-', YEAR(ClosingDate)) AS nvarchar(20)) AS ClosingDateString
     FROM dbo.ClosingDateHst
-    WHERE CONCAT(DAY(ClosingDate), '-',
-            CASE MONTH(ClosingDate) WHEN 1 THEN 'Jan' WHEN 2 THEN 'Feb' WHEN 3 THEN 'Mar' WHEN 4 THEN 'Apr' WHEN 5 THEN 'May' WHEN 6 THEN 'Jun'
-                WHEN 7 THEN 'Jul' WHEN 8 THEN 'Aug' WHEN 9 THEN 'Sep' WHEN 10 THEN 'Oct' WHEN 11 THEN 'Nov' ELSE 'Dec' END,
-            '-', YEAR(ClosingDate)) LIKE CONCAT('%', ISNULL(@Filter, ''), '%')
+    WHERE CONCAT(DAY(ClosingDate), '-', SUBSTRING('JanFebMarAprMayJunJulAugSepOctNovDec', MONTH(ClosingDate) * 3 - 2, 3), '-', YEAR(ClosingDate)) LIKE CONCAT('%', ISNULL(@Filter, ''), '%')
     ORDER BY ClosingDate DESC
 END
 GO
