@@ -2124,6 +2124,42 @@ Partial Public Class dsTransaction
     Partial Public Class pGetCrCnSumbyValueDateDataTable
         Inherits Global.System.Data.TypedTableBase(Of pGetCrCnSumbyValueDateRow)
         
+        Private columnqFundCode As Global.System.Data.DataColumn
+        
+        Private columnAltFundCode As Global.System.Data.DataColumn
+        
+        Private columnValueDate As Global.System.Data.DataColumn
+        
+        Private columnSettleDate As Global.System.Data.DataColumn
+        
+        Private columnUnitsBonus As Global.System.Data.DataColumn
+        
+        Private columnUnitsCreated As Global.System.Data.DataColumn
+        
+        Private columnUnitsRedeem As Global.System.Data.DataColumn
+        
+        Private columnDollarBonus As Global.System.Data.DataColumn
+        
+        Private columnDollarCreated As Global.System.Data.DataColumn
+        
+        Private columnDollarRedeem As Global.System.Data.DataColumn
+        
+        Private columnFlagUnitBonus As Global.System.Data.DataColumn
+        
+        Private columnUnitsReInvest As Global.System.Data.DataColumn
+        
+        Private columnDollarReinvest As Global.System.Data.DataColumn
+        
+        Private columnEqualCreditUnit As Global.System.Data.DataColumn
+        
+        Private columnEqualCreditAmt As Global.System.Data.DataColumn
+        
+        Private columnContRedeemUnit As Global.System.Data.DataColumn
+        
+        Private columnContRedeemAmt As Global.System.Data.DataColumn
+        
+        Private columnPerfFeePayableAmt As Global.System.Data.DataColumn
+        
         Public Sub New()
             MyBase.New
             Me.TableName = "pGetCrCnSumbyValueDate"
@@ -2150,9 +2186,65 @@ Partial Public Class dsTransaction
         End Property
         
         Friend Sub InitVars()
+            Me.columnqFundCode = MyBase.Columns("qFundCode")
+            Me.columnAltFundCode = MyBase.Columns("AltFundCode")
+            Me.columnValueDate = MyBase.Columns("ValueDate")
+            Me.columnSettleDate = MyBase.Columns("SettleDate")
+            Me.columnUnitsBonus = MyBase.Columns("UnitsBonus")
+            Me.columnUnitsCreated = MyBase.Columns("UnitsCreated")
+            Me.columnUnitsRedeem = MyBase.Columns("UnitsRedeem")
+            Me.columnDollarBonus = MyBase.Columns("DollarBonus")
+            Me.columnDollarCreated = MyBase.Columns("DollarCreated")
+            Me.columnDollarRedeem = MyBase.Columns("DollarRedeem")
+            Me.columnFlagUnitBonus = MyBase.Columns("FlagUnitBonus")
+            Me.columnUnitsReInvest = MyBase.Columns("UnitsReInvest")
+            Me.columnDollarReinvest = MyBase.Columns("DollarReinvest")
+            Me.columnEqualCreditUnit = MyBase.Columns("EqualCreditUnit")
+            Me.columnEqualCreditAmt = MyBase.Columns("EqualCreditAmt")
+            Me.columnContRedeemUnit = MyBase.Columns("ContRedeemUnit")
+            Me.columnContRedeemAmt = MyBase.Columns("ContRedeemAmt")
+            Me.columnPerfFeePayableAmt = MyBase.Columns("PerfFeePayableAmt")
         End Sub
         
         Private Sub InitClass()
+            Me.columnqFundCode = New Global.System.Data.DataColumn("qFundCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnqFundCode)
+            Me.columnAltFundCode = New Global.System.Data.DataColumn("AltFundCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAltFundCode)
+            Me.columnValueDate = New Global.System.Data.DataColumn("ValueDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnValueDate)
+            Me.columnSettleDate = New Global.System.Data.DataColumn("SettleDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSettleDate)
+            Me.columnUnitsBonus = New Global.System.Data.DataColumn("UnitsBonus", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnUnitsBonus)
+            Me.columnUnitsCreated = New Global.System.Data.DataColumn("UnitsCreated", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnUnitsCreated)
+            Me.columnUnitsRedeem = New Global.System.Data.DataColumn("UnitsRedeem", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnUnitsRedeem)
+            Me.columnDollarBonus = New Global.System.Data.DataColumn("DollarBonus", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDollarBonus)
+            Me.columnDollarCreated = New Global.System.Data.DataColumn("DollarCreated", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDollarCreated)
+            Me.columnDollarRedeem = New Global.System.Data.DataColumn("DollarRedeem", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDollarRedeem)
+            Me.columnFlagUnitBonus = New Global.System.Data.DataColumn("FlagUnitBonus", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFlagUnitBonus)
+            Me.columnUnitsReInvest = New Global.System.Data.DataColumn("UnitsReInvest", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnUnitsReInvest)
+            Me.columnDollarReinvest = New Global.System.Data.DataColumn("DollarReinvest", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDollarReinvest)
+            Me.columnEqualCreditUnit = New Global.System.Data.DataColumn("EqualCreditUnit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEqualCreditUnit)
+            Me.columnEqualCreditAmt = New Global.System.Data.DataColumn("EqualCreditAmt", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEqualCreditAmt)
+            Me.columnContRedeemUnit = New Global.System.Data.DataColumn("ContRedeemUnit", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnContRedeemUnit)
+            Me.columnContRedeemAmt = New Global.System.Data.DataColumn("ContRedeemAmt", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnContRedeemAmt)
+            Me.columnPerfFeePayableAmt = New Global.System.Data.DataColumn("PerfFeePayableAmt", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPerfFeePayableAmt)
+            Me.columnqFundCode.MaxLength = 15
+            Me.columnAltFundCode.MaxLength = 15
         End Sub
         
         Public Function NewpGetCrCnSumbyValueDateRow() As pGetCrCnSumbyValueDateRow
