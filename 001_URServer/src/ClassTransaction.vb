@@ -1379,7 +1379,7 @@ Public Class ClassTransaction
 
 
     'Add Unit Transaction
-    Public Sub AddTran(ByRef r_DTTran As dsTransaction.UnitTrnDataTable, ByRef r_DRTran As dsTransaction.UnitTrnRow, ByVal bUpdPayDate As Boolean)
+    Public Sub AddTran(ByRef r_DTTran As dsTransaction.UnitTrnDataTable, ByRef r_DRTran As dsTransaction.UnitTrnRow, Optional ByVal bUpdPayDate As Boolean = False)
         ' Adds the row, fills a blank EPF code from the transaction code and reversal flag,
         ' optionally sets the pay date, may move the account's inception date, and sets the HWM.
         ' It only changes memory and AccountSdf, and callers must Update the UnitTrn table
