@@ -305,9 +305,9 @@ LEFT JOIN dbo.FundSdf ff ON ff.qFundCode = s.qFundFrom LEFT JOIN dbo.FundSdf ft 
 GO
 
 CREATE VIEW dbo.TransferPadView AS
-SELECT t.qTranID, t.qFundCode, t.AccountFrom, t.AgentFrom, t.AccountTo, t.AgentTo, t.ValueDate, t.AccDate, t.Units, t.Value, t.TransferFee, t.FullTransfer, t.ExcludeCost, t.status, t.Remarks, t.LastApprovedBy, t.LastApprovedDate, t.LastCancelBy, t.LastCancelDate, af.AccountName AS AccountNameFrom, at.AccountName AS AccountNameTo, f.FundName
+SELECT t.qTranID, t.qFundCode, t.AccountFrom, t.AgentFrom, t.AccountTo, t.AgentTo, t.ValueDate, t.AccDate, t.Units, t.Value, t.TransferFee, t.FullTransfer, t.ExcludeCost, t.status, t.Remarks, t.LastApprovedBy, t.LastApprovedDate, t.LastCancelBy, t.LastCancelDate, af.AccountName AS AccountNameFrom, tt.AccountName AS AccountNameTo, f.FundName
 FROM dbo.TransferPad t LEFT JOIN dbo.AccountSdf af ON af.qAccountCode = t.AccountFrom
-LEFT JOIN dbo.AccountSdf at ON at.qAccountCode = t.AccountTo LEFT JOIN dbo.FundSdf f ON f.qFundCode = t.qFundCode
+LEFT JOIN dbo.AccountSdf tt ON tt.qAccountCode = t.AccountTo LEFT JOIN dbo.FundSdf f ON f.qFundCode = t.qFundCode
 GO
 
 -- Transactions that can still be reversed.
@@ -476,12 +476,12 @@ BEGIN
     WHERE s.qFundFrom LIKE @qFundCode AND s.qAccountCode LIKE @qAccountCode AND s.qAgentCode LIKE @qAgentCode
         AND s.AccDate BETWEEN @StartDate AND @EndDate AND s.status LIKE @Status AND @BreachFlag = 0
     UNION ALL
-    SELECT t.qTranID, t.status, t.qFundCode, t.qFundCode, t.AccountFrom, af.OriAccCode, af.AccountName, t.AccountTo, at.OriAccCode, at.AccountName,
+    SELECT t.qTranID, t.status, t.qFundCode, t.qFundCode, t.AccountFrom, af.OriAccCode, af.AccountName, t.AccountTo, tt.OriAccCode, tt.AccountName,
         t.AgentFrom, t.AgentTo, af.qCompanyID, CAST(t.Value AS float), CAST(t.Value AS float), CAST(t.TransferFee AS decimal(18,4)),
         CAST(0 AS decimal(18,4)), t.AccDate, CAST('TRANSFER' AS nvarchar(8)), CAST(NULL AS nvarchar(20)), CAST(0 AS int), CAST(NULL AS nvarchar(max)),
         CAST(NULL AS nvarchar(max)), CAST(NULL AS nvarchar(50)), t.Remarks, CAST(t.Units AS decimal(18,4)), CAST(0 AS float),
         CAST(0 AS float), t.FullTransfer
-    FROM dbo.TransferPad t LEFT JOIN dbo.AccountSdf af ON af.qAccountCode = t.AccountFrom LEFT JOIN dbo.AccountSdf at ON at.qAccountCode = t.AccountTo
+    FROM dbo.TransferPad t LEFT JOIN dbo.AccountSdf af ON af.qAccountCode = t.AccountFrom LEFT JOIN dbo.AccountSdf tt ON tt.qAccountCode = t.AccountTo
     WHERE t.qFundCode LIKE @qFundCode AND t.AccountFrom LIKE @qAccountCode AND t.AgentFrom LIKE @qAgentCode
         AND t.AccDate BETWEEN @StartDate AND @EndDate AND t.status LIKE @Status AND @BreachFlag = 0
 END
@@ -724,7 +724,7 @@ BEGIN
     SET @Payable = CASE WHEN @Gross > @FundHWM THEN (@Gross - @FundHWM) * @Rate / 100 ELSE 0 END
     DELETE FROM dbo.PerfFeeEqualisationTrn WHERE qFundCode = @qFundCode AND ValueDate = @ValDate AND UploadFlag = 'F' AND RedeemFlag = @RedeemFlag
     INSERT INTO dbo.PerfFeeEqualisationTrn (qEventID, ValueDate, AccDate, qMasterID, qAccountCode, qAgentCode, qFundCode, Units, AccountHWM, FundHWM, NAVPrice, GrossPerfFeePrice, PerfFeeRate, HurdleRate, PerfFeePayable, HurdlePrice, EqualCreditIssue, EqualCreditLoss, ContRedemption, TrueValuePerShare, EqualCreditAmt, EqualCreditUnit, ContRedeemAmt, ContRedeemUnit, RedeemFlag, UploadFlag, KeyInBy, KeyInDate, RedeemTrnID, PerfFeePayableAmt)
-    SELECT LEFT(CONCAT(CASE WHEN @RedeemFlag = 1 THEN N'PR' ELSE N'PE' END, YEAR(@ValDate), RIGHT(CONCAT(N'0', MONTH(@ValDate)), 2), RIGHT(CONCAT(N'0', DAY(@ValDate)), 2), u.qAccountCode), 19),
+    SELECT LEFT(CONCAT(CASE WHEN @RedeemFlag = 1 THEN N'PR' ELSE N'PE' END, YEAR(@ValDate), RIGHT(CONCAT(N'0', MONTH(@ValDate)), 2), RIGHT(CONCAT(N'0', DAY(@ValDate)), 2), u.qAccountCode), 15),
         @ValDate,
         @AccDate,
         @qMasterID,
