@@ -340,7 +340,7 @@ Public Class GeneralService
                         security.OwnerPassword = "Fendaren@" & accountNumber
 
                         ' Restrict some rights.
-                        security.PermitAccessibilityExtractContent = True
+                        ' PDFsharp 6 has no PermitAccessibilityExtractContent: PDF 2.0 always permits extraction for accessibility.
                         security.PermitAnnotations = True
                         security.PermitAssembleDocument = False
                         security.PermitExtractContent = True
