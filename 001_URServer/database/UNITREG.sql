@@ -252,10 +252,10 @@ BEGIN
     ORDER BY LastKeyInDate
 END
 GO
--- The mail account: the SMTP server on this machine (port to match the one the start runs). An empty
--- EmailPassword decrypts to an empty password.
+-- The mail account: the SMTP stand-in on this machine (stubs/Smtp, as the start runs it). EmailPassword is its
+-- password, AES-encrypted as GeneralService.DecryptString reads it (key: EmailUser).
 INSERT INTO _EmailSetting (qEmailSettingID, EmailAddress, EmailUser, EmailPassword, EmailHost, EmailPort) VALUES
-    ('DEFAULT', 'registry@localhost', 'registry', '', '127.0.0.1', 2525)
+    ('DEFAULT', 'registry@localhost', 'registry', 'DFaxc3qRro8WiXCDnPqMmQ==', 'localhost', 2525)
 GO
 
 -- ==== dsAgent ====

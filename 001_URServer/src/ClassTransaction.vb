@@ -600,8 +600,9 @@ Public Class ClassTransaction
                         objExcel.Quit()
                         System.GC.Collect()
                         System.GC.WaitForPendingFinalizers()
-                        System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
-                        System.Runtime.InteropServices.Marshal.FinalReleaseComObject(objExcel)
+                        ' Mono: the Excel stand-in is no COM object, and ReleaseComObject throws for anything else.
+                        If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+                        If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(objExcel)
                         PriceUpload = "File (" & sFileName & ") not exist!"
                         Exit Function
                     Else
@@ -757,15 +758,15 @@ Public Class ClassTransaction
                 objExcel.Quit()
                 System.GC.Collect()
                 System.GC.WaitForPendingFinalizers()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
-                System.Runtime.InteropServices.Marshal.FinalReleaseComObject(objExcel)
+                If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+                If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(objExcel)
             Catch ex As Exception
                 objExcel.DisplayAlerts = False
                 objExcel.Quit()
                 System.GC.Collect()
                 System.GC.WaitForPendingFinalizers()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
-                System.Runtime.InteropServices.Marshal.FinalReleaseComObject(objExcel)
+                If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+                If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(objExcel)
                 r_sMesg = ex.Message
                 ' Rethrowing means tsScope.Complete is skipped and the whole upload rolls back.
                 ' Only the message text is kept.

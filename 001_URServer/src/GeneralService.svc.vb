@@ -427,7 +427,7 @@ Public Class GeneralService
             Dim smsg As String = "<br>" & body & "<br><br>"
             body = body & "<br><br>"
 
-            Dim client As New SendGridClient(Password)
+            Dim client As New SendGridClient(Password, ConfigurationManager.AppSettings("SendGridHost"))
             Dim msg As New SendGrid.Helpers.Mail.SendGridMessage()
             msg.SetFrom(MailFrom.Trim())
 
