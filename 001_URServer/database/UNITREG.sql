@@ -1666,7 +1666,7 @@ VALUES ('Security_SessionExpiredPeriod', '30', 'Security', 'Session expiry (minu
     ('PasswordExpirationDay', '90', 'Security', 'Password lifetime (days)'),
     ('Security_InactiveAutoLockPeriod', '3650', 'Security', 'Lock after this many days without login'),
     ('Security_MaxWrongPasswordCount', '3', 'Security', 'Wrong passwords before lock'),
-    ('Domain', '127.0.0.1:389/dc=example,dc=org', 'Security', 'LDAP host and base after LDAP://'),
+    ('Domain', '127.0.0.1:3890/DC=example,DC=local', 'Security', 'LDAP host and base after LDAP://'),
     ('RoleSource', 'DOMAIN GROUP', 'Security', 'DOMAIN GROUP: roles from the directory groups'),
     ('PasswordBarPreviousGen', '5', 'Security', 'Previous passwords that may not be reused'),
     ('AutoOPReInvIntegration', 'False', 'Transaction', 'Send reinvestments to OnePortfolio'),

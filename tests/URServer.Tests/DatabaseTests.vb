@@ -1,5 +1,5 @@
 ''' <summary>The database path as the project uses it: FendarenCommon's connections, SqlClient, the SQL Server stand-in.</summary>
-<Collection("Database")>
+<Collection("Server")>
 Public Class DatabaseTests
 
     Private Shared Function OnePort() As SqlConnection
