@@ -80,54 +80,15 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM AgentSdf WHERE qAgentCode = @Original_qAgentCode"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentSdf WHERE qAgentCode = @Original_qAgentCode", New String() {}, New String() {"qAgentCode"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, " & _
                 "qAgentComCategory, Rank, qMasterAgentCode, Status, LastKeyInBy, LastKeyInDate) VALUES " & _
                 "(@qAgentCode, @AgentName, @qAgencyCode, @qAgentType, @qSubAgentType, @qAgentComCategory, @Rank, " & _
-                "@qMasterAgentCode, @Status, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode")
-                .Add("@AgentName", Global.System.Data.SqlDbType.NVarChar, 50, "AgentName")
-                .Add("@qAgencyCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgencyCode")
-                .Add("@qAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentType")
-                .Add("@qSubAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentType")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@Rank", Global.System.Data.SqlDbType.Int, 4, "Rank")
-                .Add("@qMasterAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qMasterAgentCode")
-                .Add("@Status", Global.System.Data.SqlDbType.NVarChar, 2, "Status")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE AgentSdf SET qAgentCode = @qAgentCode, AgentName = @AgentName, qAgencyCode = @qAgencyCode, " & _
+                "@qMasterAgentCode, @Status, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentSdf SET qAgentCode = @qAgentCode, AgentName = @AgentName, qAgencyCode = @qAgencyCode, " & _
                 "qAgentType = @qAgentType, qSubAgentType = @qSubAgentType, qAgentComCategory = @qAgentComCategory, " & _
                 "Rank = @Rank, qMasterAgentCode = @qMasterAgentCode, Status = @Status, LastKeyInBy = @LastKeyInBy, " & _
-                "LastKeyInDate = @LastKeyInDate WHERE qAgentCode = @Original_qAgentCode"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode")
-                .Add("@AgentName", Global.System.Data.SqlDbType.NVarChar, 50, "AgentName")
-                .Add("@qAgencyCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgencyCode")
-                .Add("@qAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentType")
-                .Add("@qSubAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentType")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@Rank", Global.System.Data.SqlDbType.Int, 4, "Rank")
-                .Add("@qMasterAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qMasterAgentCode")
-                .Add("@Status", Global.System.Data.SqlDbType.NVarChar, 2, "Status")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "LastKeyInDate = @LastKeyInDate WHERE qAgentCode = @Original_qAgentCode", New String() {"qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentCode"})
         End Sub
 
         Private Sub InitConnection()
@@ -263,36 +224,11 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgencySdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM AgencySdf WHERE qAgencyCode = @Original_qAgencyCode"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qAgencyCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgencyCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO AgencySdf (qAgencyCode, AgencyName, LastKeyInBy, LastKeyInDate) VALUES (@qAgencyCode, " & _
-                "@AgencyName, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qAgencyCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgencyCode")
-                .Add("@AgencyName", Global.System.Data.SqlDbType.NVarChar, 50, "AgencyName")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE AgencySdf SET qAgencyCode = @qAgencyCode, AgencyName = @AgencyName, LastKeyInBy = " & _
-                "@LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgencyCode = @Original_qAgencyCode"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qAgencyCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgencyCode")
-                .Add("@AgencyName", Global.System.Data.SqlDbType.NVarChar, 50, "AgencyName")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qAgencyCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgencyCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgencySdf WHERE qAgencyCode = @Original_qAgencyCode", New String() {}, New String() {"qAgencyCode"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgencySdf (qAgencyCode, AgencyName, LastKeyInBy, LastKeyInDate) VALUES (@qAgencyCode, " & _
+                "@AgencyName, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgencyCode", "AgencyName", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgencySdf SET qAgencyCode = @qAgencyCode, AgencyName = @AgencyName, LastKeyInBy = " & _
+                "@LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgencyCode = @Original_qAgencyCode", New String() {"qAgencyCode", "AgencyName", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgencyCode"})
         End Sub
 
         Private Sub InitConnection()
@@ -386,57 +322,16 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentSdfHst"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM AgentSdfHst WHERE Id = @Original_Id"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_Id", Global.System.Data.SqlDbType.Int, 4, "Id").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO AgentSdfHst (ActionDate, qAgentCode, AgentName, qAgencyCode, qAgentType, " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentSdfHst WHERE Id = @Original_Id", New String() {}, New String() {"Id"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentSdfHst (ActionDate, qAgentCode, AgentName, qAgencyCode, qAgentType, " & _
                 "qSubAgentType, qAgentComCategory, Rank, qMasterAgentCode, Status, LastKeyInBy, LastKeyInDate) " & _
                 "VALUES (@ActionDate, @qAgentCode, @AgentName, @qAgencyCode, @qAgentType, @qSubAgentType, " & _
-                "@qAgentComCategory, @Rank, @qMasterAgentCode, @Status, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@ActionDate", Global.System.Data.SqlDbType.DateTime, 8, "ActionDate")
-                .Add("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode")
-                .Add("@AgentName", Global.System.Data.SqlDbType.NVarChar, 50, "AgentName")
-                .Add("@qAgencyCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgencyCode")
-                .Add("@qAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentType")
-                .Add("@qSubAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentType")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@Rank", Global.System.Data.SqlDbType.Int, 4, "Rank")
-                .Add("@qMasterAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qMasterAgentCode")
-                .Add("@Status", Global.System.Data.SqlDbType.NVarChar, 2, "Status")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE AgentSdfHst SET ActionDate = @ActionDate, qAgentCode = @qAgentCode, AgentName = " & _
+                "@qAgentComCategory, @Rank, @qMasterAgentCode, @Status, @LastKeyInBy, @LastKeyInDate)", New String() {"ActionDate", "qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentSdfHst SET ActionDate = @ActionDate, qAgentCode = @qAgentCode, AgentName = " & _
                 "@AgentName, qAgencyCode = @qAgencyCode, qAgentType = @qAgentType, qSubAgentType = @qSubAgentType, " & _
                 "qAgentComCategory = @qAgentComCategory, Rank = @Rank, qMasterAgentCode = @qMasterAgentCode, " & _
                 "Status = @Status, LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE Id = " & _
-                "@Original_Id"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@ActionDate", Global.System.Data.SqlDbType.DateTime, 8, "ActionDate")
-                .Add("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode")
-                .Add("@AgentName", Global.System.Data.SqlDbType.NVarChar, 50, "AgentName")
-                .Add("@qAgencyCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgencyCode")
-                .Add("@qAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentType")
-                .Add("@qSubAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentType")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@Rank", Global.System.Data.SqlDbType.Int, 4, "Rank")
-                .Add("@qMasterAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qMasterAgentCode")
-                .Add("@Status", Global.System.Data.SqlDbType.NVarChar, 2, "Status")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_Id", Global.System.Data.SqlDbType.Int, 4, "Id").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "@Original_Id", New String() {"ActionDate", "qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {"Id"})
         End Sub
 
         Private Sub InitConnection()
@@ -627,37 +522,12 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentComCategorySdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM AgentComCategorySdf WHERE qAgentComCategory = @Original_qAgentComCategory"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO AgentComCategorySdf (qAgentComCategory, Description, LastKeyInBy, LastKeyInDate) " & _
-                "VALUES (@qAgentComCategory, @Description, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE AgentComCategorySdf SET qAgentComCategory = @qAgentComCategory, Description = " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentComCategorySdf WHERE qAgentComCategory = @Original_qAgentComCategory", New String() {}, New String() {"qAgentComCategory"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentComCategorySdf (qAgentComCategory, Description, LastKeyInBy, LastKeyInDate) " & _
+                "VALUES (@qAgentComCategory, @Description, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentComCategory", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentComCategorySdf SET qAgentComCategory = @qAgentComCategory, Description = " & _
                 "@Description, LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentComCategory " & _
-                "= @Original_qAgentComCategory"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "= @Original_qAgentComCategory", New String() {"qAgentComCategory", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentComCategory"})
         End Sub
 
         Private Sub InitConnection()
@@ -793,36 +663,11 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentTypeSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM AgentTypeSdf WHERE qAgentType = @Original_qAgentType"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentType").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO AgentTypeSdf (qAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
-                "(@qAgentType, @Description, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentType")
-                .Add("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE AgentTypeSdf SET qAgentType = @qAgentType, Description = @Description, LastKeyInBy = " & _
-                "@LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentType = @Original_qAgentType"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentType")
-                .Add("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentType").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentTypeSdf WHERE qAgentType = @Original_qAgentType", New String() {}, New String() {"qAgentType"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentTypeSdf (qAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
+                "(@qAgentType, @Description, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentTypeSdf SET qAgentType = @qAgentType, Description = @Description, LastKeyInBy = " & _
+                "@LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentType = @Original_qAgentType", New String() {"qAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentType"})
         End Sub
 
         Private Sub InitConnection()
@@ -932,37 +777,12 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "SubAgentTypeSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM SubAgentTypeSdf WHERE qSubAgentType = @Original_qSubAgentType"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qSubAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentType").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO SubAgentTypeSdf (qSubAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
-                "(@qSubAgentType, @Description, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qSubAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentType")
-                .Add("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE SubAgentTypeSdf SET qSubAgentType = @qSubAgentType, Description = @Description, " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM SubAgentTypeSdf WHERE qSubAgentType = @Original_qSubAgentType", New String() {}, New String() {"qSubAgentType"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO SubAgentTypeSdf (qSubAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
+                "(@qSubAgentType, @Description, @LastKeyInBy, @LastKeyInDate)", New String() {"qSubAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE SubAgentTypeSdf SET qSubAgentType = @qSubAgentType, Description = @Description, " & _
                 "LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qSubAgentType = " & _
-                "@Original_qSubAgentType"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qSubAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentType")
-                .Add("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qSubAgentType", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentType").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "@Original_qSubAgentType", New String() {"qSubAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qSubAgentType"})
         End Sub
 
         Private Sub InitConnection()
@@ -1072,48 +892,15 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "CommChartSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM CommChartSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
-                "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qFundComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qFundComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_AccountCAT", Global.System.Data.SqlDbType.NVarChar, 8, "AccountCAT").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO CommChartSdf (qFundComCategory, qAgentComCategory, AccountCAT, CommRate, LastKeyInBy, " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM CommChartSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
+                "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT", New String() {}, New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO CommChartSdf (qFundComCategory, qAgentComCategory, AccountCAT, CommRate, LastKeyInBy, " & _
                 "LastKeyInDate) VALUES (@qFundComCategory, @qAgentComCategory, @AccountCAT, @CommRate, " & _
-                "@LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qFundComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qFundComCategory")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@AccountCAT", Global.System.Data.SqlDbType.NVarChar, 8, "AccountCAT")
-                .Add("@CommRate", Global.System.Data.SqlDbType.Float, 8, "CommRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE CommChartSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
+                "@LastKeyInBy, @LastKeyInDate)", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE CommChartSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
                 "@qAgentComCategory, AccountCAT = @AccountCAT, CommRate = @CommRate, LastKeyInBy = @LastKeyInBy, " & _
                 "LastKeyInDate = @LastKeyInDate WHERE qFundComCategory = @Original_qFundComCategory AND " & _
-                "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qFundComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qFundComCategory")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@AccountCAT", Global.System.Data.SqlDbType.NVarChar, 8, "AccountCAT")
-                .Add("@CommRate", Global.System.Data.SqlDbType.Float, 8, "CommRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qFundComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qFundComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_AccountCAT", Global.System.Data.SqlDbType.NVarChar, 8, "AccountCAT").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT"})
         End Sub
 
         Private Sub InitConnection()
@@ -1261,48 +1048,15 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "CommRelationshipSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM CommRelationshipSdf WHERE MstRank = @Original_MstRank AND SubRank = @Original_SubRank " & _
-                "AND qAgentComCategory = @Original_qAgentComCategory"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_MstRank", Global.System.Data.SqlDbType.Int, 4, "MstRank").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_SubRank", Global.System.Data.SqlDbType.Int, 4, "SubRank").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO CommRelationshipSdf (MstRank, SubRank, qAgentComCategory, OverrideRate, LastKeyInBy, " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM CommRelationshipSdf WHERE MstRank = @Original_MstRank AND SubRank = @Original_SubRank " & _
+                "AND qAgentComCategory = @Original_qAgentComCategory", New String() {}, New String() {"MstRank", "SubRank", "qAgentComCategory"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO CommRelationshipSdf (MstRank, SubRank, qAgentComCategory, OverrideRate, LastKeyInBy, " & _
                 "LastKeyInDate) VALUES (@MstRank, @SubRank, @qAgentComCategory, @OverrideRate, @LastKeyInBy, " & _
-                "@LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@MstRank", Global.System.Data.SqlDbType.Int, 4, "MstRank")
-                .Add("@SubRank", Global.System.Data.SqlDbType.Int, 4, "SubRank")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@OverrideRate", Global.System.Data.SqlDbType.Float, 8, "OverrideRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE CommRelationshipSdf SET MstRank = @MstRank, SubRank = @SubRank, qAgentComCategory = " & _
+                "@LastKeyInDate)", New String() {"MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE CommRelationshipSdf SET MstRank = @MstRank, SubRank = @SubRank, qAgentComCategory = " & _
                 "@qAgentComCategory, OverrideRate = @OverrideRate, LastKeyInBy = @LastKeyInBy, LastKeyInDate = " & _
                 "@LastKeyInDate WHERE MstRank = @Original_MstRank AND SubRank = @Original_SubRank AND " & _
-                "qAgentComCategory = @Original_qAgentComCategory"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@MstRank", Global.System.Data.SqlDbType.Int, 4, "MstRank")
-                .Add("@SubRank", Global.System.Data.SqlDbType.Int, 4, "SubRank")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@OverrideRate", Global.System.Data.SqlDbType.Float, 8, "OverrideRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_MstRank", Global.System.Data.SqlDbType.Int, 4, "MstRank").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_SubRank", Global.System.Data.SqlDbType.Int, 4, "SubRank").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "qAgentComCategory = @Original_qAgentComCategory", New String() {"MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"MstRank", "SubRank", "qAgentComCategory"})
         End Sub
 
         Private Sub InitConnection()
@@ -1714,36 +1468,11 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentGroupSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM AgentGroupSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO AgentGroupSdf (qAgentGrpCode, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
-                "(@qAgentGrpCode, @Description, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode")
-                .Add("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE AgentGroupSdf SET qAgentGrpCode = @qAgentGrpCode, Description = @Description, LastKeyInBy " & _
-                "= @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentGrpCode = @Original_qAgentGrpCode"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode")
-                .Add("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentGroupSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode", New String() {}, New String() {"qAgentGrpCode"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentGroupSdf (qAgentGrpCode, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
+                "(@qAgentGrpCode, @Description, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentGrpCode", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentGroupSdf SET qAgentGrpCode = @qAgentGrpCode, Description = @Description, LastKeyInBy " & _
+                "= @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentGrpCode = @Original_qAgentGrpCode", New String() {"qAgentGrpCode", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode"})
         End Sub
 
         Private Sub InitConnection()
@@ -1853,42 +1582,13 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentFundTrailerSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM AgentFundTrailerSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode AND qFundCode = " & _
-                "@Original_qFundCode"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO AgentFundTrailerSdf (qAgentGrpCode, qFundCode, TrailerRate, LastKeyInBy, " & _
-                "LastKeyInDate) VALUES (@qAgentGrpCode, @qFundCode, @TrailerRate, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode")
-                .Add("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode")
-                .Add("@TrailerRate", Global.System.Data.SqlDbType.Float, 8, "TrailerRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE AgentFundTrailerSdf SET qAgentGrpCode = @qAgentGrpCode, qFundCode = @qFundCode, " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentFundTrailerSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode AND qFundCode = " & _
+                "@Original_qFundCode", New String() {}, New String() {"qAgentGrpCode", "qFundCode"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentFundTrailerSdf (qAgentGrpCode, qFundCode, TrailerRate, LastKeyInBy, " & _
+                "LastKeyInDate) VALUES (@qAgentGrpCode, @qFundCode, @TrailerRate, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentGrpCode", "qFundCode", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentFundTrailerSdf SET qAgentGrpCode = @qAgentGrpCode, qFundCode = @qFundCode, " & _
                 "TrailerRate = @TrailerRate, LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE " & _
-                "qAgentGrpCode = @Original_qAgentGrpCode AND qFundCode = @Original_qFundCode"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode")
-                .Add("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode")
-                .Add("@TrailerRate", Global.System.Data.SqlDbType.Float, 8, "TrailerRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "qAgentGrpCode = @Original_qAgentGrpCode AND qFundCode = @Original_qFundCode", New String() {"qAgentGrpCode", "qFundCode", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode", "qFundCode"})
         End Sub
 
         Private Sub InitConnection()
@@ -2016,40 +1716,13 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentGroupAssignSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM AgentGroupAssignSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode AND qAgentCode = " & _
-                "@Original_qAgentCode"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO AgentGroupAssignSdf (qAgentGrpCode, qAgentCode, LastKeyInBy, LastKeyInDate) VALUES " & _
-                "(@qAgentGrpCode, @qAgentCode, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode")
-                .Add("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE AgentGroupAssignSdf SET qAgentGrpCode = @qAgentGrpCode, qAgentCode = @qAgentCode, " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentGroupAssignSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode AND qAgentCode = " & _
+                "@Original_qAgentCode", New String() {}, New String() {"qAgentGrpCode", "qAgentCode"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentGroupAssignSdf (qAgentGrpCode, qAgentCode, LastKeyInBy, LastKeyInDate) VALUES " & _
+                "(@qAgentGrpCode, @qAgentCode, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentGrpCode", "qAgentCode", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentGroupAssignSdf SET qAgentGrpCode = @qAgentGrpCode, qAgentCode = @qAgentCode, " & _
                 "LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentGrpCode = " & _
-                "@Original_qAgentGrpCode AND qAgentCode = @Original_qAgentCode"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode")
-                .Add("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qAgentGrpCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentGrpCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "@Original_qAgentGrpCode AND qAgentCode = @Original_qAgentCode", New String() {"qAgentGrpCode", "qAgentCode", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode", "qAgentCode"})
         End Sub
 
         Private Sub InitConnection()
@@ -2192,54 +1865,17 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "TrailerCommSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM TrailerCommSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM TrailerCommSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
                 "qAgentComCategory = @Original_qAgentComCategory AND Rank = @Original_Rank AND EffectiveDate = " & _
-                "@Original_EffectiveDate"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_qFundComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qFundComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_Rank", Global.System.Data.SqlDbType.NVarChar, 10, "Rank").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_EffectiveDate", Global.System.Data.SqlDbType.DateTime, 8, "EffectiveDate").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO TrailerCommSdf (qFundComCategory, qAgentComCategory, Rank, EffectiveDate, " & _
+                "@Original_EffectiveDate", New String() {}, New String() {"qFundComCategory", "qAgentComCategory", "Rank", "EffectiveDate"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO TrailerCommSdf (qFundComCategory, qAgentComCategory, Rank, EffectiveDate, " & _
                 "TrailerRate, LastKeyInBy, LastKeyInDate) VALUES (@qFundComCategory, @qAgentComCategory, @Rank, " & _
-                "@EffectiveDate, @TrailerRate, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@qFundComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qFundComCategory")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@Rank", Global.System.Data.SqlDbType.NVarChar, 10, "Rank")
-                .Add("@EffectiveDate", Global.System.Data.SqlDbType.DateTime, 8, "EffectiveDate")
-                .Add("@TrailerRate", Global.System.Data.SqlDbType.Float, 8, "TrailerRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE TrailerCommSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
+                "@EffectiveDate, @TrailerRate, @LastKeyInBy, @LastKeyInDate)", New String() {"qFundComCategory", "qAgentComCategory", "Rank", "EffectiveDate", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE TrailerCommSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
                 "@qAgentComCategory, Rank = @Rank, EffectiveDate = @EffectiveDate, TrailerRate = @TrailerRate, " & _
                 "LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qFundComCategory = " & _
                 "@Original_qFundComCategory AND qAgentComCategory = @Original_qAgentComCategory AND Rank = " & _
-                "@Original_Rank AND EffectiveDate = @Original_EffectiveDate"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@qFundComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qFundComCategory")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@Rank", Global.System.Data.SqlDbType.NVarChar, 10, "Rank")
-                .Add("@EffectiveDate", Global.System.Data.SqlDbType.DateTime, 8, "EffectiveDate")
-                .Add("@TrailerRate", Global.System.Data.SqlDbType.Float, 8, "TrailerRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_qFundComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qFundComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_Rank", Global.System.Data.SqlDbType.NVarChar, 10, "Rank").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_EffectiveDate", Global.System.Data.SqlDbType.DateTime, 8, "EffectiveDate").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "@Original_Rank AND EffectiveDate = @Original_EffectiveDate", New String() {"qFundComCategory", "qAgentComCategory", "Rank", "EffectiveDate", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qFundComCategory", "qAgentComCategory", "Rank", "EffectiveDate"})
         End Sub
 
         Private Sub InitConnection()
@@ -2654,56 +2290,17 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "MasterAgentHst"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM MasterAgentHst WHERE HistDate = @Original_HistDate AND qAgentCode = " & _
-                "@Original_qAgentCode AND qSubAgentCode = @Original_qSubAgentCode"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.DeleteCommand.Parameters
-                .Add("@Original_HistDate", Global.System.Data.SqlDbType.DateTime, 8, "HistDate").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qSubAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO MasterAgentHst (HistDate, qAgentCode, qSubAgentCode, MstRank, SubRank, " & _
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM MasterAgentHst WHERE HistDate = @Original_HistDate AND qAgentCode = " & _
+                "@Original_qAgentCode AND qSubAgentCode = @Original_qSubAgentCode", New String() {}, New String() {"HistDate", "qAgentCode", "qSubAgentCode"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO MasterAgentHst (HistDate, qAgentCode, qSubAgentCode, MstRank, SubRank, " & _
                 "qAgentComCategory, OverrideRate, LastKeyInBy, LastKeyInDate) VALUES (@HistDate, @qAgentCode, " & _
                 "@qSubAgentCode, @MstRank, @SubRank, @qAgentComCategory, @OverrideRate, @LastKeyInBy, " & _
-                "@LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.InsertCommand.Parameters
-                .Add("@HistDate", Global.System.Data.SqlDbType.DateTime, 8, "HistDate")
-                .Add("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode")
-                .Add("@qSubAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentCode")
-                .Add("@MstRank", Global.System.Data.SqlDbType.Int, 4, "MstRank")
-                .Add("@SubRank", Global.System.Data.SqlDbType.Int, 4, "SubRank")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@OverrideRate", Global.System.Data.SqlDbType.Float, 8, "OverrideRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-            End With
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE MasterAgentHst SET HistDate = @HistDate, qAgentCode = @qAgentCode, qSubAgentCode = " & _
+                "@LastKeyInDate)", New String() {"HistDate", "qAgentCode", "qSubAgentCode", "MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE MasterAgentHst SET HistDate = @HistDate, qAgentCode = @qAgentCode, qSubAgentCode = " & _
                 "@qSubAgentCode, MstRank = @MstRank, SubRank = @SubRank, qAgentComCategory = @qAgentComCategory, " & _
                 "OverrideRate = @OverrideRate, LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE " & _
                 "HistDate = @Original_HistDate AND qAgentCode = @Original_qAgentCode AND qSubAgentCode = " & _
-                "@Original_qSubAgentCode"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            With Me._adapter.UpdateCommand.Parameters
-                .Add("@HistDate", Global.System.Data.SqlDbType.DateTime, 8, "HistDate")
-                .Add("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode")
-                .Add("@qSubAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentCode")
-                .Add("@MstRank", Global.System.Data.SqlDbType.Int, 4, "MstRank")
-                .Add("@SubRank", Global.System.Data.SqlDbType.Int, 4, "SubRank")
-                .Add("@qAgentComCategory", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentComCategory")
-                .Add("@OverrideRate", Global.System.Data.SqlDbType.Float, 8, "OverrideRate")
-                .Add("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy")
-                .Add("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate")
-                .Add("@Original_HistDate", Global.System.Data.SqlDbType.DateTime, 8, "HistDate").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-                .Add("@Original_qSubAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qSubAgentCode").SourceVersion = Global.System.Data.DataRowVersion.Original
-            End With
+                "@Original_qSubAgentCode", New String() {"HistDate", "qAgentCode", "qSubAgentCode", "MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"HistDate", "qAgentCode", "qSubAgentCode"})
         End Sub
 
         Private Sub InitConnection()

@@ -572,31 +572,12 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[CounterPartySdf] ([qCPCode], [CPName], [LastKeyInDate], [Last"& _ 
-                "KeyInBy]) VALUES (@qCPCode, @CPName, @LastKeyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCPCode", Global.System.Data.SqlDbType.NVarChar, 0, "qCPCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CPName", Global.System.Data.SqlDbType.NVarChar, 0, "CPName"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[CounterPartySdf] WHERE ([qCPCode] = @Original_qCPCode)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qCPCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qCPCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[CounterPartySdf] SET [qCPCode] = @qCPCode, [CPName] = @CPName, [La"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CounterPartySdf] ([qCPCode], [CPName], [LastKeyInDate], [Last"& _ 
+                "KeyInBy]) VALUES (@qCPCode, @CPName, @LastKeyInDate, @LastKeyInBy)", New String() {"qCPCode", "CPName", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CounterPartySdf] WHERE ([qCPCode] = @Original_qCPCode)", New String() {}, New String() {"qCPCode"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CounterPartySdf] SET [qCPCode] = @qCPCode, [CPName] = @CPName, [La"& _ 
                 "stKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qCPCode] = @"& _ 
-                "Original_qCPCode)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCPCode", Global.System.Data.SqlDbType.NVarChar, 0, "qCPCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CPName", Global.System.Data.SqlDbType.NVarChar, 0, "CPName"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qCPCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qCPCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "Original_qCPCode)", New String() {"qCPCode", "CPName", "LastKeyInDate", "LastKeyInBy"}, New String() {"qCPCode"})
         End Sub
         
         Private Sub InitConnection()
@@ -690,33 +671,14 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[CurrencySdf] ([qCurrencyCode], [CurrencyDesc], [LastKeyInDate"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CurrencySdf] ([qCurrencyCode], [CurrencyDesc], [LastKeyInDate"& _ 
                 "], [LastKeyInBy]) VALUES (@qCurrencyCode, @CurrencyDesc, @LastKeyInDate, @LastKe"& _ 
-                "yInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCurrencyCode", Global.System.Data.SqlDbType.NVarChar, 0, "qCurrencyCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CurrencyDesc", Global.System.Data.SqlDbType.NVarChar, 0, "CurrencyDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[CurrencySdf] WHERE ([qCurrencyCode] = @Original_qCurrencyCode"& _ 
-                ")"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qCurrencyCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qCurrencyCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[CurrencySdf] SET [qCurrencyCode] = @qCurrencyCode, [CurrencyDesc] "& _ 
+                "yInBy)", New String() {"qCurrencyCode", "CurrencyDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CurrencySdf] WHERE ([qCurrencyCode] = @Original_qCurrencyCode"& _ 
+                ")", New String() {}, New String() {"qCurrencyCode"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CurrencySdf] SET [qCurrencyCode] = @qCurrencyCode, [CurrencyDesc] "& _ 
                 "= @CurrencyDesc, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy "& _ 
-                "WHERE ([qCurrencyCode] = @Original_qCurrencyCode)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCurrencyCode", Global.System.Data.SqlDbType.NVarChar, 0, "qCurrencyCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CurrencyDesc", Global.System.Data.SqlDbType.NVarChar, 0, "CurrencyDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qCurrencyCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qCurrencyCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "WHERE ([qCurrencyCode] = @Original_qCurrencyCode)", New String() {"qCurrencyCode", "CurrencyDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qCurrencyCode"})
         End Sub
         
         Private Sub InitConnection()
@@ -810,50 +772,19 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[aaAAACurrencyRateSdf] ([CurrDate], [qCommCurrency], [qPriceCu"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[aaAAACurrencyRateSdf] ([CurrDate], [qCommCurrency], [qPriceCu"& _ 
                 "rrency], [FXSource], [ExchangeRate], [LastKeyInDate], [LastKeyInBy]) VALUES (@Cu"& _ 
                 "rrDate, @qCommCurrency, @qPriceCurrency, @FXSource, @ExchangeRate, @LastKeyInDat"& _ 
-                "e, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CurrDate", Global.System.Data.SqlDbType.DateTime, 0, "CurrDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCommCurrency", Global.System.Data.SqlDbType.NVarChar, 0, "qCommCurrency"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPriceCurrency", Global.System.Data.SqlDbType.NVarChar, 0, "qPriceCurrency"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FXSource", Global.System.Data.SqlDbType.Int, 0, "FXSource"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ExchangeRate", Global.System.Data.SqlDbType.Decimal, 0, "ExchangeRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[aaAAACurrencyRateSdf] WHERE ([CurrDate] = @Original_CurrDate "& _ 
+                "e, @LastKeyInBy)", New String() {"CurrDate", "qCommCurrency", "qPriceCurrency", "FXSource", "ExchangeRate", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[aaAAACurrencyRateSdf] WHERE ([CurrDate] = @Original_CurrDate "& _ 
                 "AND [qCommCurrency] = @Original_qCommCurrency AND [qPriceCurrency] = @Original_q"& _ 
-                "PriceCurrency AND [FXSource] = @Original_FXSource)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_CurrDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CurrDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qCommCurrency", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qCommCurrency", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qPriceCurrency", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qPriceCurrency", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_FXSource", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FXSource", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[aaAAACurrencyRateSdf] SET [CurrDate] = @CurrDate, [qCommCurrency] "& _ 
+                "PriceCurrency AND [FXSource] = @Original_FXSource)", New String() {}, New String() {"CurrDate", "qCommCurrency", "qPriceCurrency", "FXSource"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[aaAAACurrencyRateSdf] SET [CurrDate] = @CurrDate, [qCommCurrency] "& _ 
                 "= @qCommCurrency, [qPriceCurrency] = @qPriceCurrency, [FXSource] = @FXSource, [E"& _ 
                 "xchangeRate] = @ExchangeRate, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = "& _ 
                 "@LastKeyInBy WHERE ([CurrDate] = @Original_CurrDate AND [qCommCurrency] = @Origi"& _ 
                 "nal_qCommCurrency AND [qPriceCurrency] = @Original_qPriceCurrency AND [FXSource]"& _ 
-                " = @Original_FXSource)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CurrDate", Global.System.Data.SqlDbType.DateTime, 0, "CurrDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCommCurrency", Global.System.Data.SqlDbType.NVarChar, 0, "qCommCurrency"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPriceCurrency", Global.System.Data.SqlDbType.NVarChar, 0, "qPriceCurrency"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FXSource", Global.System.Data.SqlDbType.Int, 0, "FXSource"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ExchangeRate", Global.System.Data.SqlDbType.Decimal, 0, "ExchangeRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_CurrDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CurrDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qCommCurrency", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qCommCurrency", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qPriceCurrency", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qPriceCurrency", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_FXSource", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FXSource", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                " = @Original_FXSource)", New String() {"CurrDate", "qCommCurrency", "qPriceCurrency", "FXSource", "ExchangeRate", "LastKeyInDate", "LastKeyInBy"}, New String() {"CurrDate", "qCommCurrency", "qPriceCurrency", "FXSource"})
         End Sub
         
         Private Sub InitConnection()
@@ -958,32 +889,13 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[BenchMarkSdf] ([qBenchmark], [BenchmarkDesc], [LastKeyInDate]"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BenchMarkSdf] ([qBenchmark], [BenchmarkDesc], [LastKeyInDate]"& _ 
                 ", [LastKeyInBy]) VALUES (@qBenchmark, @BenchmarkDesc, @LastKeyInDate, @LastKeyIn"& _ 
-                "By)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qBenchmark", Global.System.Data.SqlDbType.NVarChar, 0, "qBenchmark"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BenchmarkDesc", Global.System.Data.SqlDbType.NVarChar, 0, "BenchmarkDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[BenchMarkSdf] WHERE ([qBenchmark] = @Original_qBenchmark)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qBenchmark", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qBenchmark", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[BenchMarkSdf] SET [qBenchmark] = @qBenchmark, [BenchmarkDesc] = @B"& _ 
+                "By)", New String() {"qBenchmark", "BenchmarkDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[BenchMarkSdf] WHERE ([qBenchmark] = @Original_qBenchmark)", New String() {}, New String() {"qBenchmark"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BenchMarkSdf] SET [qBenchmark] = @qBenchmark, [BenchmarkDesc] = @B"& _ 
                 "enchmarkDesc, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHE"& _ 
-                "RE ([qBenchmark] = @Original_qBenchmark)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qBenchmark", Global.System.Data.SqlDbType.NVarChar, 0, "qBenchmark"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BenchmarkDesc", Global.System.Data.SqlDbType.NVarChar, 0, "BenchmarkDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qBenchmark", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qBenchmark", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "RE ([qBenchmark] = @Original_qBenchmark)", New String() {"qBenchmark", "BenchmarkDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qBenchmark"})
         End Sub
         
         Private Sub InitConnection()
@@ -1093,52 +1005,19 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[CampaignSdf] ([qCampaignCode], [CampaignDesc], [qFundCode], ["& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CampaignSdf] ([qCampaignCode], [CampaignDesc], [qFundCode], ["& _ 
                 "qAgentCode], [qAccountCode], [StartDate], [EndDate], [CampaignUpfrontRate], [Cam"& _ 
                 "paignCommRate], [LastKeyInDate], [LastKeyInBy]) VALUES (@qCampaignCode, @Campaig"& _ 
                 "nDesc, @qFundCode, @qAgentCode, @qAccountCode, @StartDate, @EndDate, @CampaignUp"& _ 
-                "frontRate, @CampaignCommRate, @LastKeyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCampaignCode", Global.System.Data.SqlDbType.NVarChar, 0, "qCampaignCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CampaignDesc", Global.System.Data.SqlDbType.NVarChar, 0, "CampaignDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 0, "qAgentCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 0, "qAccountCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@StartDate", Global.System.Data.SqlDbType.DateTime, 0, "StartDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EndDate", Global.System.Data.SqlDbType.DateTime, 0, "EndDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CampaignUpfrontRate", Global.System.Data.SqlDbType.Float, 0, "CampaignUpfrontRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CampaignCommRate", Global.System.Data.SqlDbType.Float, 0, "CampaignCommRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[CampaignSdf] WHERE ([qCampaignCode] = @Original_qCampaignCode"& _ 
-                ")"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qCampaignCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qCampaignCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[CampaignSdf] SET [qCampaignCode] = @qCampaignCode, [CampaignDesc] "& _ 
+                "frontRate, @CampaignCommRate, @LastKeyInDate, @LastKeyInBy)", New String() {"qCampaignCode", "CampaignDesc", "qFundCode", "qAgentCode", "qAccountCode", "StartDate", "EndDate", "CampaignUpfrontRate", "CampaignCommRate", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CampaignSdf] WHERE ([qCampaignCode] = @Original_qCampaignCode"& _ 
+                ")", New String() {}, New String() {"qCampaignCode"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CampaignSdf] SET [qCampaignCode] = @qCampaignCode, [CampaignDesc] "& _ 
                 "= @CampaignDesc, [qFundCode] = @qFundCode, [qAgentCode] = @qAgentCode, [qAccount"& _ 
                 "Code] = @qAccountCode, [StartDate] = @StartDate, [EndDate] = @EndDate, [Campaign"& _ 
                 "UpfrontRate] = @CampaignUpfrontRate, [CampaignCommRate] = @CampaignCommRate, [La"& _ 
                 "stKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qCampaignCod"& _ 
-                "e] = @Original_qCampaignCode)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCampaignCode", Global.System.Data.SqlDbType.NVarChar, 0, "qCampaignCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CampaignDesc", Global.System.Data.SqlDbType.NVarChar, 0, "CampaignDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 0, "qAgentCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 0, "qAccountCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@StartDate", Global.System.Data.SqlDbType.DateTime, 0, "StartDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EndDate", Global.System.Data.SqlDbType.DateTime, 0, "EndDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CampaignUpfrontRate", Global.System.Data.SqlDbType.Float, 0, "CampaignUpfrontRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CampaignCommRate", Global.System.Data.SqlDbType.Float, 0, "CampaignCommRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qCampaignCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qCampaignCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "e] = @Original_qCampaignCode)", New String() {"qCampaignCode", "CampaignDesc", "qFundCode", "qAgentCode", "qAccountCode", "StartDate", "EndDate", "CampaignUpfrontRate", "CampaignCommRate", "LastKeyInDate", "LastKeyInBy"}, New String() {"qCampaignCode"})
         End Sub
         
         Private Sub InitConnection()
@@ -1267,71 +1146,22 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[ChargeCodeSdf] ([qChargeCode], [ChargeDesc], [CalcBasis], [Th"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[ChargeCodeSdf] ([qChargeCode], [ChargeDesc], [CalcBasis], [Th"& _ 
                 "resholdAmt1], [ThresholdAmt2], [ThresholdAmt3], [ThresholdAmt4], [ChargeRate1], "& _ 
                 "[ChargeRate2], [ChargeRate3], [ChargeRate4], [FixAmt1], [FixAmt2], [FixAmt3], [F"& _ 
                 "ixAmt4], [Maximum], [Minimum], [LastKeyInDate], [LastKeyInBy]) VALUES (@qChargeC"& _ 
                 "ode, @ChargeDesc, @CalcBasis, @ThresholdAmt1, @ThresholdAmt2, @ThresholdAmt3, @T"& _ 
                 "hresholdAmt4, @ChargeRate1, @ChargeRate2, @ChargeRate3, @ChargeRate4, @FixAmt1, "& _ 
-                "@FixAmt2, @FixAmt3, @FixAmt4, @Maximum, @Minimum, @LastKeyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qChargeCode", Global.System.Data.SqlDbType.NVarChar, 0, "qChargeCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeDesc", Global.System.Data.SqlDbType.NVarChar, 0, "ChargeDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CalcBasis", Global.System.Data.SqlDbType.NVarChar, 0, "CalcBasis"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThresholdAmt1", Global.System.Data.SqlDbType.Decimal, 0, "ThresholdAmt1"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThresholdAmt2", Global.System.Data.SqlDbType.Decimal, 0, "ThresholdAmt2"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThresholdAmt3", Global.System.Data.SqlDbType.Decimal, 0, "ThresholdAmt3"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThresholdAmt4", Global.System.Data.SqlDbType.Decimal, 0, "ThresholdAmt4"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeRate1", Global.System.Data.SqlDbType.Float, 0, "ChargeRate1"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeRate2", Global.System.Data.SqlDbType.Float, 0, "ChargeRate2"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeRate3", Global.System.Data.SqlDbType.Float, 0, "ChargeRate3"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeRate4", Global.System.Data.SqlDbType.Float, 0, "ChargeRate4"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FixAmt1", Global.System.Data.SqlDbType.Decimal, 0, "FixAmt1"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FixAmt2", Global.System.Data.SqlDbType.Decimal, 0, "FixAmt2"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FixAmt3", Global.System.Data.SqlDbType.Decimal, 0, "FixAmt3"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FixAmt4", Global.System.Data.SqlDbType.Decimal, 0, "FixAmt4"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Maximum", Global.System.Data.SqlDbType.Decimal, 0, "Maximum"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Minimum", Global.System.Data.SqlDbType.Decimal, 0, "Minimum"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[ChargeCodeSdf] WHERE ([qChargeCode] = @Original_qChargeCode)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qChargeCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qChargeCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[ChargeCodeSdf] SET [qChargeCode] = @qChargeCode, [ChargeDesc] = @C"& _ 
+                "@FixAmt2, @FixAmt3, @FixAmt4, @Maximum, @Minimum, @LastKeyInDate, @LastKeyInBy)", New String() {"qChargeCode", "ChargeDesc", "CalcBasis", "ThresholdAmt1", "ThresholdAmt2", "ThresholdAmt3", "ThresholdAmt4", "ChargeRate1", "ChargeRate2", "ChargeRate3", "ChargeRate4", "FixAmt1", "FixAmt2", "FixAmt3", "FixAmt4", "Maximum", "Minimum", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[ChargeCodeSdf] WHERE ([qChargeCode] = @Original_qChargeCode)", New String() {}, New String() {"qChargeCode"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ChargeCodeSdf] SET [qChargeCode] = @qChargeCode, [ChargeDesc] = @C"& _ 
                 "hargeDesc, [CalcBasis] = @CalcBasis, [ThresholdAmt1] = @ThresholdAmt1, [Threshol"& _ 
                 "dAmt2] = @ThresholdAmt2, [ThresholdAmt3] = @ThresholdAmt3, [ThresholdAmt4] = @Th"& _ 
                 "resholdAmt4, [ChargeRate1] = @ChargeRate1, [ChargeRate2] = @ChargeRate2, [Charge"& _ 
                 "Rate3] = @ChargeRate3, [ChargeRate4] = @ChargeRate4, [FixAmt1] = @FixAmt1, [FixA"& _ 
                 "mt2] = @FixAmt2, [FixAmt3] = @FixAmt3, [FixAmt4] = @FixAmt4, [Maximum] = @Maximu"& _ 
                 "m, [Minimum] = @Minimum, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @Last"& _ 
-                "KeyInBy WHERE ([qChargeCode] = @Original_qChargeCode)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qChargeCode", Global.System.Data.SqlDbType.NVarChar, 0, "qChargeCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeDesc", Global.System.Data.SqlDbType.NVarChar, 0, "ChargeDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CalcBasis", Global.System.Data.SqlDbType.NVarChar, 0, "CalcBasis"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThresholdAmt1", Global.System.Data.SqlDbType.Decimal, 0, "ThresholdAmt1"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThresholdAmt2", Global.System.Data.SqlDbType.Decimal, 0, "ThresholdAmt2"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThresholdAmt3", Global.System.Data.SqlDbType.Decimal, 0, "ThresholdAmt3"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThresholdAmt4", Global.System.Data.SqlDbType.Decimal, 0, "ThresholdAmt4"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeRate1", Global.System.Data.SqlDbType.Float, 0, "ChargeRate1"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeRate2", Global.System.Data.SqlDbType.Float, 0, "ChargeRate2"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeRate3", Global.System.Data.SqlDbType.Float, 0, "ChargeRate3"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ChargeRate4", Global.System.Data.SqlDbType.Float, 0, "ChargeRate4"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FixAmt1", Global.System.Data.SqlDbType.Decimal, 0, "FixAmt1"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FixAmt2", Global.System.Data.SqlDbType.Decimal, 0, "FixAmt2"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FixAmt3", Global.System.Data.SqlDbType.Decimal, 0, "FixAmt3"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FixAmt4", Global.System.Data.SqlDbType.Decimal, 0, "FixAmt4"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Maximum", Global.System.Data.SqlDbType.Decimal, 0, "Maximum"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Minimum", Global.System.Data.SqlDbType.Decimal, 0, "Minimum"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qChargeCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qChargeCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "KeyInBy WHERE ([qChargeCode] = @Original_qChargeCode)", New String() {"qChargeCode", "ChargeDesc", "CalcBasis", "ThresholdAmt1", "ThresholdAmt2", "ThresholdAmt3", "ThresholdAmt4", "ChargeRate1", "ChargeRate2", "ChargeRate3", "ChargeRate4", "FixAmt1", "FixAmt2", "FixAmt3", "FixAmt4", "Maximum", "Minimum", "LastKeyInDate", "LastKeyInBy"}, New String() {"qChargeCode"})
         End Sub
         
         Private Sub InitConnection()
@@ -1425,31 +1255,12 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[PlanSdf] ([qPlanCode], [PlanDesc], [LastKeyInDate], [LastKeyI"& _ 
-                "nBy]) VALUES (@qPlanCode, @PlanDesc, @LastKeyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPlanCode", Global.System.Data.SqlDbType.NVarChar, 0, "qPlanCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PlanDesc", Global.System.Data.SqlDbType.NVarChar, 0, "PlanDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[PlanSdf] WHERE ([qPlanCode] = @Original_qPlanCode)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qPlanCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qPlanCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[PlanSdf] SET [qPlanCode] = @qPlanCode, [PlanDesc] = @PlanDesc, [La"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[PlanSdf] ([qPlanCode], [PlanDesc], [LastKeyInDate], [LastKeyI"& _ 
+                "nBy]) VALUES (@qPlanCode, @PlanDesc, @LastKeyInDate, @LastKeyInBy)", New String() {"qPlanCode", "PlanDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[PlanSdf] WHERE ([qPlanCode] = @Original_qPlanCode)", New String() {}, New String() {"qPlanCode"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[PlanSdf] SET [qPlanCode] = @qPlanCode, [PlanDesc] = @PlanDesc, [La"& _ 
                 "stKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qPlanCode] ="& _ 
-                " @Original_qPlanCode)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPlanCode", Global.System.Data.SqlDbType.NVarChar, 0, "qPlanCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PlanDesc", Global.System.Data.SqlDbType.NVarChar, 0, "PlanDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qPlanCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qPlanCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                " @Original_qPlanCode)", New String() {"qPlanCode", "PlanDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qPlanCode"})
         End Sub
         
         Private Sub InitConnection()
@@ -1543,44 +1354,15 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[aaAAARunningNoPrefSdf] ([qPrefix], [PrefixSep], [ResetByYear]"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[aaAAARunningNoPrefSdf] ([qPrefix], [PrefixSep], [ResetByYear]"& _ 
                 ", [FinYear], [ResetByMth], [FinMth], [NoOfYear], [RunNoLength], [CurRunNo]) VALU"& _ 
                 "ES (@qPrefix, @PrefixSep, @ResetByYear, @FinYear, @ResetByMth, @FinMth, @NoOfYea"& _ 
-                "r, @RunNoLength, @CurRunNo)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPrefix", Global.System.Data.SqlDbType.NVarChar, 0, "qPrefix"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PrefixSep", Global.System.Data.SqlDbType.NVarChar, 0, "PrefixSep"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ResetByYear", Global.System.Data.SqlDbType.Int, 0, "ResetByYear"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FinYear", Global.System.Data.SqlDbType.Int, 0, "FinYear"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ResetByMth", Global.System.Data.SqlDbType.Int, 0, "ResetByMth"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FinMth", Global.System.Data.SqlDbType.Int, 0, "FinMth"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NoOfYear", Global.System.Data.SqlDbType.Int, 0, "NoOfYear"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RunNoLength", Global.System.Data.SqlDbType.Int, 0, "RunNoLength"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CurRunNo", Global.System.Data.SqlDbType.Decimal, 0, "CurRunNo"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[aaAAARunningNoPrefSdf] WHERE ([qPrefix] = @Original_qPrefix)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qPrefix", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qPrefix", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[aaAAARunningNoPrefSdf] SET [qPrefix] = @qPrefix, [PrefixSep] = @Pr"& _ 
+                "r, @RunNoLength, @CurRunNo)", New String() {"qPrefix", "PrefixSep", "ResetByYear", "FinYear", "ResetByMth", "FinMth", "NoOfYear", "RunNoLength", "CurRunNo"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[aaAAARunningNoPrefSdf] WHERE ([qPrefix] = @Original_qPrefix)", New String() {}, New String() {"qPrefix"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[aaAAARunningNoPrefSdf] SET [qPrefix] = @qPrefix, [PrefixSep] = @Pr"& _ 
                 "efixSep, [ResetByYear] = @ResetByYear, [FinYear] = @FinYear, [ResetByMth] = @Res"& _ 
                 "etByMth, [FinMth] = @FinMth, [NoOfYear] = @NoOfYear, [RunNoLength] = @RunNoLengt"& _ 
-                "h, [CurRunNo] = @CurRunNo WHERE ([qPrefix] = @Original_qPrefix)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPrefix", Global.System.Data.SqlDbType.NVarChar, 0, "qPrefix"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PrefixSep", Global.System.Data.SqlDbType.NVarChar, 0, "PrefixSep"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ResetByYear", Global.System.Data.SqlDbType.Int, 0, "ResetByYear"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FinYear", Global.System.Data.SqlDbType.Int, 0, "FinYear"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ResetByMth", Global.System.Data.SqlDbType.Int, 0, "ResetByMth"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FinMth", Global.System.Data.SqlDbType.Int, 0, "FinMth"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NoOfYear", Global.System.Data.SqlDbType.Int, 0, "NoOfYear"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RunNoLength", Global.System.Data.SqlDbType.Int, 0, "RunNoLength"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CurRunNo", Global.System.Data.SqlDbType.Decimal, 0, "CurRunNo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qPrefix", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qPrefix", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "h, [CurRunNo] = @CurRunNo WHERE ([qPrefix] = @Original_qPrefix)", New String() {"qPrefix", "PrefixSep", "ResetByYear", "FinYear", "ResetByMth", "FinMth", "NoOfYear", "RunNoLength", "CurRunNo"}, New String() {"qPrefix"})
         End Sub
         
         Private Sub InitConnection()
@@ -1674,41 +1456,14 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[ReportWizardSdf] ([qRepID], [qRepGrp], [RepName], [RepFileNam"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[ReportWizardSdf] ([qRepID], [qRepGrp], [RepName], [RepFileNam"& _ 
                 "e], [ReportType], [SeqNo], [LastKeyInDate], [LastKeyInBy]) VALUES (@qRepID, @qRe"& _ 
-                "pGrp, @RepName, @RepFileName, @ReportType, @SeqNo, @LastKeyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qRepID", Global.System.Data.SqlDbType.NVarChar, 0, "qRepID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qRepGrp", Global.System.Data.SqlDbType.NVarChar, 0, "qRepGrp"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RepName", Global.System.Data.SqlDbType.NVarChar, 0, "RepName"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RepFileName", Global.System.Data.SqlDbType.NVarChar, 0, "RepFileName"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReportType", Global.System.Data.SqlDbType.NVarChar, 0, "ReportType"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SeqNo", Global.System.Data.SqlDbType.Int, 0, "SeqNo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[ReportWizardSdf] WHERE ([qRepID] = @Original_qRepID)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qRepID", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qRepID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[ReportWizardSdf] SET [qRepID] = @qRepID, [qRepGrp] = @qRepGrp, [Re"& _ 
+                "pGrp, @RepName, @RepFileName, @ReportType, @SeqNo, @LastKeyInDate, @LastKeyInBy)", New String() {"qRepID", "qRepGrp", "RepName", "RepFileName", "ReportType", "SeqNo", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[ReportWizardSdf] WHERE ([qRepID] = @Original_qRepID)", New String() {}, New String() {"qRepID"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ReportWizardSdf] SET [qRepID] = @qRepID, [qRepGrp] = @qRepGrp, [Re"& _ 
                 "pName] = @RepName, [RepFileName] = @RepFileName, [ReportType] = @ReportType, [Se"& _ 
                 "qNo] = @SeqNo, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WH"& _ 
-                "ERE ([qRepID] = @Original_qRepID)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qRepID", Global.System.Data.SqlDbType.NVarChar, 0, "qRepID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qRepGrp", Global.System.Data.SqlDbType.NVarChar, 0, "qRepGrp"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RepName", Global.System.Data.SqlDbType.NVarChar, 0, "RepName"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RepFileName", Global.System.Data.SqlDbType.NVarChar, 0, "RepFileName"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReportType", Global.System.Data.SqlDbType.NVarChar, 0, "ReportType"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SeqNo", Global.System.Data.SqlDbType.Int, 0, "SeqNo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qRepID", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qRepID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "ERE ([qRepID] = @Original_qRepID)", New String() {"qRepID", "qRepGrp", "RepName", "RepFileName", "ReportType", "SeqNo", "LastKeyInDate", "LastKeyInBy"}, New String() {"qRepID"})
         End Sub
         
         Private Sub InitConnection()
@@ -1872,44 +1627,17 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[_EmailSetting] ([qEmailSettingID], [EmailAddress], [EmailUser"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[_EmailSetting] ([qEmailSettingID], [EmailAddress], [EmailUser"& _ 
                 "], [EmailPassword], [EmailHost], [EmailPort], [LastKeyInDate], [LastKeyInBy]) VA"& _ 
                 "LUES (@qEmailSettingID, @EmailAddress, @EmailUser, @EmailPassword, @EmailHost, @"& _ 
-                "EmailPort, @LastKeyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qEmailSettingID", Global.System.Data.SqlDbType.NVarChar, 0, "qEmailSettingID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailAddress", Global.System.Data.SqlDbType.NVarChar, 0, "EmailAddress"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailUser", Global.System.Data.SqlDbType.NVarChar, 0, "EmailUser"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailPassword", Global.System.Data.SqlDbType.NVarChar, 0, "EmailPassword"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailHost", Global.System.Data.SqlDbType.NVarChar, 0, "EmailHost"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailPort", Global.System.Data.SqlDbType.Int, 0, "EmailPort"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[_EmailSetting] WHERE ([qEmailSettingID] = @Original_qEmailSet"& _ 
-                "tingID)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qEmailSettingID", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qEmailSettingID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[_EmailSetting] SET [qEmailSettingID] = @qEmailSettingID, [EmailAdd"& _ 
+                "EmailPort, @LastKeyInDate, @LastKeyInBy)", New String() {"qEmailSettingID", "EmailAddress", "EmailUser", "EmailPassword", "EmailHost", "EmailPort", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[_EmailSetting] WHERE ([qEmailSettingID] = @Original_qEmailSet"& _ 
+                "tingID)", New String() {}, New String() {"qEmailSettingID"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[_EmailSetting] SET [qEmailSettingID] = @qEmailSettingID, [EmailAdd"& _ 
                 "ress] = @EmailAddress, [EmailUser] = @EmailUser, [EmailPassword] = @EmailPasswor"& _ 
                 "d, [EmailHost] = @EmailHost, [EmailPort] = @EmailPort, [LastKeyInDate] = @LastKe"& _ 
                 "yInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qEmailSettingID] = @Original_qEmai"& _ 
-                "lSettingID)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qEmailSettingID", Global.System.Data.SqlDbType.NVarChar, 0, "qEmailSettingID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailAddress", Global.System.Data.SqlDbType.NVarChar, 0, "EmailAddress"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailUser", Global.System.Data.SqlDbType.NVarChar, 0, "EmailUser"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailPassword", Global.System.Data.SqlDbType.NVarChar, 0, "EmailPassword"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailHost", Global.System.Data.SqlDbType.NVarChar, 0, "EmailHost"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailPort", Global.System.Data.SqlDbType.Int, 0, "EmailPort"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qEmailSettingID", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qEmailSettingID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "lSettingID)", New String() {"qEmailSettingID", "EmailAddress", "EmailUser", "EmailPassword", "EmailHost", "EmailPort", "LastKeyInDate", "LastKeyInBy"}, New String() {"qEmailSettingID"})
         End Sub
         
         Private Sub InitConnection()
@@ -2014,38 +1742,15 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[AttributeSdf] ([qAttributeCode], [qAttribute], [AttributeDesc"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[AttributeSdf] ([qAttributeCode], [qAttribute], [AttributeDesc"& _ 
                 "], [LastKeyInDate], [LastKeyInBy]) VALUES (@qAttributeCode, @qAttribute, @Attrib"& _ 
-                "uteDesc, @LastKeyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAttributeCode", Global.System.Data.SqlDbType.NVarChar, 0, "qAttributeCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAttribute", Global.System.Data.SqlDbType.NVarChar, 0, "qAttribute"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AttributeDesc", Global.System.Data.SqlDbType.NVarChar, 0, "AttributeDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[AttributeSdf] WHERE ([qAttributeCode] = @Original_qAttributeC"& _ 
-                "ode AND [qAttribute] = @Original_qAttribute)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qAttributeCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qAttributeCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qAttribute", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qAttribute", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[AttributeSdf] SET [qAttributeCode] = @qAttributeCode, [qAttribute]"& _ 
+                "uteDesc, @LastKeyInDate, @LastKeyInBy)", New String() {"qAttributeCode", "qAttribute", "AttributeDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[AttributeSdf] WHERE ([qAttributeCode] = @Original_qAttributeC"& _ 
+                "ode AND [qAttribute] = @Original_qAttribute)", New String() {}, New String() {"qAttributeCode", "qAttribute"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AttributeSdf] SET [qAttributeCode] = @qAttributeCode, [qAttribute]"& _ 
                 " = @qAttribute, [AttributeDesc] = @AttributeDesc, [LastKeyInDate] = @LastKeyInDa"& _ 
                 "te, [LastKeyInBy] = @LastKeyInBy WHERE ([qAttributeCode] = @Original_qAttributeC"& _ 
-                "ode AND [qAttribute] = @Original_qAttribute)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAttributeCode", Global.System.Data.SqlDbType.NVarChar, 0, "qAttributeCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAttribute", Global.System.Data.SqlDbType.NVarChar, 0, "qAttribute"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AttributeDesc", Global.System.Data.SqlDbType.NVarChar, 0, "AttributeDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qAttributeCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qAttributeCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qAttribute", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qAttribute", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "ode AND [qAttribute] = @Original_qAttribute)", New String() {"qAttributeCode", "qAttribute", "AttributeDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qAttributeCode", "qAttribute"})
         End Sub
         
         Private Sub InitConnection()
@@ -2146,33 +1851,14 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[AttributeCodeSdf] ([qAttributeCode], [AttributeCodeDesc], [La"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[AttributeCodeSdf] ([qAttributeCode], [AttributeCodeDesc], [La"& _ 
                 "stKeyInDate], [LastKeyInBy]) VALUES (@qAttributeCode, @AttributeCodeDesc, @LastK"& _ 
-                "eyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAttributeCode", Global.System.Data.SqlDbType.NVarChar, 0, "qAttributeCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AttributeCodeDesc", Global.System.Data.SqlDbType.NVarChar, 0, "AttributeCodeDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[AttributeCodeSdf] WHERE ([qAttributeCode] = @Original_qAttrib"& _ 
-                "uteCode)"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qAttributeCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qAttributeCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[AttributeCodeSdf] SET [qAttributeCode] = @qAttributeCode, [Attribu"& _ 
+                "eyInDate, @LastKeyInBy)", New String() {"qAttributeCode", "AttributeCodeDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[AttributeCodeSdf] WHERE ([qAttributeCode] = @Original_qAttrib"& _ 
+                "uteCode)", New String() {}, New String() {"qAttributeCode"})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AttributeCodeSdf] SET [qAttributeCode] = @qAttributeCode, [Attribu"& _ 
                 "teCodeDesc] = @AttributeCodeDesc, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy"& _ 
-                "] = @LastKeyInBy WHERE ([qAttributeCode] = @Original_qAttributeCode)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAttributeCode", Global.System.Data.SqlDbType.NVarChar, 0, "qAttributeCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AttributeCodeDesc", Global.System.Data.SqlDbType.NVarChar, 0, "AttributeCodeDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qAttributeCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qAttributeCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "] = @LastKeyInBy WHERE ([qAttributeCode] = @Original_qAttributeCode)", New String() {"qAttributeCode", "AttributeCodeDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qAttributeCode"})
         End Sub
         
         Private Sub InitConnection()
@@ -2266,27 +1952,11 @@ Namespace dsGeneralSDFTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[_EmailNotification] ([GroupIdentifier], [EmailTo], [EmailCc],"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[_EmailNotification] ([GroupIdentifier], [EmailTo], [EmailCc],"& _ 
                 " [EmailSubject], [EmailBody], [Status], [StatusReason], [MsgId], [LastKeyInDate]"& _ 
                 ", [LastKeyInBy], [ReportType], [qFundCode], [Attachment]) VALUES (@GroupIdentifi"& _ 
                 "er, @EmailTo, @EmailCc, @EmailSubject, @EmailBody, @Status, @StatusReason, @MsgI"& _ 
-                "d, @LastKeyInDate, @LastKeyInBy, @ReportType, @qFundCode, @Attachment)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GroupIdentifier", Global.System.Data.SqlDbType.UniqueIdentifier, 0, "GroupIdentifier"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailTo", Global.System.Data.SqlDbType.NVarChar, 0, "EmailTo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailCc", Global.System.Data.SqlDbType.NVarChar, 0, "EmailCc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailSubject", Global.System.Data.SqlDbType.NVarChar, 0, "EmailSubject"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmailBody", Global.System.Data.SqlDbType.NVarChar, 0, "EmailBody"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Status", Global.System.Data.SqlDbType.NVarChar, 0, "Status"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@StatusReason", Global.System.Data.SqlDbType.NVarChar, 0, "StatusReason"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MsgId", Global.System.Data.SqlDbType.NVarChar, 0, "MsgId"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "LastKeyInBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReportType", Global.System.Data.SqlDbType.NVarChar, 0, "ReportType"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Attachment", Global.System.Data.SqlDbType.VarBinary, 0, "Attachment"))
+                "d, @LastKeyInDate, @LastKeyInBy, @ReportType, @qFundCode, @Attachment)", New String() {"GroupIdentifier", "EmailTo", "EmailCc", "EmailSubject", "EmailBody", "Status", "StatusReason", "MsgId", "LastKeyInDate", "LastKeyInBy", "ReportType", "qFundCode", "Attachment"}, New String() {})
         End Sub
         
         Private Sub InitConnection()

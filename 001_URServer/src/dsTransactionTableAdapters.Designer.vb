@@ -65,14 +65,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "UnitTrn"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[UnitTrn] WHERE (([qTranID] = @Original_qTranID))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qTranID", Global.System.Data.SqlDbType.NVarChar, 19, Global.System.Data.ParameterDirection.Input, 0, 0, "qTranID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[UnitTrn] ([qTranID], [qOrderID], [qSettleID], [qChargeCode], [qCampaign"& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitTrn] WHERE (([qTranID] = @Original_qTranID))", New String() {}, New String() {"qTranID"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitTrn] ([qTranID], [qOrderID], [qSettleID], [qChargeCode], [qCampaign"& _ 
                 "Code], [qPlanCode], [AccDate], [ValueDate], [PayDate], [RevDate], [qTrnCode], [qFundCode],"& _ 
                 " [qAccountCode], [qAgentCode], [qEventID], [TransCost], [TranUnits], [CumUnits], [TranrPri"& _ 
                 "ce], [GrossProceed], [UPFrCharRate], [UPFrCharAmt], [GSTAmount], [BaseCommRate], [BaseComm"& _ 
@@ -90,67 +84,8 @@ Namespace dsTransactionTableAdapters
                 "nBy, @LastKeyInDate, @CummUnitForRedeem, @ThirdPartyRefId, @EPFTransactionCode, @ReleaseCo"& _ 
                 "ntrol, @BankAccountNo, @RollCost, @qMasterID, @DistTaxableInc, @DistLocalTax, @DistForeign"& _ 
                 "Tax, @DistNonAllowExp, @DistNonTaxableInc, @DistDE, @Remarks, @DistUnits, @DistWTHTax, @HW"& _ 
-                "M)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTranID", Global.System.Data.SqlDbType.NVarChar, 19, "qTranID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qOrderID", Global.System.Data.SqlDbType.NVarChar, 15, "qOrderID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qSettleID", Global.System.Data.SqlDbType.NVarChar, 19, "qSettleID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qChargeCode", Global.System.Data.SqlDbType.NVarChar, 5, "qChargeCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCampaignCode", Global.System.Data.SqlDbType.NVarChar, 15, "qCampaignCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPlanCode", Global.System.Data.SqlDbType.NVarChar, 15, "qPlanCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDate", Global.System.Data.SqlDbType.DateTime, 8, "AccDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PayDate", Global.System.Data.SqlDbType.DateTime, 8, "PayDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RevDate", Global.System.Data.SqlDbType.DateTime, 8, "RevDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTrnCode", Global.System.Data.SqlDbType.NVarChar, 5, "qTrnCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qEventID", Global.System.Data.SqlDbType.NVarChar, 15, "qEventID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TransCost", Global.System.Data.SqlDbType.Decimal, 9, "TransCost") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TranUnits", Global.System.Data.SqlDbType.Decimal, 9, "TranUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CumUnits", Global.System.Data.SqlDbType.Decimal, 9, "CumUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TranrPrice", Global.System.Data.SqlDbType.Float, 8, "TranrPrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossProceed", Global.System.Data.SqlDbType.Decimal, 9, "GrossProceed") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharRate", Global.System.Data.SqlDbType.Float, 8, "UPFrCharRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharAmt", Global.System.Data.SqlDbType.Decimal, 9, "UPFrCharAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GSTAmount", Global.System.Data.SqlDbType.Decimal, 9, "GSTAmount") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommRate", Global.System.Data.SqlDbType.Float, 8, "BaseCommRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommAmt", Global.System.Data.SqlDbType.Decimal, 9, "BaseCommAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BankChargesAmt", Global.System.Data.SqlDbType.Decimal, 9, "BankChargesAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CpgUpFrAmt", Global.System.Data.SqlDbType.Decimal, 9, "CpgUpFrAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CpgCommAmt", Global.System.Data.SqlDbType.Decimal, 9, "CpgCommAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UpfrontRebate", Global.System.Data.SqlDbType.Decimal, 9, "UpfrontRebate") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CommAdj", Global.System.Data.SqlDbType.Decimal, 9, "CommAdj") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NetProceed", Global.System.Data.SqlDbType.Decimal, 9, "NetProceed") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ServiceFee", Global.System.Data.SqlDbType.Decimal, 9, "ServiceFee") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EffectiveCancelPrice", Global.System.Data.SqlDbType.Decimal, 9, "EffectiveCancelPrice") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleReconKey", Global.System.Data.SqlDbType.NVarChar, 50, "SettleReconKey"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleFlag", Global.System.Data.SqlDbType.SmallInt, 2, "SettleFlag"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReversalFlag", Global.System.Data.SqlDbType.Int, 4, "ReversalFlag"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RevBy", Global.System.Data.SqlDbType.NVarChar, 50, "RevBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CummUnitForRedeem", Global.System.Data.SqlDbType.Decimal, 9, "CummUnitForRedeem") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThirdPartyRefId", Global.System.Data.SqlDbType.NVarChar, 50, "ThirdPartyRefId"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EPFTransactionCode", Global.System.Data.SqlDbType.NVarChar, 10, "EPFTransactionCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReleaseControl", Global.System.Data.SqlDbType.NVarChar, 2, "ReleaseControl"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BankAccountNo", Global.System.Data.SqlDbType.NVarChar, 20, "BankAccountNo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RollCost", Global.System.Data.SqlDbType.Bit, 1, "RollCost"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qMasterID", Global.System.Data.SqlDbType.NVarChar, 50, "qMasterID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistTaxableInc", Global.System.Data.SqlDbType.Decimal, 9, "DistTaxableInc") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistLocalTax", Global.System.Data.SqlDbType.Decimal, 9, "DistLocalTax") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistForeignTax", Global.System.Data.SqlDbType.Decimal, 9, "DistForeignTax") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistNonAllowExp", Global.System.Data.SqlDbType.Decimal, 9, "DistNonAllowExp") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistNonTaxableInc", Global.System.Data.SqlDbType.Decimal, 9, "DistNonTaxableInc") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistDE", Global.System.Data.SqlDbType.Decimal, 9, "DistDE") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Remarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "Remarks"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistUnits", Global.System.Data.SqlDbType.Decimal, 9, "DistUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistWTHTax", Global.System.Data.SqlDbType.Decimal, 9, "DistWTHTax") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@HWM", Global.System.Data.SqlDbType.Float, 8, "HWM"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[UnitTrn] SET [qTranID] = @qTranID, [qOrderID] = @qOrderID, [qSettleID] = @qS"& _ 
+                "M)", New String() {"qTranID", "qOrderID", "qSettleID", "qChargeCode", "qCampaignCode", "qPlanCode", "AccDate", "ValueDate", "PayDate", "RevDate", "qTrnCode", "qFundCode", "qAccountCode", "qAgentCode", "qEventID", "TransCost", "TranUnits", "CumUnits", "TranrPrice", "GrossProceed", "UPFrCharRate", "UPFrCharAmt", "GSTAmount", "BaseCommRate", "BaseCommAmt", "BankChargesAmt", "CpgUpFrAmt", "CpgCommAmt", "UpfrontRebate", "CommAdj", "NetProceed", "ServiceFee", "EffectiveCancelPrice", "SettleReconKey", "SettleFlag", "ReversalFlag", "RevBy", "LastKeyInBy", "LastKeyInDate", "CummUnitForRedeem", "ThirdPartyRefId", "EPFTransactionCode", "ReleaseControl", "BankAccountNo", "RollCost", "qMasterID", "DistTaxableInc", "DistLocalTax", "DistForeignTax", "DistNonAllowExp", "DistNonTaxableInc", "DistDE", "Remarks", "DistUnits", "DistWTHTax", "HWM"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitTrn] SET [qTranID] = @qTranID, [qOrderID] = @qOrderID, [qSettleID] = @qS"& _ 
                 "ettleID, [qChargeCode] = @qChargeCode, [qCampaignCode] = @qCampaignCode, [qPlanCode] = @qP"& _ 
                 "lanCode, [AccDate] = @AccDate, [ValueDate] = @ValueDate, [PayDate] = @PayDate, [RevDate] ="& _ 
                 " @RevDate, [qTrnCode] = @qTrnCode, [qFundCode] = @qFundCode, [qAccountCode] = @qAccountCod"& _ 
@@ -168,65 +103,7 @@ Namespace dsTransactionTableAdapters
                 "qMasterID] = @qMasterID, [DistTaxableInc] = @DistTaxableInc, [DistLocalTax] = @DistLocalTa"& _ 
                 "x, [DistForeignTax] = @DistForeignTax, [DistNonAllowExp] = @DistNonAllowExp, [DistNonTaxab"& _ 
                 "leInc] = @DistNonTaxableInc, [DistDE] = @DistDE, [Remarks] = @Remarks, [DistUnits] = @Dist"& _ 
-                "Units, [DistWTHTax] = @DistWTHTax, [HWM] = @HWM WHERE (([qTranID] = @Original_qTranID))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTranID", Global.System.Data.SqlDbType.NVarChar, 19, "qTranID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qOrderID", Global.System.Data.SqlDbType.NVarChar, 15, "qOrderID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qSettleID", Global.System.Data.SqlDbType.NVarChar, 19, "qSettleID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qChargeCode", Global.System.Data.SqlDbType.NVarChar, 5, "qChargeCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCampaignCode", Global.System.Data.SqlDbType.NVarChar, 15, "qCampaignCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPlanCode", Global.System.Data.SqlDbType.NVarChar, 15, "qPlanCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDate", Global.System.Data.SqlDbType.DateTime, 8, "AccDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PayDate", Global.System.Data.SqlDbType.DateTime, 8, "PayDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RevDate", Global.System.Data.SqlDbType.DateTime, 8, "RevDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTrnCode", Global.System.Data.SqlDbType.NVarChar, 5, "qTrnCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qEventID", Global.System.Data.SqlDbType.NVarChar, 15, "qEventID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TransCost", Global.System.Data.SqlDbType.Decimal, 9, "TransCost") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TranUnits", Global.System.Data.SqlDbType.Decimal, 9, "TranUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CumUnits", Global.System.Data.SqlDbType.Decimal, 9, "CumUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TranrPrice", Global.System.Data.SqlDbType.Float, 8, "TranrPrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossProceed", Global.System.Data.SqlDbType.Decimal, 9, "GrossProceed") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharRate", Global.System.Data.SqlDbType.Float, 8, "UPFrCharRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharAmt", Global.System.Data.SqlDbType.Decimal, 9, "UPFrCharAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GSTAmount", Global.System.Data.SqlDbType.Decimal, 9, "GSTAmount") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommRate", Global.System.Data.SqlDbType.Float, 8, "BaseCommRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommAmt", Global.System.Data.SqlDbType.Decimal, 9, "BaseCommAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BankChargesAmt", Global.System.Data.SqlDbType.Decimal, 9, "BankChargesAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CpgUpFrAmt", Global.System.Data.SqlDbType.Decimal, 9, "CpgUpFrAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CpgCommAmt", Global.System.Data.SqlDbType.Decimal, 9, "CpgCommAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UpfrontRebate", Global.System.Data.SqlDbType.Decimal, 9, "UpfrontRebate") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CommAdj", Global.System.Data.SqlDbType.Decimal, 9, "CommAdj") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NetProceed", Global.System.Data.SqlDbType.Decimal, 9, "NetProceed") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ServiceFee", Global.System.Data.SqlDbType.Decimal, 9, "ServiceFee") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EffectiveCancelPrice", Global.System.Data.SqlDbType.Decimal, 9, "EffectiveCancelPrice") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleReconKey", Global.System.Data.SqlDbType.NVarChar, 50, "SettleReconKey"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleFlag", Global.System.Data.SqlDbType.SmallInt, 2, "SettleFlag"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReversalFlag", Global.System.Data.SqlDbType.Int, 4, "ReversalFlag"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RevBy", Global.System.Data.SqlDbType.NVarChar, 50, "RevBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CummUnitForRedeem", Global.System.Data.SqlDbType.Decimal, 9, "CummUnitForRedeem") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThirdPartyRefId", Global.System.Data.SqlDbType.NVarChar, 50, "ThirdPartyRefId"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EPFTransactionCode", Global.System.Data.SqlDbType.NVarChar, 10, "EPFTransactionCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReleaseControl", Global.System.Data.SqlDbType.NVarChar, 2, "ReleaseControl"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BankAccountNo", Global.System.Data.SqlDbType.NVarChar, 20, "BankAccountNo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RollCost", Global.System.Data.SqlDbType.Bit, 1, "RollCost"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qMasterID", Global.System.Data.SqlDbType.NVarChar, 50, "qMasterID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistTaxableInc", Global.System.Data.SqlDbType.Decimal, 9, "DistTaxableInc") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistLocalTax", Global.System.Data.SqlDbType.Decimal, 9, "DistLocalTax") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistForeignTax", Global.System.Data.SqlDbType.Decimal, 9, "DistForeignTax") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistNonAllowExp", Global.System.Data.SqlDbType.Decimal, 9, "DistNonAllowExp") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistNonTaxableInc", Global.System.Data.SqlDbType.Decimal, 9, "DistNonTaxableInc") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistDE", Global.System.Data.SqlDbType.Decimal, 9, "DistDE") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Remarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "Remarks"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistUnits", Global.System.Data.SqlDbType.Decimal, 9, "DistUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistWTHTax", Global.System.Data.SqlDbType.Decimal, 9, "DistWTHTax") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@HWM", Global.System.Data.SqlDbType.Float, 8, "HWM"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qTranID", Global.System.Data.SqlDbType.NVarChar, 19, Global.System.Data.ParameterDirection.Input, 0, 0, "qTranID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "Units, [DistWTHTax] = @DistWTHTax, [HWM] = @HWM WHERE (([qTranID] = @Original_qTranID))", New String() {"qTranID", "qOrderID", "qSettleID", "qChargeCode", "qCampaignCode", "qPlanCode", "AccDate", "ValueDate", "PayDate", "RevDate", "qTrnCode", "qFundCode", "qAccountCode", "qAgentCode", "qEventID", "TransCost", "TranUnits", "CumUnits", "TranrPrice", "GrossProceed", "UPFrCharRate", "UPFrCharAmt", "GSTAmount", "BaseCommRate", "BaseCommAmt", "BankChargesAmt", "CpgUpFrAmt", "CpgCommAmt", "UpfrontRebate", "CommAdj", "NetProceed", "ServiceFee", "EffectiveCancelPrice", "SettleReconKey", "SettleFlag", "ReversalFlag", "RevBy", "LastKeyInBy", "LastKeyInDate", "CummUnitForRedeem", "ThirdPartyRefId", "EPFTransactionCode", "ReleaseControl", "BankAccountNo", "RollCost", "qMasterID", "DistTaxableInc", "DistLocalTax", "DistForeignTax", "DistNonAllowExp", "DistNonTaxableInc", "DistDE", "Remarks", "DistUnits", "DistWTHTax", "HWM"}, New String() {"qTranID"})
         End Sub
         
         Private Sub InitConnection()
@@ -506,14 +383,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "UnitOrder"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[UnitOrder] WHERE (([qOrderID] = @Original_qOrderID))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qOrderID", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qOrderID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[UnitOrder] ([qOrderID], [TradeDate], [ValueDate], [qTrnCode], [qFundCod"& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitOrder] WHERE (([qOrderID] = @Original_qOrderID))", New String() {}, New String() {"qOrderID"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitOrder] ([qOrderID], [TradeDate], [ValueDate], [qTrnCode], [qFundCod"& _ 
                 "e], [qAccountCode], [qAgentCode], [qPlanCode], [qChargecode], [qCampaignCode], [ExpSettleD"& _ 
                 "ate], [ActSettleDate], [SettleMethod], [SettleFlag], [BankAccountNo], [SettleReconKey], [O"& _ 
                 "rderUnits], [OrderPrice], [GrossProceed], [UPFrCharRate], [UPFrCharAmt], [GSTAmount], [Bas"& _ 
@@ -528,56 +399,8 @@ Namespace dsTransactionTableAdapters
                 " @CpgUpFrAmt, @CpgCommAmt, @UpfrontRebate, @CommAdj, @NetProceed, @Status, @ThirdPartyRefI"& _ 
                 "d, @EPFTransactionCode, @ReleaseControl, @Remarks, @BreachFlag, @BreachDesc, @ApprovalRema"& _ 
                 "rks, @FullRedemption, @LastCancelBy, @LastCancelDate, @LastKeyInBy, @LastKeyInDate, @LastA"& _ 
-                "pprovedBy, @LastApprovedDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qOrderID", Global.System.Data.SqlDbType.NVarChar, 15, "qOrderID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TradeDate", Global.System.Data.SqlDbType.DateTime, 8, "TradeDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTrnCode", Global.System.Data.SqlDbType.NVarChar, 5, "qTrnCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPlanCode", Global.System.Data.SqlDbType.NVarChar, 15, "qPlanCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qChargecode", Global.System.Data.SqlDbType.NVarChar, 5, "qChargecode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCampaignCode", Global.System.Data.SqlDbType.NVarChar, 15, "qCampaignCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ExpSettleDate", Global.System.Data.SqlDbType.DateTime, 8, "ExpSettleDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ActSettleDate", Global.System.Data.SqlDbType.DateTime, 8, "ActSettleDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleMethod", Global.System.Data.SqlDbType.NVarChar, 2, "SettleMethod"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleFlag", Global.System.Data.SqlDbType.SmallInt, 2, "SettleFlag"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BankAccountNo", Global.System.Data.SqlDbType.NVarChar, 20, "BankAccountNo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleReconKey", Global.System.Data.SqlDbType.NVarChar, 50, "SettleReconKey"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@OrderUnits", Global.System.Data.SqlDbType.Decimal, 9, "OrderUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@OrderPrice", Global.System.Data.SqlDbType.Float, 8, "OrderPrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossProceed", Global.System.Data.SqlDbType.Decimal, 9, "GrossProceed") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharRate", Global.System.Data.SqlDbType.Float, 8, "UPFrCharRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharAmt", Global.System.Data.SqlDbType.Decimal, 9, "UPFrCharAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GSTAmount", Global.System.Data.SqlDbType.Decimal, 9, "GSTAmount") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommRate", Global.System.Data.SqlDbType.Float, 8, "BaseCommRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommAmt", Global.System.Data.SqlDbType.Decimal, 9, "BaseCommAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BankChargesAmt", Global.System.Data.SqlDbType.Decimal, 9, "BankChargesAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CpgUpFrAmt", Global.System.Data.SqlDbType.Decimal, 9, "CpgUpFrAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CpgCommAmt", Global.System.Data.SqlDbType.Decimal, 9, "CpgCommAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UpfrontRebate", Global.System.Data.SqlDbType.Decimal, 9, "UpfrontRebate") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CommAdj", Global.System.Data.SqlDbType.Decimal, 9, "CommAdj") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NetProceed", Global.System.Data.SqlDbType.Decimal, 9, "NetProceed") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Status", Global.System.Data.SqlDbType.NVarChar, 3, "Status"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThirdPartyRefId", Global.System.Data.SqlDbType.NVarChar, 50, "ThirdPartyRefId"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EPFTransactionCode", Global.System.Data.SqlDbType.NVarChar, 10, "EPFTransactionCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReleaseControl", Global.System.Data.SqlDbType.NVarChar, 2, "ReleaseControl"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Remarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "Remarks"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BreachFlag", Global.System.Data.SqlDbType.SmallInt, 2, "BreachFlag"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BreachDesc", Global.System.Data.SqlDbType.NVarChar, 2147483647, "BreachDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ApprovalRemarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "ApprovalRemarks"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FullRedemption", Global.System.Data.SqlDbType.Bit, 1, "FullRedemption"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastCancelBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelDate", Global.System.Data.SqlDbType.DateTime, 8, "LastCancelDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastApprovedBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedDate", Global.System.Data.SqlDbType.DateTime, 8, "LastApprovedDate"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[UnitOrder] SET [qOrderID] = @qOrderID, [TradeDate] = @TradeDate, [ValueDate]"& _ 
+                "pprovedBy, @LastApprovedDate)", New String() {"qOrderID", "TradeDate", "ValueDate", "qTrnCode", "qFundCode", "qAccountCode", "qAgentCode", "qPlanCode", "qChargecode", "qCampaignCode", "ExpSettleDate", "ActSettleDate", "SettleMethod", "SettleFlag", "BankAccountNo", "SettleReconKey", "OrderUnits", "OrderPrice", "GrossProceed", "UPFrCharRate", "UPFrCharAmt", "GSTAmount", "BaseCommRate", "BaseCommAmt", "BankChargesAmt", "CpgUpFrAmt", "CpgCommAmt", "UpfrontRebate", "CommAdj", "NetProceed", "Status", "ThirdPartyRefId", "EPFTransactionCode", "ReleaseControl", "Remarks", "BreachFlag", "BreachDesc", "ApprovalRemarks", "FullRedemption", "LastCancelBy", "LastCancelDate", "LastKeyInBy", "LastKeyInDate", "LastApprovedBy", "LastApprovedDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitOrder] SET [qOrderID] = @qOrderID, [TradeDate] = @TradeDate, [ValueDate]"& _ 
                 " = @ValueDate, [qTrnCode] = @qTrnCode, [qFundCode] = @qFundCode, [qAccountCode] = @qAccoun"& _ 
                 "tCode, [qAgentCode] = @qAgentCode, [qPlanCode] = @qPlanCode, [qChargecode] = @qChargecode,"& _ 
                 " [qCampaignCode] = @qCampaignCode, [ExpSettleDate] = @ExpSettleDate, [ActSettleDate] = @Ac"& _ 
@@ -593,54 +416,7 @@ Namespace dsTransactionTableAdapters
                 " [FullRedemption] = @FullRedemption, [LastCancelBy] = @LastCancelBy, [LastCancelDate] = @L"& _ 
                 "astCancelDate, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate, [LastApprov"& _ 
                 "edBy] = @LastApprovedBy, [LastApprovedDate] = @LastApprovedDate WHERE (([qOrderID] = @Orig"& _ 
-                "inal_qOrderID))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qOrderID", Global.System.Data.SqlDbType.NVarChar, 15, "qOrderID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TradeDate", Global.System.Data.SqlDbType.DateTime, 8, "TradeDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTrnCode", Global.System.Data.SqlDbType.NVarChar, 5, "qTrnCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qPlanCode", Global.System.Data.SqlDbType.NVarChar, 15, "qPlanCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qChargecode", Global.System.Data.SqlDbType.NVarChar, 5, "qChargecode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qCampaignCode", Global.System.Data.SqlDbType.NVarChar, 15, "qCampaignCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ExpSettleDate", Global.System.Data.SqlDbType.DateTime, 8, "ExpSettleDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ActSettleDate", Global.System.Data.SqlDbType.DateTime, 8, "ActSettleDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleMethod", Global.System.Data.SqlDbType.NVarChar, 2, "SettleMethod"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleFlag", Global.System.Data.SqlDbType.SmallInt, 2, "SettleFlag"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BankAccountNo", Global.System.Data.SqlDbType.NVarChar, 20, "BankAccountNo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleReconKey", Global.System.Data.SqlDbType.NVarChar, 50, "SettleReconKey"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@OrderUnits", Global.System.Data.SqlDbType.Decimal, 9, "OrderUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@OrderPrice", Global.System.Data.SqlDbType.Float, 8, "OrderPrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossProceed", Global.System.Data.SqlDbType.Decimal, 9, "GrossProceed") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharRate", Global.System.Data.SqlDbType.Float, 8, "UPFrCharRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharAmt", Global.System.Data.SqlDbType.Decimal, 9, "UPFrCharAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GSTAmount", Global.System.Data.SqlDbType.Decimal, 9, "GSTAmount") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommRate", Global.System.Data.SqlDbType.Float, 8, "BaseCommRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommAmt", Global.System.Data.SqlDbType.Decimal, 9, "BaseCommAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BankChargesAmt", Global.System.Data.SqlDbType.Decimal, 9, "BankChargesAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CpgUpFrAmt", Global.System.Data.SqlDbType.Decimal, 9, "CpgUpFrAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CpgCommAmt", Global.System.Data.SqlDbType.Decimal, 9, "CpgCommAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UpfrontRebate", Global.System.Data.SqlDbType.Decimal, 9, "UpfrontRebate") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CommAdj", Global.System.Data.SqlDbType.Decimal, 9, "CommAdj") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NetProceed", Global.System.Data.SqlDbType.Decimal, 9, "NetProceed") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Status", Global.System.Data.SqlDbType.NVarChar, 3, "Status"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ThirdPartyRefId", Global.System.Data.SqlDbType.NVarChar, 50, "ThirdPartyRefId"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EPFTransactionCode", Global.System.Data.SqlDbType.NVarChar, 10, "EPFTransactionCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReleaseControl", Global.System.Data.SqlDbType.NVarChar, 2, "ReleaseControl"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Remarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "Remarks"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BreachFlag", Global.System.Data.SqlDbType.SmallInt, 2, "BreachFlag"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BreachDesc", Global.System.Data.SqlDbType.NVarChar, 2147483647, "BreachDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ApprovalRemarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "ApprovalRemarks"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FullRedemption", Global.System.Data.SqlDbType.Bit, 1, "FullRedemption"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastCancelBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelDate", Global.System.Data.SqlDbType.DateTime, 8, "LastCancelDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastApprovedBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedDate", Global.System.Data.SqlDbType.DateTime, 8, "LastApprovedDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qOrderID", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qOrderID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "inal_qOrderID))", New String() {"qOrderID", "TradeDate", "ValueDate", "qTrnCode", "qFundCode", "qAccountCode", "qAgentCode", "qPlanCode", "qChargecode", "qCampaignCode", "ExpSettleDate", "ActSettleDate", "SettleMethod", "SettleFlag", "BankAccountNo", "SettleReconKey", "OrderUnits", "OrderPrice", "GrossProceed", "UPFrCharRate", "UPFrCharAmt", "GSTAmount", "BaseCommRate", "BaseCommAmt", "BankChargesAmt", "CpgUpFrAmt", "CpgCommAmt", "UpfrontRebate", "CommAdj", "NetProceed", "Status", "ThirdPartyRefId", "EPFTransactionCode", "ReleaseControl", "Remarks", "BreachFlag", "BreachDesc", "ApprovalRemarks", "FullRedemption", "LastCancelBy", "LastCancelDate", "LastKeyInBy", "LastKeyInDate", "LastApprovedBy", "LastApprovedDate"}, New String() {"qOrderID"})
         End Sub
         
         Private Sub InitConnection()
@@ -841,50 +617,16 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "SwitchPadWrk"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[SwitchPadWrk] WHERE (([qSwitchID] = @Original_qSwitchID))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qSwitchID", Global.System.Data.SqlDbType.NVarChar, 19, Global.System.Data.ParameterDirection.Input, 0, 0, "qSwitchID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[SwitchPadWrk] ([qSwitchID], [qAccountCode], [qAgentCode], [qFundFrom], "& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[SwitchPadWrk] WHERE (([qSwitchID] = @Original_qSwitchID))", New String() {}, New String() {"qSwitchID"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[SwitchPadWrk] ([qSwitchID], [qAccountCode], [qAgentCode], [qFundFrom], "& _ 
                 "[qFundTo], [ValueDate], [ValueDateTo], [AccDate], [AccDateTo], [SettleDate], [SettleDateTo"& _ 
                 "], [UnitFrom], [UnitTo], [ValueFrom], [SwitchFee], [UPFrCharRate], [BaseCommRate], [FullSw"& _ 
                 "itch], [status], [statusTo], [Remarks], [LastApprovedBy], [LastApprovedDate], [LastCancelB"& _ 
                 "y], [LastCancelDate]) VALUES (@qSwitchID, @qAccountCode, @qAgentCode, @qFundFrom, @qFundTo"& _ 
                 ", @ValueDate, @ValueDateTo, @AccDate, @AccDateTo, @SettleDate, @SettleDateTo, @UnitFrom, @"& _ 
                 "UnitTo, @ValueFrom, @SwitchFee, @UPFrCharRate, @BaseCommRate, @FullSwitch, @status, @statu"& _ 
-                "sTo, @Remarks, @LastApprovedBy, @LastApprovedDate, @LastCancelBy, @LastCancelDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qSwitchID", Global.System.Data.SqlDbType.NVarChar, 19, "qSwitchID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundFrom", Global.System.Data.SqlDbType.NVarChar, 15, "qFundFrom"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundTo", Global.System.Data.SqlDbType.NVarChar, 15, "qFundTo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDateTo", Global.System.Data.SqlDbType.DateTime, 8, "ValueDateTo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDate", Global.System.Data.SqlDbType.DateTime, 8, "AccDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDateTo", Global.System.Data.SqlDbType.DateTime, 8, "AccDateTo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleDate", Global.System.Data.SqlDbType.DateTime, 8, "SettleDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleDateTo", Global.System.Data.SqlDbType.DateTime, 8, "SettleDateTo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitFrom", Global.System.Data.SqlDbType.Decimal, 9, "UnitFrom") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitTo", Global.System.Data.SqlDbType.Decimal, 9, "UnitTo") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueFrom", Global.System.Data.SqlDbType.Decimal, 9, "ValueFrom") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SwitchFee", Global.System.Data.SqlDbType.Decimal, 9, "SwitchFee") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharRate", Global.System.Data.SqlDbType.Float, 8, "UPFrCharRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommRate", Global.System.Data.SqlDbType.Float, 8, "BaseCommRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FullSwitch", Global.System.Data.SqlDbType.Bit, 1, "FullSwitch"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@status", Global.System.Data.SqlDbType.NVarChar, 3, "status"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@statusTo", Global.System.Data.SqlDbType.NVarChar, 3, "statusTo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Remarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "Remarks"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastApprovedBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedDate", Global.System.Data.SqlDbType.DateTime, 8, "LastApprovedDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastCancelBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelDate", Global.System.Data.SqlDbType.DateTime, 8, "LastCancelDate"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[SwitchPadWrk] SET [qSwitchID] = @qSwitchID, [qAccountCode] = @qAccountCode, "& _ 
+                "sTo, @Remarks, @LastApprovedBy, @LastApprovedDate, @LastCancelBy, @LastCancelDate)", New String() {"qSwitchID", "qAccountCode", "qAgentCode", "qFundFrom", "qFundTo", "ValueDate", "ValueDateTo", "AccDate", "AccDateTo", "SettleDate", "SettleDateTo", "UnitFrom", "UnitTo", "ValueFrom", "SwitchFee", "UPFrCharRate", "BaseCommRate", "FullSwitch", "status", "statusTo", "Remarks", "LastApprovedBy", "LastApprovedDate", "LastCancelBy", "LastCancelDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[SwitchPadWrk] SET [qSwitchID] = @qSwitchID, [qAccountCode] = @qAccountCode, "& _ 
                 "[qAgentCode] = @qAgentCode, [qFundFrom] = @qFundFrom, [qFundTo] = @qFundTo, [ValueDate] = "& _ 
                 "@ValueDate, [ValueDateTo] = @ValueDateTo, [AccDate] = @AccDate, [AccDateTo] = @AccDateTo, "& _ 
                 "[SettleDate] = @SettleDate, [SettleDateTo] = @SettleDateTo, [UnitFrom] = @UnitFrom, [UnitT"& _ 
@@ -892,34 +634,7 @@ Namespace dsTransactionTableAdapters
                 "arRate, [BaseCommRate] = @BaseCommRate, [FullSwitch] = @FullSwitch, [status] = @status, [s"& _ 
                 "tatusTo] = @statusTo, [Remarks] = @Remarks, [LastApprovedBy] = @LastApprovedBy, [LastAppro"& _ 
                 "vedDate] = @LastApprovedDate, [LastCancelBy] = @LastCancelBy, [LastCancelDate] = @LastCanc"& _ 
-                "elDate WHERE (([qSwitchID] = @Original_qSwitchID))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qSwitchID", Global.System.Data.SqlDbType.NVarChar, 19, "qSwitchID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundFrom", Global.System.Data.SqlDbType.NVarChar, 15, "qFundFrom"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundTo", Global.System.Data.SqlDbType.NVarChar, 15, "qFundTo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDateTo", Global.System.Data.SqlDbType.DateTime, 8, "ValueDateTo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDate", Global.System.Data.SqlDbType.DateTime, 8, "AccDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDateTo", Global.System.Data.SqlDbType.DateTime, 8, "AccDateTo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleDate", Global.System.Data.SqlDbType.DateTime, 8, "SettleDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleDateTo", Global.System.Data.SqlDbType.DateTime, 8, "SettleDateTo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitFrom", Global.System.Data.SqlDbType.Decimal, 9, "UnitFrom") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitTo", Global.System.Data.SqlDbType.Decimal, 9, "UnitTo") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueFrom", Global.System.Data.SqlDbType.Decimal, 9, "ValueFrom") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SwitchFee", Global.System.Data.SqlDbType.Decimal, 9, "SwitchFee") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UPFrCharRate", Global.System.Data.SqlDbType.Float, 8, "UPFrCharRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaseCommRate", Global.System.Data.SqlDbType.Float, 8, "BaseCommRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FullSwitch", Global.System.Data.SqlDbType.Bit, 1, "FullSwitch"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@status", Global.System.Data.SqlDbType.NVarChar, 3, "status"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@statusTo", Global.System.Data.SqlDbType.NVarChar, 3, "statusTo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Remarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "Remarks"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastApprovedBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedDate", Global.System.Data.SqlDbType.DateTime, 8, "LastApprovedDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastCancelBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelDate", Global.System.Data.SqlDbType.DateTime, 8, "LastCancelDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qSwitchID", Global.System.Data.SqlDbType.NVarChar, 19, Global.System.Data.ParameterDirection.Input, 0, 0, "qSwitchID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "elDate WHERE (([qSwitchID] = @Original_qSwitchID))", New String() {"qSwitchID", "qAccountCode", "qAgentCode", "qFundFrom", "qFundTo", "ValueDate", "ValueDateTo", "AccDate", "AccDateTo", "SettleDate", "SettleDateTo", "UnitFrom", "UnitTo", "ValueFrom", "SwitchFee", "UPFrCharRate", "BaseCommRate", "FullSwitch", "status", "statusTo", "Remarks", "LastApprovedBy", "LastApprovedDate", "LastCancelBy", "LastCancelDate"}, New String() {"qSwitchID"})
         End Sub
         
         Private Sub InitConnection()
@@ -1238,69 +953,20 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "TransferPad"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[TransferPad] WHERE (([qTranID] = @Original_qTranID))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qTranID", Global.System.Data.SqlDbType.NVarChar, 19, Global.System.Data.ParameterDirection.Input, 0, 0, "qTranID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[TransferPad] ([qTranID], [qFundCode], [AccountFrom], [AgentFrom], [Acco"& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[TransferPad] WHERE (([qTranID] = @Original_qTranID))", New String() {}, New String() {"qTranID"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[TransferPad] ([qTranID], [qFundCode], [AccountFrom], [AgentFrom], [Acco"& _ 
                 "untTo], [AgentTo], [ValueDate], [AccDate], [Units], [Value], [TransferFee], [FullTransfer]"& _ 
                 ", [ExcludeCost], [status], [Remarks], [LastApprovedBy], [LastApprovedDate], [LastCancelBy]"& _ 
                 ", [LastCancelDate]) VALUES (@qTranID, @qFundCode, @AccountFrom, @AgentFrom, @AccountTo, @A"& _ 
                 "gentTo, @ValueDate, @AccDate, @Units, @Value, @TransferFee, @FullTransfer, @ExcludeCost, @"& _ 
-                "status, @Remarks, @LastApprovedBy, @LastApprovedDate, @LastCancelBy, @LastCancelDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTranID", Global.System.Data.SqlDbType.NVarChar, 19, "qTranID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccountFrom", Global.System.Data.SqlDbType.NVarChar, 15, "AccountFrom"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AgentFrom", Global.System.Data.SqlDbType.NVarChar, 15, "AgentFrom"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccountTo", Global.System.Data.SqlDbType.NVarChar, 15, "AccountTo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AgentTo", Global.System.Data.SqlDbType.NVarChar, 15, "AgentTo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDate", Global.System.Data.SqlDbType.DateTime, 8, "AccDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Units", Global.System.Data.SqlDbType.Decimal, 9, "Units") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Value", Global.System.Data.SqlDbType.Decimal, 9, "Value") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TransferFee", Global.System.Data.SqlDbType.Decimal, 9, "TransferFee") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FullTransfer", Global.System.Data.SqlDbType.Bit, 1, "FullTransfer"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ExcludeCost", Global.System.Data.SqlDbType.Bit, 1, "ExcludeCost"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@status", Global.System.Data.SqlDbType.NVarChar, 3, "status"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Remarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "Remarks"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastApprovedBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedDate", Global.System.Data.SqlDbType.DateTime, 8, "LastApprovedDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastCancelBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelDate", Global.System.Data.SqlDbType.DateTime, 8, "LastCancelDate"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[TransferPad] SET [qTranID] = @qTranID, [qFundCode] = @qFundCode, [AccountFro"& _ 
+                "status, @Remarks, @LastApprovedBy, @LastApprovedDate, @LastCancelBy, @LastCancelDate)", New String() {"qTranID", "qFundCode", "AccountFrom", "AgentFrom", "AccountTo", "AgentTo", "ValueDate", "AccDate", "Units", "Value", "TransferFee", "FullTransfer", "ExcludeCost", "status", "Remarks", "LastApprovedBy", "LastApprovedDate", "LastCancelBy", "LastCancelDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[TransferPad] SET [qTranID] = @qTranID, [qFundCode] = @qFundCode, [AccountFro"& _ 
                 "m] = @AccountFrom, [AgentFrom] = @AgentFrom, [AccountTo] = @AccountTo, [AgentTo] = @AgentT"& _ 
                 "o, [ValueDate] = @ValueDate, [AccDate] = @AccDate, [Units] = @Units, [Value] = @Value, [Tr"& _ 
                 "ansferFee] = @TransferFee, [FullTransfer] = @FullTransfer, [ExcludeCost] = @ExcludeCost, ["& _ 
                 "status] = @status, [Remarks] = @Remarks, [LastApprovedBy] = @LastApprovedBy, [LastApproved"& _ 
                 "Date] = @LastApprovedDate, [LastCancelBy] = @LastCancelBy, [LastCancelDate] = @LastCancelD"& _ 
-                "ate WHERE (([qTranID] = @Original_qTranID))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTranID", Global.System.Data.SqlDbType.NVarChar, 19, "qTranID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccountFrom", Global.System.Data.SqlDbType.NVarChar, 15, "AccountFrom"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AgentFrom", Global.System.Data.SqlDbType.NVarChar, 15, "AgentFrom"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccountTo", Global.System.Data.SqlDbType.NVarChar, 15, "AccountTo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AgentTo", Global.System.Data.SqlDbType.NVarChar, 15, "AgentTo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDate", Global.System.Data.SqlDbType.DateTime, 8, "AccDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Units", Global.System.Data.SqlDbType.Decimal, 9, "Units") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Value", Global.System.Data.SqlDbType.Decimal, 9, "Value") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TransferFee", Global.System.Data.SqlDbType.Decimal, 9, "TransferFee") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FullTransfer", Global.System.Data.SqlDbType.Bit, 1, "FullTransfer"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ExcludeCost", Global.System.Data.SqlDbType.Bit, 1, "ExcludeCost"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@status", Global.System.Data.SqlDbType.NVarChar, 3, "status"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Remarks", Global.System.Data.SqlDbType.NVarChar, 2147483647, "Remarks"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastApprovedBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedDate", Global.System.Data.SqlDbType.DateTime, 8, "LastApprovedDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastCancelBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastCancelDate", Global.System.Data.SqlDbType.DateTime, 8, "LastCancelDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qTranID", Global.System.Data.SqlDbType.NVarChar, 19, Global.System.Data.ParameterDirection.Input, 0, 0, "qTranID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "ate WHERE (([qTranID] = @Original_qTranID))", New String() {"qTranID", "qFundCode", "AccountFrom", "AgentFrom", "AccountTo", "AgentTo", "ValueDate", "AccDate", "Units", "Value", "TransferFee", "FullTransfer", "ExcludeCost", "status", "Remarks", "LastApprovedBy", "LastApprovedDate", "LastCancelBy", "LastCancelDate"}, New String() {"qTranID"})
         End Sub
         
         Private Sub InitConnection()
@@ -1595,50 +1261,17 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "UnitPricesTrn"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[UnitPricesTrn] WHERE (([qFundCode] = @Original_qFundCode) AND ([ValueDa"& _ 
-                "te] = @Original_ValueDate))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qFundCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ValueDate", Global.System.Data.SqlDbType.DateTime, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "ValueDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[UnitPricesTrn] ([qFundCode], [ValueDate], [BuyPrice], [RedeemPrice], [V"& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitPricesTrn] WHERE (([qFundCode] = @Original_qFundCode) AND ([ValueDa"& _ 
+                "te] = @Original_ValueDate))", New String() {}, New String() {"qFundCode", "ValueDate"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitPricesTrn] ([qFundCode], [ValueDate], [BuyPrice], [RedeemPrice], [V"& _ 
                 "aluePrice], [ValuePrice12D], [HWM], [GrossPerfFeePrice], [LastKeyInBy], [LastKeyInDate]) V"& _ 
                 "ALUES (@qFundCode, @ValueDate, @BuyPrice, @RedeemPrice, @ValuePrice, @ValuePrice12D, @HWM,"& _ 
-                " @GrossPerfFeePrice, @LastKeyInBy, @LastKeyInDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BuyPrice", Global.System.Data.SqlDbType.Float, 8, "BuyPrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RedeemPrice", Global.System.Data.SqlDbType.Float, 8, "RedeemPrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValuePrice", Global.System.Data.SqlDbType.Float, 8, "ValuePrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValuePrice12D", Global.System.Data.SqlDbType.Float, 8, "ValuePrice12D"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@HWM", Global.System.Data.SqlDbType.Float, 8, "HWM"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossPerfFeePrice", Global.System.Data.SqlDbType.Float, 8, "GrossPerfFeePrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[UnitPricesTrn] SET [qFundCode] = @qFundCode, [ValueDate] = @ValueDate, [BuyP"& _ 
+                " @GrossPerfFeePrice, @LastKeyInBy, @LastKeyInDate)", New String() {"qFundCode", "ValueDate", "BuyPrice", "RedeemPrice", "ValuePrice", "ValuePrice12D", "HWM", "GrossPerfFeePrice", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitPricesTrn] SET [qFundCode] = @qFundCode, [ValueDate] = @ValueDate, [BuyP"& _ 
                 "rice] = @BuyPrice, [RedeemPrice] = @RedeemPrice, [ValuePrice] = @ValuePrice, [ValuePrice12"& _ 
                 "D] = @ValuePrice12D, [HWM] = @HWM, [GrossPerfFeePrice] = @GrossPerfFeePrice, [LastKeyInBy]"& _ 
                 " = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE (([qFundCode] = @Original_qFundCod"& _ 
-                "e) AND ([ValueDate] = @Original_ValueDate))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BuyPrice", Global.System.Data.SqlDbType.Float, 8, "BuyPrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RedeemPrice", Global.System.Data.SqlDbType.Float, 8, "RedeemPrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValuePrice", Global.System.Data.SqlDbType.Float, 8, "ValuePrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValuePrice12D", Global.System.Data.SqlDbType.Float, 8, "ValuePrice12D"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@HWM", Global.System.Data.SqlDbType.Float, 8, "HWM"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossPerfFeePrice", Global.System.Data.SqlDbType.Float, 8, "GrossPerfFeePrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qFundCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ValueDate", Global.System.Data.SqlDbType.DateTime, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "ValueDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "e) AND ([ValueDate] = @Original_ValueDate))", New String() {"qFundCode", "ValueDate", "BuyPrice", "RedeemPrice", "ValuePrice", "ValuePrice12D", "HWM", "GrossPerfFeePrice", "LastKeyInBy", "LastKeyInDate"}, New String() {"qFundCode", "ValueDate"})
         End Sub
         
         Private Sub InitConnection()
@@ -2473,32 +2106,13 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "IncomeDistMethodSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[IncomeDistMethodSdf] WHERE (([qAccountCode] = @Original_qAccountCode) A"& _ 
-                "ND ([qFundCode] = @Original_qFundCode))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qAccountCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qFundCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[IncomeDistMethodSdf] ([qAccountCode], [qFundCode], [DistMethod]) VALUES"& _ 
-                " (@qAccountCode, @qFundCode, @DistMethod)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistMethod", Global.System.Data.SqlDbType.NVarChar, 5, "DistMethod"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[IncomeDistMethodSdf] SET [qAccountCode] = @qAccountCode, [qFundCode] = @qFun"& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[IncomeDistMethodSdf] WHERE (([qAccountCode] = @Original_qAccountCode) A"& _ 
+                "ND ([qFundCode] = @Original_qFundCode))", New String() {}, New String() {"qAccountCode", "qFundCode"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[IncomeDistMethodSdf] ([qAccountCode], [qFundCode], [DistMethod]) VALUES"& _ 
+                " (@qAccountCode, @qFundCode, @DistMethod)", New String() {"qAccountCode", "qFundCode", "DistMethod"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[IncomeDistMethodSdf] SET [qAccountCode] = @qAccountCode, [qFundCode] = @qFun"& _ 
                 "dCode, [DistMethod] = @DistMethod WHERE (([qAccountCode] = @Original_qAccountCode) AND ([q"& _ 
-                "FundCode] = @Original_qFundCode))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistMethod", Global.System.Data.SqlDbType.NVarChar, 5, "DistMethod"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qAccountCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qFundCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "FundCode] = @Original_qFundCode))", New String() {"qAccountCode", "qFundCode", "DistMethod"}, New String() {"qAccountCode", "qFundCode"})
         End Sub
         
         Private Sub InitConnection()
@@ -2593,14 +2207,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "IncomeDistributionEvent"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[IncomeDistributionEvent] WHERE (([qEventID] = @Original_qEventID))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qEventID", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qEventID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[IncomeDistributionEvent] ([qEventID], [Description], [DistType], [DistN"& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[IncomeDistributionEvent] WHERE (([qEventID] = @Original_qEventID))", New String() {}, New String() {"qEventID"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[IncomeDistributionEvent] ([qEventID], [Description], [DistType], [DistN"& _ 
                 "o], [qFundCode], [EntitlementDate], [ExDate], [PaymentDate], [ReInvestDate], [GrossDistPer"& _ 
                 "Unit], [DistributionPerUnit], [TotalUnits], [TaxRate], [ReinvestAmt], [DividendEqualizatio"& _ 
                 "n], [TotalDistribution], [TaxableIncome], [LocalTaxation], [ForeignTaxation], [NonAllowabl"& _ 
@@ -2613,47 +2221,8 @@ Namespace dsTransactionTableAdapters
                 "n, @ForeignTaxation, @NonAllowableExp, @NonTaxableInc, @NetDistAmount, @NewUnitPrice, @NAV"& _ 
                 "BeforeDistribution, @WTHTaxRate, @WTHTaxAmt, @ReinvestUnit, @WTHTaxUnit, @Status, @StatusD"& _ 
                 "esc, @LastExecRecCount, @TotalRecords, @LastKeyInBy, @LastKeyInDate, @LastApprovedBy, @Las"& _ 
-                "tApprovedDate)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qEventID", Global.System.Data.SqlDbType.NVarChar, 15, "qEventID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistType", Global.System.Data.SqlDbType.NVarChar, 50, "DistType"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistNo", Global.System.Data.SqlDbType.Int, 4, "DistNo"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EntitlementDate", Global.System.Data.SqlDbType.DateTime, 8, "EntitlementDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ExDate", Global.System.Data.SqlDbType.DateTime, 8, "ExDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PaymentDate", Global.System.Data.SqlDbType.DateTime, 8, "PaymentDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReInvestDate", Global.System.Data.SqlDbType.DateTime, 8, "ReInvestDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossDistPerUnit", Global.System.Data.SqlDbType.Float, 8, "GrossDistPerUnit"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistributionPerUnit", Global.System.Data.SqlDbType.Float, 8, "DistributionPerUnit"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TotalUnits", Global.System.Data.SqlDbType.Decimal, 9, "TotalUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TaxRate", Global.System.Data.SqlDbType.Float, 8, "TaxRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReinvestAmt", Global.System.Data.SqlDbType.Decimal, 9, "ReinvestAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DividendEqualization", Global.System.Data.SqlDbType.Decimal, 9, "DividendEqualization") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TotalDistribution", Global.System.Data.SqlDbType.Decimal, 9, "TotalDistribution") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TaxableIncome", Global.System.Data.SqlDbType.Decimal, 9, "TaxableIncome") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LocalTaxation", Global.System.Data.SqlDbType.Decimal, 9, "LocalTaxation") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ForeignTaxation", Global.System.Data.SqlDbType.Decimal, 9, "ForeignTaxation") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NonAllowableExp", Global.System.Data.SqlDbType.Decimal, 9, "NonAllowableExp") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NonTaxableInc", Global.System.Data.SqlDbType.Decimal, 9, "NonTaxableInc") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NetDistAmount", Global.System.Data.SqlDbType.Decimal, 9, "NetDistAmount") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NewUnitPrice", Global.System.Data.SqlDbType.Float, 8, "NewUnitPrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NAVBeforeDistribution", Global.System.Data.SqlDbType.Float, 8, "NAVBeforeDistribution"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WTHTaxRate", Global.System.Data.SqlDbType.Float, 8, "WTHTaxRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WTHTaxAmt", Global.System.Data.SqlDbType.Decimal, 9, "WTHTaxAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReinvestUnit", Global.System.Data.SqlDbType.Decimal, 9, "ReinvestUnit") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WTHTaxUnit", Global.System.Data.SqlDbType.Decimal, 9, "WTHTaxUnit") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Status", Global.System.Data.SqlDbType.NVarChar, 5, "Status"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@StatusDesc", Global.System.Data.SqlDbType.NVarChar, 100, "StatusDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastExecRecCount", Global.System.Data.SqlDbType.Decimal, 9, "LastExecRecCount") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TotalRecords", Global.System.Data.SqlDbType.Decimal, 9, "TotalRecords") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastApprovedBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedDate", Global.System.Data.SqlDbType.DateTime, 8, "LastApprovedDate"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[IncomeDistributionEvent] SET [qEventID] = @qEventID, [Description] = @Descri"& _ 
+                "tApprovedDate)", New String() {"qEventID", "Description", "DistType", "DistNo", "qFundCode", "EntitlementDate", "ExDate", "PaymentDate", "ReInvestDate", "GrossDistPerUnit", "DistributionPerUnit", "TotalUnits", "TaxRate", "ReinvestAmt", "DividendEqualization", "TotalDistribution", "TaxableIncome", "LocalTaxation", "ForeignTaxation", "NonAllowableExp", "NonTaxableInc", "NetDistAmount", "NewUnitPrice", "NAVBeforeDistribution", "WTHTaxRate", "WTHTaxAmt", "ReinvestUnit", "WTHTaxUnit", "Status", "StatusDesc", "LastExecRecCount", "TotalRecords", "LastKeyInBy", "LastKeyInDate", "LastApprovedBy", "LastApprovedDate"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[IncomeDistributionEvent] SET [qEventID] = @qEventID, [Description] = @Descri"& _ 
                 "ption, [DistType] = @DistType, [DistNo] = @DistNo, [qFundCode] = @qFundCode, [EntitlementD"& _ 
                 "ate] = @EntitlementDate, [ExDate] = @ExDate, [PaymentDate] = @PaymentDate, [ReInvestDate] "& _ 
                 "= @ReInvestDate, [GrossDistPerUnit] = @GrossDistPerUnit, [DistributionPerUnit] = @Distribu"& _ 
@@ -2666,45 +2235,7 @@ Namespace dsTransactionTableAdapters
                 "Unit] = @ReinvestUnit, [WTHTaxUnit] = @WTHTaxUnit, [Status] = @Status, [StatusDesc] = @Sta"& _ 
                 "tusDesc, [LastExecRecCount] = @LastExecRecCount, [TotalRecords] = @TotalRecords, [LastKeyI"& _ 
                 "nBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate, [LastApprovedBy] = @LastApprovedBy,"& _ 
-                " [LastApprovedDate] = @LastApprovedDate WHERE (([qEventID] = @Original_qEventID))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qEventID", Global.System.Data.SqlDbType.NVarChar, 15, "qEventID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Description", Global.System.Data.SqlDbType.NVarChar, 100, "Description"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistType", Global.System.Data.SqlDbType.NVarChar, 50, "DistType"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistNo", Global.System.Data.SqlDbType.Int, 4, "DistNo"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EntitlementDate", Global.System.Data.SqlDbType.DateTime, 8, "EntitlementDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ExDate", Global.System.Data.SqlDbType.DateTime, 8, "ExDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PaymentDate", Global.System.Data.SqlDbType.DateTime, 8, "PaymentDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReInvestDate", Global.System.Data.SqlDbType.DateTime, 8, "ReInvestDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossDistPerUnit", Global.System.Data.SqlDbType.Float, 8, "GrossDistPerUnit"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DistributionPerUnit", Global.System.Data.SqlDbType.Float, 8, "DistributionPerUnit"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TotalUnits", Global.System.Data.SqlDbType.Decimal, 9, "TotalUnits") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TaxRate", Global.System.Data.SqlDbType.Float, 8, "TaxRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReinvestAmt", Global.System.Data.SqlDbType.Decimal, 9, "ReinvestAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DividendEqualization", Global.System.Data.SqlDbType.Decimal, 9, "DividendEqualization") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TotalDistribution", Global.System.Data.SqlDbType.Decimal, 9, "TotalDistribution") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TaxableIncome", Global.System.Data.SqlDbType.Decimal, 9, "TaxableIncome") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LocalTaxation", Global.System.Data.SqlDbType.Decimal, 9, "LocalTaxation") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ForeignTaxation", Global.System.Data.SqlDbType.Decimal, 9, "ForeignTaxation") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NonAllowableExp", Global.System.Data.SqlDbType.Decimal, 9, "NonAllowableExp") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NonTaxableInc", Global.System.Data.SqlDbType.Decimal, 9, "NonTaxableInc") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NetDistAmount", Global.System.Data.SqlDbType.Decimal, 9, "NetDistAmount") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NewUnitPrice", Global.System.Data.SqlDbType.Float, 8, "NewUnitPrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NAVBeforeDistribution", Global.System.Data.SqlDbType.Float, 8, "NAVBeforeDistribution"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WTHTaxRate", Global.System.Data.SqlDbType.Float, 8, "WTHTaxRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WTHTaxAmt", Global.System.Data.SqlDbType.Decimal, 9, "WTHTaxAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ReinvestUnit", Global.System.Data.SqlDbType.Decimal, 9, "ReinvestUnit") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WTHTaxUnit", Global.System.Data.SqlDbType.Decimal, 9, "WTHTaxUnit") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Status", Global.System.Data.SqlDbType.NVarChar, 5, "Status"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@StatusDesc", Global.System.Data.SqlDbType.NVarChar, 100, "StatusDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastExecRecCount", Global.System.Data.SqlDbType.Decimal, 9, "LastExecRecCount") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TotalRecords", Global.System.Data.SqlDbType.Decimal, 9, "TotalRecords") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastApprovedBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastApprovedDate", Global.System.Data.SqlDbType.DateTime, 8, "LastApprovedDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qEventID", Global.System.Data.SqlDbType.NVarChar, 15, Global.System.Data.ParameterDirection.Input, 0, 0, "qEventID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                " [LastApprovedDate] = @LastApprovedDate WHERE (([qEventID] = @Original_qEventID))", New String() {"qEventID", "Description", "DistType", "DistNo", "qFundCode", "EntitlementDate", "ExDate", "PaymentDate", "ReInvestDate", "GrossDistPerUnit", "DistributionPerUnit", "TotalUnits", "TaxRate", "ReinvestAmt", "DividendEqualization", "TotalDistribution", "TaxableIncome", "LocalTaxation", "ForeignTaxation", "NonAllowableExp", "NonTaxableInc", "NetDistAmount", "NewUnitPrice", "NAVBeforeDistribution", "WTHTaxRate", "WTHTaxAmt", "ReinvestUnit", "WTHTaxUnit", "Status", "StatusDesc", "LastExecRecCount", "TotalRecords", "LastKeyInBy", "LastKeyInDate", "LastApprovedBy", "LastApprovedDate"}, New String() {"qEventID"})
         End Sub
         
         Private Sub InitConnection()
@@ -3833,39 +3364,14 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "TransactionCodeSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[TransactionCodeSdf] WHERE (([qTrnCode] = @Original_qTrnCode))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qTrnCode", Global.System.Data.SqlDbType.NVarChar, 5, Global.System.Data.ParameterDirection.Input, 0, 0, "qTrnCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[TransactionCodeSdf] ([qTrnCode], [TrnDesc], [EPFTrnCode], [EPFTrnCodeRe"& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[TransactionCodeSdf] WHERE (([qTrnCode] = @Original_qTrnCode))", New String() {}, New String() {"qTrnCode"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[TransactionCodeSdf] ([qTrnCode], [TrnDesc], [EPFTrnCode], [EPFTrnCodeRe"& _ 
                 "v], [RunNoPrefix], [LastKeyInDate], [LastKeyInBy]) VALUES (@qTrnCode, @TrnDesc, @EPFTrnCod"& _ 
-                "e, @EPFTrnCodeRev, @RunNoPrefix, @LastKeyInDate, @LastKeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTrnCode", Global.System.Data.SqlDbType.NVarChar, 5, "qTrnCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TrnDesc", Global.System.Data.SqlDbType.NVarChar, 30, "TrnDesc"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EPFTrnCode", Global.System.Data.SqlDbType.NVarChar, 10, "EPFTrnCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EPFTrnCodeRev", Global.System.Data.SqlDbType.NVarChar, 10, "EPFTrnCodeRev"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RunNoPrefix", Global.System.Data.SqlDbType.NVarChar, 5, "RunNoPrefix"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[TransactionCodeSdf] SET [qTrnCode] = @qTrnCode, [TrnDesc] = @TrnDesc, [EPFTr"& _ 
+                "e, @EPFTrnCodeRev, @RunNoPrefix, @LastKeyInDate, @LastKeyInBy)", New String() {"qTrnCode", "TrnDesc", "EPFTrnCode", "EPFTrnCodeRev", "RunNoPrefix", "LastKeyInDate", "LastKeyInBy"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[TransactionCodeSdf] SET [qTrnCode] = @qTrnCode, [TrnDesc] = @TrnDesc, [EPFTr"& _ 
                 "nCode] = @EPFTrnCode, [EPFTrnCodeRev] = @EPFTrnCodeRev, [RunNoPrefix] = @RunNoPrefix, [Las"& _ 
                 "tKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE (([qTrnCode] = @Original_"& _ 
-                "qTrnCode))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qTrnCode", Global.System.Data.SqlDbType.NVarChar, 5, "qTrnCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TrnDesc", Global.System.Data.SqlDbType.NVarChar, 30, "TrnDesc"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EPFTrnCode", Global.System.Data.SqlDbType.NVarChar, 10, "EPFTrnCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EPFTrnCodeRev", Global.System.Data.SqlDbType.NVarChar, 10, "EPFTrnCodeRev"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RunNoPrefix", Global.System.Data.SqlDbType.NVarChar, 5, "RunNoPrefix"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "LastKeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LastKeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "LastKeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qTrnCode", Global.System.Data.SqlDbType.NVarChar, 5, Global.System.Data.ParameterDirection.Input, 0, 0, "qTrnCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "qTrnCode))", New String() {"qTrnCode", "TrnDesc", "EPFTrnCode", "EPFTrnCodeRev", "RunNoPrefix", "LastKeyInDate", "LastKeyInBy"}, New String() {"qTrnCode"})
         End Sub
         
         Private Sub InitConnection()
@@ -4655,14 +4161,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "PerfFeeEqualisationTrn"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.DeleteCommand.Connection = Me.Connection
-            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[PerfFeeEqualisationTrn] WHERE (([qEventID] = @Original_qEventID))"
-            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qEventID", Global.System.Data.SqlDbType.NVarChar, 19, Global.System.Data.ParameterDirection.Input, 0, 0, "qEventID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[PerfFeeEqualisationTrn] ([qEventID], [ValueDate], [AccDate], [qMasterID"& _ 
+            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[PerfFeeEqualisationTrn] WHERE (([qEventID] = @Original_qEventID))", New String() {}, New String() {"qEventID"})
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[PerfFeeEqualisationTrn] ([qEventID], [ValueDate], [AccDate], [qMasterID"& _ 
                 "], [qAccountCode], [qAgentCode], [qFundCode], [Units], [AccountHWM], [FundHWM], [NAVPrice]"& _ 
                 ", [GrossPerfFeePrice], [PerfFeeRate], [HurdleRate], [PerfFeePayable], [HurdlePrice], [Equa"& _ 
                 "lCreditIssue], [EqualCreditLoss], [ContRedemption], [TrueValuePerShare], [EqualCreditAmt],"& _ 
@@ -4672,41 +4172,8 @@ Namespace dsTransactionTableAdapters
                 "VPrice, @GrossPerfFeePrice, @PerfFeeRate, @HurdleRate, @PerfFeePayable, @HurdlePrice, @Equ"& _ 
                 "alCreditIssue, @EqualCreditLoss, @ContRedemption, @TrueValuePerShare, @EqualCreditAmt, @Eq"& _ 
                 "ualCreditUnit, @ContRedeemAmt, @ContRedeemUnit, @RedeemFlag, @UploadFlag, @KeyInBy, @KeyIn"& _ 
-                "Date, @RedeemTrnID, @PerfFeePayableAmt)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qEventID", Global.System.Data.SqlDbType.NVarChar, 19, "qEventID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDate", Global.System.Data.SqlDbType.DateTime, 8, "AccDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qMasterID", Global.System.Data.SqlDbType.NVarChar, 50, "qMasterID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Units", Global.System.Data.SqlDbType.Decimal, 9, "Units") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccountHWM", Global.System.Data.SqlDbType.Float, 8, "AccountHWM"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FundHWM", Global.System.Data.SqlDbType.Float, 8, "FundHWM"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NAVPrice", Global.System.Data.SqlDbType.Float, 8, "NAVPrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossPerfFeePrice", Global.System.Data.SqlDbType.Float, 8, "GrossPerfFeePrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PerfFeeRate", Global.System.Data.SqlDbType.Float, 8, "PerfFeeRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@HurdleRate", Global.System.Data.SqlDbType.Float, 8, "HurdleRate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PerfFeePayable", Global.System.Data.SqlDbType.Float, 8, "PerfFeePayable"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@HurdlePrice", Global.System.Data.SqlDbType.Float, 8, "HurdlePrice"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditIssue", Global.System.Data.SqlDbType.Float, 8, "EqualCreditIssue"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditLoss", Global.System.Data.SqlDbType.Float, 8, "EqualCreditLoss"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedemption", Global.System.Data.SqlDbType.Float, 8, "ContRedemption"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TrueValuePerShare", Global.System.Data.SqlDbType.Float, 8, "TrueValuePerShare"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditAmt", Global.System.Data.SqlDbType.Decimal, 9, "EqualCreditAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditUnit", Global.System.Data.SqlDbType.Decimal, 9, "EqualCreditUnit") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedeemAmt", Global.System.Data.SqlDbType.Decimal, 9, "ContRedeemAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedeemUnit", Global.System.Data.SqlDbType.Decimal, 9, "ContRedeemUnit") With {.Precision = 18, .Scale = 4})
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RedeemFlag", Global.System.Data.SqlDbType.Bit, 1, "RedeemFlag"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UploadFlag", Global.System.Data.SqlDbType.NVarChar, 2, "UploadFlag"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "KeyInBy"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "KeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RedeemTrnID", Global.System.Data.SqlDbType.NVarChar, 19, "RedeemTrnID"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PerfFeePayableAmt", Global.System.Data.SqlDbType.Decimal, 9, "PerfFeePayableAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[PerfFeeEqualisationTrn] SET [qEventID] = @qEventID, [ValueDate] = @ValueDate"& _ 
+                "Date, @RedeemTrnID, @PerfFeePayableAmt)", New String() {"qEventID", "ValueDate", "AccDate", "qMasterID", "qAccountCode", "qAgentCode", "qFundCode", "Units", "AccountHWM", "FundHWM", "NAVPrice", "GrossPerfFeePrice", "PerfFeeRate", "HurdleRate", "PerfFeePayable", "HurdlePrice", "EqualCreditIssue", "EqualCreditLoss", "ContRedemption", "TrueValuePerShare", "EqualCreditAmt", "EqualCreditUnit", "ContRedeemAmt", "ContRedeemUnit", "RedeemFlag", "UploadFlag", "KeyInBy", "KeyInDate", "RedeemTrnID", "PerfFeePayableAmt"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[PerfFeeEqualisationTrn] SET [qEventID] = @qEventID, [ValueDate] = @ValueDate"& _ 
                 ", [AccDate] = @AccDate, [qMasterID] = @qMasterID, [qAccountCode] = @qAccountCode, [qAgentC"& _ 
                 "ode] = @qAgentCode, [qFundCode] = @qFundCode, [Units] = @Units, [AccountHWM] = @AccountHWM"& _ 
                 ", [FundHWM] = @FundHWM, [NAVPrice] = @NAVPrice, [GrossPerfFeePrice] = @GrossPerfFeePrice, "& _ 
@@ -4717,39 +4184,7 @@ Namespace dsTransactionTableAdapters
                 "edeemAmt] = @ContRedeemAmt, [ContRedeemUnit] = @ContRedeemUnit, [RedeemFlag] = @RedeemFlag"& _ 
                 ", [UploadFlag] = @UploadFlag, [KeyInBy] = @KeyInBy, [KeyInDate] = @KeyInDate, [RedeemTrnID"& _ 
                 "] = @RedeemTrnID, [PerfFeePayableAmt] = @PerfFeePayableAmt WHERE (([qEventID] = @Original_"& _ 
-                "qEventID))"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qEventID", Global.System.Data.SqlDbType.NVarChar, 19, "qEventID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ValueDate", Global.System.Data.SqlDbType.DateTime, 8, "ValueDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccDate", Global.System.Data.SqlDbType.DateTime, 8, "AccDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qMasterID", Global.System.Data.SqlDbType.NVarChar, 50, "qMasterID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAccountCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAccountCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qAgentCode", Global.System.Data.SqlDbType.NVarChar, 15, "qAgentCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 15, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Units", Global.System.Data.SqlDbType.Decimal, 9, "Units") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AccountHWM", Global.System.Data.SqlDbType.Float, 8, "AccountHWM"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FundHWM", Global.System.Data.SqlDbType.Float, 8, "FundHWM"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@NAVPrice", Global.System.Data.SqlDbType.Float, 8, "NAVPrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GrossPerfFeePrice", Global.System.Data.SqlDbType.Float, 8, "GrossPerfFeePrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PerfFeeRate", Global.System.Data.SqlDbType.Float, 8, "PerfFeeRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@HurdleRate", Global.System.Data.SqlDbType.Float, 8, "HurdleRate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PerfFeePayable", Global.System.Data.SqlDbType.Float, 8, "PerfFeePayable"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@HurdlePrice", Global.System.Data.SqlDbType.Float, 8, "HurdlePrice"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditIssue", Global.System.Data.SqlDbType.Float, 8, "EqualCreditIssue"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditLoss", Global.System.Data.SqlDbType.Float, 8, "EqualCreditLoss"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedemption", Global.System.Data.SqlDbType.Float, 8, "ContRedemption"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TrueValuePerShare", Global.System.Data.SqlDbType.Float, 8, "TrueValuePerShare"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditAmt", Global.System.Data.SqlDbType.Decimal, 9, "EqualCreditAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditUnit", Global.System.Data.SqlDbType.Decimal, 9, "EqualCreditUnit") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedeemAmt", Global.System.Data.SqlDbType.Decimal, 9, "ContRedeemAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedeemUnit", Global.System.Data.SqlDbType.Decimal, 9, "ContRedeemUnit") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RedeemFlag", Global.System.Data.SqlDbType.Bit, 1, "RedeemFlag"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UploadFlag", Global.System.Data.SqlDbType.NVarChar, 2, "UploadFlag"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInBy", Global.System.Data.SqlDbType.NVarChar, 50, "KeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInDate", Global.System.Data.SqlDbType.DateTime, 8, "KeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RedeemTrnID", Global.System.Data.SqlDbType.NVarChar, 19, "RedeemTrnID"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PerfFeePayableAmt", Global.System.Data.SqlDbType.Decimal, 9, "PerfFeePayableAmt") With {.Precision = 18, .Scale = 4})
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qEventID", Global.System.Data.SqlDbType.NVarChar, 19, Global.System.Data.ParameterDirection.Input, 0, 0, "qEventID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "qEventID))", New String() {"qEventID", "ValueDate", "AccDate", "qMasterID", "qAccountCode", "qAgentCode", "qFundCode", "Units", "AccountHWM", "FundHWM", "NAVPrice", "GrossPerfFeePrice", "PerfFeeRate", "HurdleRate", "PerfFeePayable", "HurdlePrice", "EqualCreditIssue", "EqualCreditLoss", "ContRedemption", "TrueValuePerShare", "EqualCreditAmt", "EqualCreditUnit", "ContRedeemAmt", "ContRedeemUnit", "RedeemFlag", "UploadFlag", "KeyInBy", "KeyInDate", "RedeemTrnID", "PerfFeePayableAmt"}, New String() {"qEventID"})
         End Sub
         
         Private Sub InitConnection()

@@ -65,55 +65,19 @@ Namespace DSOnePortfolioTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[BoAAAUPricingInputTrn] ([qFundCode], [qValDate], [FlagUnitBon"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrn] ([qFundCode], [qValDate], [FlagUnitBon"& _ 
                 "us], [FlagUnitOnly], [UnitsBonus], [UnitsCreated], [UnitsReInvest], [UnitsRedeem"& _ 
                 "], [DollarBonus], [DollarCreated], [DollarRedeem], [DollarReinvest], [KeyInDate]"& _ 
                 ", [KeyInBy]) VALUES (@qFundCode, @qValDate, @FlagUnitBonus, @FlagUnitOnly, @Unit"& _ 
                 "sBonus, @UnitsCreated, @UnitsReInvest, @UnitsRedeem, @DollarBonus, @DollarCreate"& _ 
-                "d, @DollarRedeem, @DollarReinvest, @KeyInDate, @KeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qValDate", Global.System.Data.SqlDbType.DateTime, 0, "qValDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitBonus", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitOnly", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitOnly"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsBonus", Global.System.Data.SqlDbType.Decimal, 0, "UnitsBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsCreated", Global.System.Data.SqlDbType.Decimal, 0, "UnitsCreated"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsReInvest", Global.System.Data.SqlDbType.Decimal, 0, "UnitsReInvest"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsRedeem", Global.System.Data.SqlDbType.Decimal, 0, "UnitsRedeem"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarBonus", Global.System.Data.SqlDbType.Decimal, 0, "DollarBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarCreated", Global.System.Data.SqlDbType.Decimal, 0, "DollarCreated"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarRedeem", Global.System.Data.SqlDbType.Decimal, 0, "DollarRedeem"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarReinvest", Global.System.Data.SqlDbType.Decimal, 0, "DollarReinvest"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "KeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "KeyInBy"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[BoAAAUPricingInputTrn] SET [qFundCode] = @qFundCode, [qValDate] = "& _ 
+                "d, @DollarRedeem, @DollarReinvest, @KeyInDate, @KeyInBy)", New String() {"qFundCode", "qValDate", "FlagUnitBonus", "FlagUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "KeyInDate", "KeyInBy"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrn] SET [qFundCode] = @qFundCode, [qValDate] = "& _ 
                 "@qValDate, [FlagUnitBonus] = @FlagUnitBonus, [FlagUnitOnly] = @FlagUnitOnly, [Un"& _ 
                 "itsBonus] = @UnitsBonus, [UnitsCreated] = @UnitsCreated, [UnitsReInvest] = @Unit"& _ 
                 "sReInvest, [UnitsRedeem] = @UnitsRedeem, [DollarBonus] = @DollarBonus, [DollarCr"& _ 
                 "eated] = @DollarCreated, [DollarRedeem] = @DollarRedeem, [DollarReinvest] = @Dol"& _ 
                 "larReinvest, [KeyInDate] = @KeyInDate, [KeyInBy] = @KeyInBy WHERE ([qFundCode] ="& _ 
-                " @Original_qFundCode AND [qValDate] = @Original_qValDate)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qValDate", Global.System.Data.SqlDbType.DateTime, 0, "qValDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitBonus", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitOnly", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitOnly"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsBonus", Global.System.Data.SqlDbType.Decimal, 0, "UnitsBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsCreated", Global.System.Data.SqlDbType.Decimal, 0, "UnitsCreated"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsReInvest", Global.System.Data.SqlDbType.Decimal, 0, "UnitsReInvest"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsRedeem", Global.System.Data.SqlDbType.Decimal, 0, "UnitsRedeem"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarBonus", Global.System.Data.SqlDbType.Decimal, 0, "DollarBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarCreated", Global.System.Data.SqlDbType.Decimal, 0, "DollarCreated"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarRedeem", Global.System.Data.SqlDbType.Decimal, 0, "DollarRedeem"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarReinvest", Global.System.Data.SqlDbType.Decimal, 0, "DollarReinvest"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "KeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "KeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qFundCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qValDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qValDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                " @Original_qFundCode AND [qValDate] = @Original_qValDate)", New String() {"qFundCode", "qValDate", "FlagUnitBonus", "FlagUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "KeyInDate", "KeyInBy"}, New String() {"qFundCode", "qValDate"})
         End Sub
         
         Private Sub InitConnection()
@@ -210,60 +174,21 @@ Namespace DSOnePortfolioTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[BoAAAUPricingInputTrnSettleDate] ([qFundCode], [qValDate], [S"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrnSettleDate] ([qFundCode], [qValDate], [S"& _ 
                 "ettleDate], [FlagUnitBonus], [FlagUnitOnly], [UnitsBonus], [UnitsCreated], [Unit"& _ 
                 "sReInvest], [UnitsRedeem], [DollarBonus], [DollarCreated], [DollarRedeem], [Doll"& _ 
                 "arReinvest], [KeyInDate], [KeyInBy]) VALUES (@qFundCode, @qValDate, @SettleDate,"& _ 
                 " @FlagUnitBonus, @FlagUnitOnly, @UnitsBonus, @UnitsCreated, @UnitsReInvest, @Uni"& _ 
                 "tsRedeem, @DollarBonus, @DollarCreated, @DollarRedeem, @DollarReinvest, @KeyInDa"& _ 
-                "te, @KeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qValDate", Global.System.Data.SqlDbType.DateTime, 0, "qValDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleDate", Global.System.Data.SqlDbType.DateTime, 0, "SettleDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitBonus", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitOnly", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitOnly"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsBonus", Global.System.Data.SqlDbType.Decimal, 0, "UnitsBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsCreated", Global.System.Data.SqlDbType.Decimal, 0, "UnitsCreated"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsReInvest", Global.System.Data.SqlDbType.Decimal, 0, "UnitsReInvest"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsRedeem", Global.System.Data.SqlDbType.Decimal, 0, "UnitsRedeem"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarBonus", Global.System.Data.SqlDbType.Decimal, 0, "DollarBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarCreated", Global.System.Data.SqlDbType.Decimal, 0, "DollarCreated"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarRedeem", Global.System.Data.SqlDbType.Decimal, 0, "DollarRedeem"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarReinvest", Global.System.Data.SqlDbType.Decimal, 0, "DollarReinvest"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "KeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "KeyInBy"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[BoAAAUPricingInputTrnSettleDate] SET [qFundCode] = @qFundCode, [qV"& _ 
+                "te, @KeyInBy)", New String() {"qFundCode", "qValDate", "SettleDate", "FlagUnitBonus", "FlagUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "KeyInDate", "KeyInBy"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrnSettleDate] SET [qFundCode] = @qFundCode, [qV"& _ 
                 "alDate] = @qValDate, [SettleDate] = @SettleDate, [FlagUnitBonus] = @FlagUnitBonu"& _ 
                 "s, [FlagUnitOnly] = @FlagUnitOnly, [UnitsBonus] = @UnitsBonus, [UnitsCreated] = "& _ 
                 "@UnitsCreated, [UnitsReInvest] = @UnitsReInvest, [UnitsRedeem] = @UnitsRedeem, ["& _ 
                 "DollarBonus] = @DollarBonus, [DollarCreated] = @DollarCreated, [DollarRedeem] = "& _ 
                 "@DollarRedeem, [DollarReinvest] = @DollarReinvest, [KeyInDate] = @KeyInDate, [Ke"& _ 
                 "yInBy] = @KeyInBy WHERE ([qFundCode] = @Original_qFundCode AND [qValDate] = @Ori"& _ 
-                "ginal_qValDate AND [SettleDate] = @Original_SettleDate)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qValDate", Global.System.Data.SqlDbType.DateTime, 0, "qValDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleDate", Global.System.Data.SqlDbType.DateTime, 0, "SettleDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitBonus", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitOnly", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitOnly"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsBonus", Global.System.Data.SqlDbType.Decimal, 0, "UnitsBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsCreated", Global.System.Data.SqlDbType.Decimal, 0, "UnitsCreated"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsReInvest", Global.System.Data.SqlDbType.Decimal, 0, "UnitsReInvest"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsRedeem", Global.System.Data.SqlDbType.Decimal, 0, "UnitsRedeem"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarBonus", Global.System.Data.SqlDbType.Decimal, 0, "DollarBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarCreated", Global.System.Data.SqlDbType.Decimal, 0, "DollarCreated"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarRedeem", Global.System.Data.SqlDbType.Decimal, 0, "DollarRedeem"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarReinvest", Global.System.Data.SqlDbType.Decimal, 0, "DollarReinvest"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "KeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "KeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qFundCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qValDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qValDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_SettleDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "SettleDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "ginal_qValDate AND [SettleDate] = @Original_SettleDate)", New String() {"qFundCode", "qValDate", "SettleDate", "FlagUnitBonus", "FlagUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "KeyInDate", "KeyInBy"}, New String() {"qFundCode", "qValDate", "SettleDate"})
         End Sub
         
         Private Sub InitConnection()
@@ -393,9 +318,7 @@ Namespace DSOnePortfolioTableAdapters
         
         Private Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.InsertCommand.Connection = Me.Connection
-            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[BoAAAUPricingInputTrnPerfEqual] ([qFundCode], [qValDate], [Se"& _ 
+            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrnPerfEqual] ([qFundCode], [qValDate], [Se"& _ 
                 "ttleDate], [FlagUnitBonus], [FlagUnitOnly], [FlagRedeemUnitOnly], [UnitsBonus], "& _ 
                 "[UnitsCreated], [UnitsReInvest], [UnitsRedeem], [DollarBonus], [DollarCreated], "& _ 
                 "[DollarRedeem], [DollarReinvest], [EqualCreditUnit], [EqualCreditAmt], [ContRede"& _ 
@@ -403,31 +326,8 @@ Namespace DSOnePortfolioTableAdapters
                 " @SettleDate, @FlagUnitBonus, @FlagUnitOnly, @FlagRedeemUnitOnly, @UnitsBonus, @"& _ 
                 "UnitsCreated, @UnitsReInvest, @UnitsRedeem, @DollarBonus, @DollarCreated, @Dolla"& _ 
                 "rRedeem, @DollarReinvest, @EqualCreditUnit, @EqualCreditAmt, @ContRedeemUnit, @C"& _ 
-                "ontRedeemAmt, @KeyInDate, @KeyInBy)"
-            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qValDate", Global.System.Data.SqlDbType.DateTime, 0, "qValDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleDate", Global.System.Data.SqlDbType.DateTime, 0, "SettleDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitBonus", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitOnly", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitOnly"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagRedeemUnitOnly", Global.System.Data.SqlDbType.Bit, 0, "FlagRedeemUnitOnly"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsBonus", Global.System.Data.SqlDbType.Decimal, 0, "UnitsBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsCreated", Global.System.Data.SqlDbType.Decimal, 0, "UnitsCreated"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsReInvest", Global.System.Data.SqlDbType.Decimal, 0, "UnitsReInvest"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsRedeem", Global.System.Data.SqlDbType.Decimal, 0, "UnitsRedeem"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarBonus", Global.System.Data.SqlDbType.Decimal, 0, "DollarBonus"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarCreated", Global.System.Data.SqlDbType.Decimal, 0, "DollarCreated"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarRedeem", Global.System.Data.SqlDbType.Decimal, 0, "DollarRedeem"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarReinvest", Global.System.Data.SqlDbType.Decimal, 0, "DollarReinvest"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditUnit", Global.System.Data.SqlDbType.Decimal, 0, "EqualCreditUnit"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditAmt", Global.System.Data.SqlDbType.Decimal, 0, "EqualCreditAmt"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedeemUnit", Global.System.Data.SqlDbType.Decimal, 0, "ContRedeemUnit"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedeemAmt", Global.System.Data.SqlDbType.Decimal, 0, "ContRedeemAmt"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "KeyInDate"))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "KeyInBy"))
-            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
-            Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[BoAAAUPricingInputTrnPerfEqual] SET [qFundCode] = @qFundCode, [qVa"& _ 
+                "ontRedeemAmt, @KeyInDate, @KeyInBy)", New String() {"qFundCode", "qValDate", "SettleDate", "FlagUnitBonus", "FlagUnitOnly", "FlagRedeemUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "EqualCreditUnit", "EqualCreditAmt", "ContRedeemUnit", "ContRedeemAmt", "KeyInDate", "KeyInBy"}, New String() {})
+            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrnPerfEqual] SET [qFundCode] = @qFundCode, [qVa"& _ 
                 "lDate] = @qValDate, [SettleDate] = @SettleDate, [FlagUnitBonus] = @FlagUnitBonus"& _ 
                 ", [FlagUnitOnly] = @FlagUnitOnly, [FlagRedeemUnitOnly] = @FlagRedeemUnitOnly, [U"& _ 
                 "nitsBonus] = @UnitsBonus, [UnitsCreated] = @UnitsCreated, [UnitsReInvest] = @Uni"& _ 
@@ -437,31 +337,7 @@ Namespace DSOnePortfolioTableAdapters
                 "ditAmt, [ContRedeemUnit] = @ContRedeemUnit, [ContRedeemAmt] = @ContRedeemAmt, [K"& _ 
                 "eyInDate] = @KeyInDate, [KeyInBy] = @KeyInBy WHERE ([qFundCode] = @Original_qFun"& _ 
                 "dCode AND [qValDate] = @Original_qValDate AND [SettleDate] = @Original_SettleDat"& _ 
-                "e)"
-            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, "qFundCode"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@qValDate", Global.System.Data.SqlDbType.DateTime, 0, "qValDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SettleDate", Global.System.Data.SqlDbType.DateTime, 0, "SettleDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitBonus", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagUnitOnly", Global.System.Data.SqlDbType.Bit, 0, "FlagUnitOnly"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FlagRedeemUnitOnly", Global.System.Data.SqlDbType.Bit, 0, "FlagRedeemUnitOnly"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsBonus", Global.System.Data.SqlDbType.Decimal, 0, "UnitsBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsCreated", Global.System.Data.SqlDbType.Decimal, 0, "UnitsCreated"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsReInvest", Global.System.Data.SqlDbType.Decimal, 0, "UnitsReInvest"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@UnitsRedeem", Global.System.Data.SqlDbType.Decimal, 0, "UnitsRedeem"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarBonus", Global.System.Data.SqlDbType.Decimal, 0, "DollarBonus"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarCreated", Global.System.Data.SqlDbType.Decimal, 0, "DollarCreated"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarRedeem", Global.System.Data.SqlDbType.Decimal, 0, "DollarRedeem"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DollarReinvest", Global.System.Data.SqlDbType.Decimal, 0, "DollarReinvest"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditUnit", Global.System.Data.SqlDbType.Decimal, 0, "EqualCreditUnit"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EqualCreditAmt", Global.System.Data.SqlDbType.Decimal, 0, "EqualCreditAmt"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedeemUnit", Global.System.Data.SqlDbType.Decimal, 0, "ContRedeemUnit"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ContRedeemAmt", Global.System.Data.SqlDbType.Decimal, 0, "ContRedeemAmt"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInDate", Global.System.Data.SqlDbType.DateTime, 0, "KeyInDate"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KeyInBy", Global.System.Data.SqlDbType.NVarChar, 0, "KeyInBy"))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qFundCode", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qFundCode", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_qValDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "qValDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_SettleDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "SettleDate", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+                "e)", New String() {"qFundCode", "qValDate", "SettleDate", "FlagUnitBonus", "FlagUnitOnly", "FlagRedeemUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "EqualCreditUnit", "EqualCreditAmt", "ContRedeemUnit", "ContRedeemAmt", "KeyInDate", "KeyInBy"}, New String() {"qFundCode", "qValDate", "SettleDate"})
         End Sub
         
         Private Sub InitConnection()
