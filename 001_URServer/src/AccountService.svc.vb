@@ -322,12 +322,11 @@ Public Class AccountService
         adp.Connection = FendarenCommon.GetConnection
         Dim dt2 As New dsAccount.FundGrpAssignSdfDataTable
         dt2 = adp.GetDataByFundGrpCode(v_qFundGrpCode)
-        ' The loop count is taken once, before the loop starts. AcceptChanges drops each deleted
-        ' row from dt2, so the next row moves to index 0. That is why the loop always works on
-        ' dt2(0) and not on dt2(i).
+        ' The loop count is taken once, before the loop starts. Update deletes each row in the
+        ' database and drops it from dt2, so the next row moves to index 0. That is why the loop
+        ' always works on dt2(0) and not on dt2(i).
         For i = 0 To dt2.Rows.Count - 1
             dt2(0).Delete()
-            dt2.AcceptChanges()
             adp.Update(dt2)
         Next
         adp.Dispose()
