@@ -99,7 +99,7 @@ Public Class AccountTests
         Assert.Equal(New Byte() {37, 80, 68, 70}, Acc.AccountSdfAttachments_Get("ACS1").Single()("FileData"))
     End Sub
 
-    ' The audited saves write one [audit Wizard] row per added or changed row, under the caller and the adapter's table.
+    ' The audited saves write one [audit Wizard] row per added, changed or deleted row, under the caller and the adapter's table.
     <Fact>
     Public Sub J19_BankAccountSaveIsAuditedUnderTheCaller()
         Acc.UpdateBankAccountSdf(AddRow(New dsAccount.BankAccountSdfDataTable, "qBankAccount", "AC-BA-1", "BankName", "AC Bank"))
@@ -107,10 +107,15 @@ Public Class AccountTests
         Assert.Equal("AC Bank", bank(0)("BankName"))
         bank(0)("BankName") = "AC Bank Bhd"
         Acc.UpdateBankAccountSdf(bank)
-        Assert.Equal("AC Bank Bhd", Acc.GetBankAccountsdfbyBankAcc("AC-BA-1")(0)("BankName"))
+        bank = Acc.GetBankAccountsdfbyBankAcc("AC-BA-1")
+        Assert.Equal("AC Bank Bhd", bank(0)("BankName"))
+        bank(0).Delete()
+        Acc.UpdateBankAccountSdf(bank)
+        Assert.Equal(0, Acc.GetBankAccountsdfbyBankAcc("AC-BA-1").Count)
         Dim audit = "SELECT COUNT(*) FROM aaAAAAuditLog WHERE Category = 'Wizard' AND TableName = 'BankAccountSdf' AND UserID = 'admin' AND ActionType = @p0 AND StatementValues LIKE '%AC-BA-1%'"
         Assert.Equal(1, CInt(Sql(audit, "INSERT")))
         Assert.Equal(1, CInt(Sql(audit, "UPDATE")))
+        Assert.Equal(1, CInt(Sql(audit, "DELETE")))
     End Sub
 
     <Fact>
