@@ -759,7 +759,7 @@ BEGIN
     WHERE qPaymentID = @qPaymentID AND TrnType = 'PMT' AND RevFlag = 0
     UPDATE AgentPaymentTrn
     SET RevFlag = 1, RevDate = @RevDate, LastKeyInBy = @User, LastKeyInDate = GETDATE()
-    WHERE qPaymentID = @qPaymentID AND TrnType = 'PMT'
+    WHERE qPaymentID = @qPaymentID AND TrnType = 'PMT' AND RevFlag = 0
 END
 GO
 

@@ -214,5 +214,6 @@ Public Class AgentTests
         client.RevAgentPayment(ref, #5/4/2037#)
         Assert.Equal(100D, Balance("TAG30", #4/30/2037#))
         Assert.Equal(3, client.GetAgentPaymentTran("TAG30", #4/30/2037#).Count)
+        Assert.Equal(#5/3/2037#, CDate(Db("SELECT RevDate FROM AgentPaymentTrn WHERE qPaymentID = @p0", id)))
     End Sub
 End Class
