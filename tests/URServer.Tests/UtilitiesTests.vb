@@ -105,6 +105,9 @@ Public Class UtilitiesTests
         ' Week days: the month end counts even on a Sunday (31 Jan 2027).
         Assert.Equal(#1/31/2027#, s.GetWeekDay(#1/29/2027#, 1, "False"))
         Assert.Equal(#2/1/2027#, s.GetWeekDay(#1/29/2027#, 2, "False"))
+        ' Holidays count as week days unless asked for.
+        Assert.Equal(#12/25/2026#, s.GetWeekDay(#12/24/2026#, 1, "False"))
+        Assert.Equal(#12/28/2026#, s.GetWeekDay(#12/24/2026#, 1, "True"))
     End Sub
 
     <Fact>
@@ -200,6 +203,10 @@ Public Class UtilitiesTests
         Using zip = s.DownloadFile(".zip", report), got As New MemoryStream
             zip.CopyTo(got)
             Assert.Equal("PK", Encoding.ASCII.GetString(got.ToArray(), 0, 2))
+        End Using
+        Using plain = s.DownloadFile("pdf", report & ".zip"), got As New MemoryStream
+            plain.CopyTo(got)
+            Assert.Equal(New FileInfo(folder & ".zip").Length, got.Length)
         End Using
         Using none = s.DownloadFile("pdf", report & ".pdf"), got As New MemoryStream
             none.CopyTo(got)
