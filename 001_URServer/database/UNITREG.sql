@@ -158,6 +158,9 @@ CREATE TABLE dbo.aaAAAFileUploadOptionSdf (
     UploadPath nvarchar(255) NOT NULL
 )
 GO
+-- One upload folder, so that UtilitiesService.UploadFile has somewhere to put files (FileOption "DEFAULT").
+INSERT INTO aaAAAFileUploadOptionSdf (qOptionCode, OptionDesc, UploadPath) VALUES ('DEFAULT', 'Uploaded files', '/tmp/urserver/Upload')
+GO
 CREATE TABLE dbo.aaAAAFileUploadHst (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     qOptionCode nvarchar(20) NOT NULL,
