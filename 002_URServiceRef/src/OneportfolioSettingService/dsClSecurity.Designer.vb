@@ -54,6 +54,11 @@ Namespace OneportfolioSettingService
             Protected Overrides Function GetRowType() As Global.System.Type
                 Return GetType(_UserRow)
             End Function
+
+            'XmlSerializer looks for the schema-provider method on the class itself, not on DataTable.
+            Public Shared Shadows Function GetDataTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+                Return Global.System.Data.DataTable.GetDataTableSchema(xs)
+            End Function
         End Class
 
         Partial Public Class _UserRow
