@@ -108,8 +108,19 @@ Public Class SecurityTests
         Assert.Equal(2, s.GetRolePermissionViewbyRoleID("SEC12R").Count)
         Assert.Equal("SEC12P1", s.GetPermissionbyDesc("Sec12 save")(0)("qPermission"))
         Assert.Equal("SEC12R", s.GetUserRoleViewbyUserID("SEC12U")(0)("qRole"))
-        Dim form = Basic(Of ISecurityService)("SecurityService").GetUserFormPermission("SEC12U", "frmSec12")
-        Assert.Equal("SEC12P1", Assert.Single(form.Rows.Cast(Of DataRow))("qPermission"))
+        Assert.Equal(1, s.GetRolebyID("SEC12R").Count)
+        Assert.Equal(1, s.GetUserRolebyUser("SEC12U").Count)
+        Assert.Equal(2, s.GetPermissionbyControlName("btnSave").Rows.Cast(Of DataRow).Count(Function(r) CStr(r("qPermission")).StartsWith("SEC12")))
+        Assert.Contains(s.GetAllRole().Rows.Cast(Of DataRow), Function(r) CStr(r("qRole")) = "SEC12R")
+        Assert.Contains(s.GetAllPermission().Rows.Cast(Of DataRow), Function(r) CStr(r("qPermission")) = "SEC12P2")
+        Dim security = Basic(Of ISecurityService)("SecurityService")
+        Assert.Equal("SEC12P1", Assert.Single(security.GetUserFormPermission("SEC12U", "frmSec12").Rows.Cast(Of DataRow))("qPermission"))
+        ' A permission taken from the role is gone from the user's form.
+        Dim links = s.GetRolePermissionbyID("SEC12R")
+        links.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("qPermission")) = "SEC12P2").Delete()
+        s.UpdateRolePermission(links)
+        Assert.Equal(1, s.GetRolePermissionbyID("SEC12R").Count)
+        Assert.Equal(0, security.GetUserFormPermission("SEC12U", "frmOther").Count)
     End Sub
 
     <Fact>
