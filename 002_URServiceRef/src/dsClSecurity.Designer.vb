@@ -28,6 +28,10 @@ Partial Public Class dsClSecurity
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        'XmlSerializer looks for the schema-provider method on the class itself, not on DataTable.
+        Public Shared Shadows Function GetDataTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Return Global.System.Data.DataTable.GetDataTableSchema(xs)
+        End Function
     End Class
 
     <Global.System.Serializable(),
@@ -42,5 +46,9 @@ Partial Public Class dsClSecurity
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        'XmlSerializer looks for the schema-provider method on the class itself, not on DataTable.
+        Public Shared Shadows Function GetDataTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Return Global.System.Data.DataTable.GetDataTableSchema(xs)
+        End Function
     End Class
 End Class
