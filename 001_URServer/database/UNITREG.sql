@@ -334,6 +334,9 @@ CREATE TABLE dbo.CommChartSdf (
     qAgentComCategory nvarchar(15) NOT NULL,
     AccountCAT nvarchar(8) NOT NULL,
     CommRate float NOT NULL DEFAULT (0),
+    UpfrontRate float NOT NULL DEFAULT (0),
+    RedeemRate float NOT NULL DEFAULT (0),
+    ChargeCode nvarchar(20) NOT NULL DEFAULT (''),
     LastKeyInBy nvarchar(50) NULL,
     LastKeyInDate datetime NULL,
     CONSTRAINT PK_CommChartSdf PRIMARY KEY (qFundComCategory, qAgentComCategory, AccountCAT)

@@ -575,6 +575,8 @@ Partial Public Class dsGeneralSDF
         Private Sub InitClass()
             Me.columnqCPCode = New Global.System.Data.DataColumn("qCPCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqCPCode)
+            ' Mono's WCF keeps only the declared columns of a typed table it receives: the columns the client edits are declared here and in the tables below.
+            MyBase.Columns.Add("CPName", GetType(String))
         End Sub
         
         Public Function NewCounterPartySdfRow() As CounterPartySdfRow
@@ -670,6 +672,7 @@ Partial Public Class dsGeneralSDF
         Private Sub InitClass()
             Me.columnqCurrencyCode = New Global.System.Data.DataColumn("qCurrencyCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqCurrencyCode)
+            MyBase.Columns.Add("CurrencyDesc", GetType(String))
         End Sub
         
         Public Function NewCurrencySdfRow() As CurrencySdfRow
@@ -780,6 +783,7 @@ Partial Public Class dsGeneralSDF
             MyBase.Columns.Add(Me.columnqPriceCurrency)
             Me.columnFXSource = New Global.System.Data.DataColumn("FXSource", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnFXSource)
+            MyBase.Columns.Add("ExchangeRate", GetType(Decimal))
         End Sub
         
         Public Function NewaaAAACurrencyRateSdfRow() As aaAAACurrencyRateSdfRow
@@ -902,6 +906,7 @@ Partial Public Class dsGeneralSDF
         Private Sub InitClass()
             Me.columnqBenchmark = New Global.System.Data.DataColumn("qBenchmark", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqBenchmark)
+            MyBase.Columns.Add("BenchmarkDesc", GetType(String))
         End Sub
         
         Public Function NewBenchMarkSdfRow() As BenchMarkSdfRow
@@ -997,6 +1002,14 @@ Partial Public Class dsGeneralSDF
         Private Sub InitClass()
             Me.columnqCampaignCode = New Global.System.Data.DataColumn("qCampaignCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqCampaignCode)
+            MyBase.Columns.Add("CampaignDesc", GetType(String))
+            MyBase.Columns.Add("qFundCode", GetType(String))
+            MyBase.Columns.Add("qAgentCode", GetType(String))
+            MyBase.Columns.Add("qAccountCode", GetType(String))
+            MyBase.Columns.Add("StartDate", GetType(Date))
+            MyBase.Columns.Add("EndDate", GetType(Date))
+            MyBase.Columns.Add("CampaignUpfrontRate", GetType(Double))
+            MyBase.Columns.Add("CampaignCommRate", GetType(Double))
         End Sub
         
         Public Function NewCampaignSdfRow() As CampaignSdfRow
@@ -1167,6 +1180,7 @@ Partial Public Class dsGeneralSDF
             MyBase.Columns.Add(Me.columnMaximum)
             Me.columnMinimum = New Global.System.Data.DataColumn("Minimum", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnMinimum)
+            MyBase.Columns.Add("ChargeDesc", GetType(String))
         End Sub
         
         Public Function NewChargeCodeSdfRow() As ChargeCodeSdfRow
@@ -1397,6 +1411,7 @@ Partial Public Class dsGeneralSDF
         Private Sub InitClass()
             Me.columnqPlanCode = New Global.System.Data.DataColumn("qPlanCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqPlanCode)
+            MyBase.Columns.Add("PlanDesc", GetType(String))
         End Sub
         
         Public Function NewPlanSdfRow() As PlanSdfRow
@@ -1587,6 +1602,11 @@ Partial Public Class dsGeneralSDF
         Private Sub InitClass()
             Me.columnqRepID = New Global.System.Data.DataColumn("qRepID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqRepID)
+            MyBase.Columns.Add("qRepGrp", GetType(String))
+            MyBase.Columns.Add("RepName", GetType(String))
+            MyBase.Columns.Add("RepFileName", GetType(String))
+            MyBase.Columns.Add("ReportType", GetType(String))
+            MyBase.Columns.Add("SeqNo", GetType(Integer))
         End Sub
         
         Public Function NewReportWizardSdfRow() As ReportWizardSdfRow
@@ -1852,6 +1872,7 @@ Partial Public Class dsGeneralSDF
             MyBase.Columns.Add(Me.columnqAttributeCode)
             Me.columnqAttribute = New Global.System.Data.DataColumn("qAttribute", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqAttribute)
+            MyBase.Columns.Add("AttributeDesc", GetType(String))
         End Sub
         
         Public Function NewAttributeSdfRow() As AttributeSdfRow
@@ -1956,6 +1977,7 @@ Partial Public Class dsGeneralSDF
         Private Sub InitClass()
             Me.columnqAttributeCode = New Global.System.Data.DataColumn("qAttributeCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnqAttributeCode)
+            MyBase.Columns.Add("AttributeCodeDesc", GetType(String))
         End Sub
         
         Public Function NewAttributeCodeSdfRow() As AttributeCodeSdfRow

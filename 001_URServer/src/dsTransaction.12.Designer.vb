@@ -1807,6 +1807,9 @@ Partial Public Class dsTransaction
         End Sub
         
         Private Sub InitClass()
+            ' Declared so the result reaches the WCF client under Mono, which keeps only a typed table's declared columns.
+            MyBase.Columns.Add("BreachFlag", GetType(Integer))
+            MyBase.Columns.Add("BreachDesc", GetType(String))
         End Sub
         
         Public Function NewspComplianceCheckRow() As spComplianceCheckRow
