@@ -26,6 +26,13 @@ Public Class GeneralTests
         End Using
     End Sub
 
+    Private Shared Function Scalar(sql As String) As Object
+        Using cn = FendarenCommon.GetConnection(), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
     Private Shared Function WaitFor(Of T)(read As Func(Of T), ready As Func(Of T, Boolean)) As T
         Dim deadline = DateTime.Now.AddSeconds(40)
         Dim value = read()
@@ -48,6 +55,7 @@ Public Class GeneralTests
         Assert.Equal(4.25D, CDec(svc.GetCurrRateByDateCommPriceCurr(#1/15/2026#, "GUSD", "MYR", 1)(0)("ExchangeRate")))
         Assert.Equal(0, svc.GetCurrRateByDateCommPriceCurr(#1/15/2026#, "GUSD", "MYR", 2).Count)
         Assert.Equal("Gen index", svc.GetBenchmarkbyBenchmark("GENBM")(0)("BenchmarkDesc"))
+        Assert.Equal("INSERT", Scalar("SELECT ActionType FROM aaAAAAuditLog WHERE TableName = 'CounterPartySdf' AND UserID = 'admin' AND Category = 'Wizard'"))
     End Sub
 
     <Fact>
@@ -89,6 +97,18 @@ Public Class GeneralTests
         Assert.Equal("Commission Chart Not Found!", svc.GetUnitOrderChargesDetails("GENNONE", "GENA2", 1000, "", "", "GENACC2", "B", 0, False)(0)("ErrMsg"))
         Dim check = Service(Of ITransactionService)("TransactionService").ComplianceCheck("GENF2", "GENACC2", "GENA2", "UP", #3/1/2026#, 500D)
         Assert.Equal(1, check(0)("BreachFlag"))
+    End Sub
+
+    ''' <summary>IRR-style upfront (UpFrontCalcMethod 1); commission on the gross sales charge, capped at the maximum.</summary>
+    <Fact>
+    Public Sub J34_IrrUpfrontAndCommissionOnSalesChargeCappedAtMaximum()
+        Exec("INSERT INTO FundSdf (qFundCode, qFundComCategory, UpFrontCalcMethod) VALUES ('GENF3', 'GF3', 1);
+              INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, qAgentComCategory) VALUES ('GENA3', 'Gen agent', 'X', 'X', 'X', 'GA3');
+              INSERT INTO AccountSdf (qAccountCode, qClientCode, AccountCAT) VALUES ('GENACC3', 'GENC0', 'GCAT3');
+              INSERT INTO CommChartSdf (qFundComCategory, qAgentComCategory, AccountCAT, UpfrontRate, ChargeCode) VALUES ('GF3', 'GA3', 'GCAT3', 0.05, 'GENCC3');
+              INSERT INTO ChargeCodeSdf (qChargeCode, CalcBasis, ChargeRate1, Maximum) VALUES ('GENCC3', 'GSC', 0.5, 100)")
+        Dim quote = General().GetUnitOrderChargesDetails("GENF3", "GENA3", 10500, "", "", "GENACC3", "B", 0, False)(0)
+        Assert.Equal({500.0, 100.0}, {"UpFrontAmount", "CommAmount"}.Select(Function(c) CDbl(quote(c))))
     End Sub
 
     <Fact>
@@ -165,17 +185,19 @@ Public Class GeneralTests
     <Fact>
     Public Sub J39_ClientStatementsGoOutEncryptedAndAClientWithoutAddressIsLogged()
         AddClients("GENC1", "GENC2", "GENC3")
-        General().SendMailListWithGenerateCrystalReport(Report(), "Statement", {Mail("GENC1", "ann@example.com"), Mail("GENC2", "bob@example.com"), Mail("GENC3", "")})
+        Dim terms As New FileUploadContent With {.fileName = "terms.txt", .fileByte = Encoding.ASCII.GetBytes("terms")}
+        General().SendMailListWithGenerateCrystalReport(Report(), "Statement", {Mail("GENC1", "ann@example.com"), Mail("GENC2", "bob@example.com"), Mail("GENC3", "")}, {terms})
         For Each c In {"GENC1", "GENC2"}
             Dim row = Logged(c).Single()
             Assert.Equal("S", row.Status)
             Assert.Equal("Statement ORI-" & c, row.EmailSubject)
             Assert.Contains("/Encrypt", Encoding.ASCII.GetString(row.Attachment))
-            Assert.Contains(SmtpMails(), Function(m) m.Contains("Statement - ORI-" & c & ".pdf") AndAlso m.Contains("Dear Ann Lee"))
+            Assert.Contains(SmtpMails(), Function(m) m.Contains("Statement - ORI-" & c & ".pdf") AndAlso m.Contains("terms.txt") AndAlso m.Contains("Dear Ann Lee"))
         Next
         Dim failed = Logged("GENC3").Single()
         Assert.Equal("F", failed.Status)
         Assert.False(String.IsNullOrEmpty(failed.StatusReason))
+        Assert.DoesNotContain(General().Email_GetLog(Date.Today, Date.Today, "", "AccountStatement", "F"), Function(r) r.qFundCode = "GENC1")
     End Sub
 
     <Fact>
@@ -186,10 +208,15 @@ Public Class GeneralTests
         setting(0).EmailHost = "smtp.sendgrid.net"
         svc.UpdateEmailSetting(setting)
         Try
-            svc.SendMailListWithGenerateCrystalReport(Report(), "Statement", {Mail("GENC4", "dan@example.com")})
+            Dim m = Mail("GENC4", "dan@example.com")
+            m.emailCc = "N/A;dan@example.com;eve@example.com"
+            svc.SendMailListWithGenerateCrystalReport(Report(), "Statement", {m})
             Dim row = Logged("GENC4").Single()
             Assert.Equal("P", row.Status)
-            Assert.True(File.Exists(Path.Combine(Fixture.DataDir, "webapi", row.MsgId & ".json")))
+            Dim sent = File.ReadAllText(Path.Combine(Fixture.DataDir, "webapi", row.MsgId & ".json"))
+            Assert.Contains("eve@example.com", sent)
+            Assert.DoesNotContain("N/A", sent)
+            Assert.Equal(1, Text.RegularExpressions.Regex.Matches(sent, "dan@example.com").Count)
         Finally
             setting = svc.GetEmailSettingbyID("DEFAULT")
             setting(0).EmailHost = "localhost"
