@@ -13,6 +13,7 @@ Public Class TransactionTests
         For Each f In {"TRNF1", "TRNF2", "TRNP1", "TRNP2", "TRNP3"}
             Exec("INSERT INTO FundSdf (qFundCode, FundName, AltFundCode, qCompanyID, Status, UnitRounding) VALUES (@p0, @p1, @p2, 'UR01', 'A', 2)", f, "Fund " & f, "OP" & f)
         Next
+        Exec("UPDATE FundSdf SET UpfrontInCost = 1 WHERE qFundCode = 'TRNF2'")
         Exec("INSERT INTO AccountSdf (qAccountCode, AccountName) VALUES ('TRNA1', 'Account one'), ('TRNA2', 'Account two')")
         Arranged = True
     End Sub
@@ -156,6 +157,28 @@ Public Class TransactionTests
         Assert.Equal("UC", contra.qTrnCode)
         Assert.Equal(-40D, contra.TranUnits)
         Assert.Equal(0.95D, contra.EffectiveCancelPrice)
+    End Sub
+
+    <Fact>
+    Public Sub J55_EditPostsAReplacementCostedWithItsUpfrontCharges()
+        Dim original = Purchase("UTPTRN01", 100D, 100D)
+        original(0).qAgentCode = "TRNG4"
+        Trn.UpdateUnitTrn(original)
+        Dim edit As New DataTable("Edit")
+        edit.Merge(Trn.GetUnitTrnbyTrnID("UTPTRN01"), False, MissingSchemaAction.Add)
+        edit.Columns.Add("Select", GetType(Boolean))
+        edit.Rows(0)("Select") = True
+        For Each kv In New Dictionary(Of String, Decimal) From {{"NetProceed", 1000D}, {"UPFrCharAmt", 30D}, {"CpgUpFrAmt", 20D}, {"UpfrontRebate", 5D}}
+            edit.Rows(0)(kv.Key) = kv.Value
+        Next
+        Dim msg As String = ""
+        Assert.True(Trn.EditUnitTrn(edit, msg), msg)
+        Dim rows = Trn.GetTrnsByFundAccountAgent("TRNA1", "TRNF2", "TRNG4")
+        Assert.Equal(-100D, rows.Single(Function(r) r.qTranID = "UTPTRN01R").TranUnits)
+        Dim replacement = rows.Single(Function(r) r.qTranID.StartsWith("UTP26P"))
+        ' The fund counts upfront charges in cost: 1000 + 20 + 5 + 30.
+        Assert.Equal(1055D, replacement.TransCost)
+        Assert.Equal(100D, Trn.GetHoldingByFundAccountAgent("TRNF2", "TRNA1", "TRNG4").Single().Units)
     End Sub
 
     <Fact>
