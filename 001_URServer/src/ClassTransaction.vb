@@ -268,7 +268,7 @@ Public Class ClassTransaction
                             ' pair are added next to it. The filter text embeds the date through
                             ' default string conversion.
                             If v_bReInvOnly = False And dtCheckingDT.Select("ValueDate = '" & v_DT.Rows(I)("ValueDate") & "' And AltFundCode = '" & v_DT.Rows(I)("AltFundCode") & "'").Count = 1 Then
-                                taBoAAAUPricingInputOPSettleDate.DeleteByFundNDate(v_DT.Rows(I)("ValueDate"), v_DT.Rows(I)("AltFundCode"))    'Modified On 7 Dec 2017
+                                taBoAAAUPricingInputOP.DeleteByFundNDate(v_DT.Rows(I)("ValueDate"), v_DT.Rows(I)("AltFundCode"))    'Modified On 7 Dec 2017
                             End If
 
                             dtBoAAAUPricingInputOP = taBoAAAUPricingInputOP.GetDataByFundNDate(v_DT.Rows(I)("AltFundCode"), v_DT.Rows(I)("ValueDate"))

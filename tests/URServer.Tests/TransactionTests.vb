@@ -248,6 +248,8 @@ Public Class TransactionTests
         Trn.UpdateUnitTrn(Purchase("TRNT4", 12D, 12D, "TRNF1", d2))
         ExecOP("INSERT INTO aaAAAFundSdf (qFundCode) VALUES ('OPTRNF1')")
         ExecOP("INSERT INTO BoAAAUPricingTrn (qValDate, qFundCode, CloseFlag) VALUES (@p0, 'OPTRNF1', 'F'), (@p1, 'OPTRNF1', 'T')", d1, d2)
+        ' A row of the settle-date input table, which this upload (CrCntoOPWSettleDate off) leaves alone.
+        ExecOP("INSERT INTO BoAAAUPricingInputTrnSettleDate (qFundCode, qValDate, SettleDate, UnitsCreated, KeyInDate, KeyInBy) VALUES ('OPTRNF1', @p0, @p0, 9, @p0, 'x')", d1)
         Dim summary As New DataTable("CrCn")
         summary.Merge(Trn.GetCrCnSummaryByValueDate(d1, d2, "%%", "TRNF1"), False, MissingSchemaAction.Add)
         Assert.Equal(2, summary.Rows.Count)
@@ -257,5 +259,6 @@ Public Class TransactionTests
         Assert.Contains("TRNF1 (OPTRNF1): 17/Nov/2026 (Pricing Date - 17/Nov/2026) already CLOSED in OnePortfolio!", msg)
         Assert.Equal(30D, CDec(ExecOP("SELECT UnitsCreated FROM BoAAAUPricingInputTrn WHERE qFundCode = 'OPTRNF1' AND qValDate = @p0", d1)))
         Assert.Null(ExecOP("SELECT UnitsCreated FROM BoAAAUPricingInputTrn WHERE qFundCode = 'OPTRNF1' AND qValDate = @p0", d2))
+        Assert.Equal(9D, CDec(ExecOP("SELECT UnitsCreated FROM BoAAAUPricingInputTrnSettleDate WHERE qFundCode = 'OPTRNF1' AND qValDate = @p0", d1)))
     End Sub
 End Class
