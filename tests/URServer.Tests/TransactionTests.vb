@@ -120,6 +120,15 @@ Public Class TransactionTests
         Assert.Equal("admin", Trn.GetTransferPadByTranID("TRNX2").Single().LastCancelBy)
     End Sub
 
+    <Fact>
+    Public Sub J53_SwitchStatusesChangeByIDListWithTheirReferences()
+        Exec("INSERT INTO SwitchPadWrk (qSwitchID, qAccountCode, qFundFrom, AccDate, status) VALUES ('TRNS3', 'TRNA2', 'TRNF2', @p0, 'N'), ('TRNS4', 'TRNA2', 'TRNF2', @p0, 'N')", BizDate)
+        Trn.UpdateOrderSwitchTransferStatusbyIDArray("TRNS3|TRNS4", "X", "SWITCH", "R3|R4")
+        Dim s4 = Trn.GetSwitchpadbySwitchID("TRNS4").Single()
+        Assert.Equal({"X", "R4", "admin"}, {s4.status, s4.Remarks, s4.LastCancelBy})
+        Assert.Equal("R3", Trn.GetSwitchpadbySwitchID("TRNS3").Single().Remarks)
+    End Sub
+
     Private Function Purchase(id As String, units As Decimal, cost As Decimal, Optional fund As String = "TRNF2", Optional day As Date = #12/14/2026#) As dsTransaction.UnitTrnDataTable
         Dim dt As New dsTransaction.UnitTrnDataTable
         Dim r = New ClassTransaction().InitTranDR(dt)
@@ -228,6 +237,23 @@ Public Class TransactionTests
         Dim fault = Assert.ThrowsAny(Of FaultException)(Function() Trn.PriceUpload("", "File", New DataTable("None")))
         Assert.Contains("Fund Code (TRNX9) didn't exist at FundSdf. 0 Record Uploaded.", fault.Message)
         Assert.Empty(Trn.GetUnitPricesbyFundValueDtRange("TRNX9", #1/1/2026#, #12/31/2026#))
+    End Sub
+
+    <Fact>
+    Public Sub J58_ManualPricesAreRoundedAndARepeatedRowUpdatesTheFirst()
+        Dim dt As New DataTable("Manual")
+        For Each c In {"qFundCode", "ValueDate", "BuyPrice", "RedeemPrice", "ValuePrice", "ValuePrice12D", "HWM", "GrossPerfFeePrice"}
+            dt.Columns.Add(c, If(c = "qFundCode", GetType(String), If(c = "ValueDate", GetType(Date), GetType(Double))))
+        Next
+        dt.Rows.Add("TRNF2", #10/1/2026#, 1.1234567891, 1, 1, 1.1234567891234, 1, 0)
+        dt.Rows.Add("TRNF2", #10/1/2026#, 1.5, 1.4, 1.45, 1.45, 1.6, 0)
+        Assert.Equal("2 Price Record Uploaded", Trn.PriceUpload("", "Upload", dt))
+        Dim price = Trn.GetUnitPricesTrnbyFundValuedate("TRNF2", #10/1/2026#).Single()
+        Assert.Equal(1.5, price.BuyPrice)
+        dt.Rows.RemoveAt(1)
+        Trn.PriceUpload("", "Upload", dt)
+        price = Trn.GetUnitPricesTrnbyFundValuedate("TRNF2", #10/1/2026#).Single()
+        Assert.Equal({1.123456789, 1.123456789123}, {price.BuyPrice, price.ValuePrice12D})
     End Sub
 
     <Fact>
