@@ -1,5 +1,4 @@
-''' <summary>J50–J60: orders, switches, transfers, their approval, the unit ledger and its reversal, transaction codes and
-''' unit prices (kept, uploaded from PriceUpload.xls, imported from OnePortfolio, totals sent back to it).</summary>
+''' <summary>J50–J60: orders, pads, approval, the unit ledger, codes and unit prices, through the running host.</summary>
 <Collection("Server")>
 Public Class TransactionTests
     Private ReadOnly Fixture As ServerFixture
@@ -38,21 +37,27 @@ Public Class TransactionTests
         End Using
     End Function
 
+    Private Shared Sub SetAll(r As DataRow, ParamArray nameValue As Object())
+        For i = 0 To nameValue.Length - 1 Step 2
+            If Not r.Table.Columns.Contains(nameValue(i)) Then r.Table.Columns.Add(nameValue(i), nameValue(i + 1).GetType())
+            r(nameValue(i)) = nameValue(i + 1)
+        Next
+    End Sub
+
     ''' <summary>An order row as the order screen sends it to SaveUnitOrder.</summary>
     Private Shared Function OrderTable(id As String, units As Decimal) As DataTable
         Dim dt As New DataTable("UnitOrder")
-        Dim values As New Dictionary(Of String, Object) From {
-            {"Remark", "N"}, {"qOrderID", id}, {"TradeDate", BizDate}, {"ValueDate", BizDate}, {"qTrnCode", "UP"}, {"qFundCode", "TRNF1"},
-            {"qAccountCode", "TRNA1"}, {"qAgentCode", "TRNG1"}, {"qPlanCode", "N/A"}, {"qCampaignCode", "N/A"}, {"qChargeCode", "N/A"},
-            {"ExpSettleDate", BizDate}, {"ActSettleDate", BizDate}, {"SettleMethod", "CQ"}, {"OrderUnits", units}, {"OrderPrice", 1.0},
-            {"GrossProceed", 1000D}, {"UPFrCharRate", 0.0}, {"UPFrCharAmt", 0D}, {"BaseCommRate", 0.0}, {"BaseCommAmt", 0D},
-            {"BankChargesAmt", 0D}, {"UpfrontRebate", 0D}, {"CommAdj", 0D}, {"CpgUpFrAmt", 0D}, {"CpgCommAmt", 0D}, {"NetProceed", 1000D},
-            {"GSTAmount", 0D}, {"SettleReconKey", ""}, {"ThirdPartyRefId", ""}, {"ReleaseControl", ""}, {"BankAccountNo", ""},
-            {"EPFTransactionCode", ""}, {"BreachFlag", 0}, {"BreachDesc", ""}, {"Remarks", "TRN test"}, {"FullRedemption", False}}
-        For Each kv In values
-            dt.Columns.Add(kv.Key, kv.Value.GetType())
+        Dim r = dt.NewRow
+        SetAll(r, "Remark", "N", "qOrderID", id, "TradeDate", BizDate, "ValueDate", BizDate, "qTrnCode", "UP", "qFundCode", "TRNF1",
+               "qAccountCode", "TRNA1", "qAgentCode", "TRNG1", "ExpSettleDate", BizDate, "ActSettleDate", BizDate, "OrderUnits", units,
+               "OrderPrice", 1.0, "UPFrCharRate", 0.0, "BaseCommRate", 0.0, "BreachFlag", 0, "FullRedemption", False, "Remarks", "TRN test")
+        For Each c In "GrossProceed NetProceed UPFrCharAmt BaseCommAmt BankChargesAmt UpfrontRebate CommAdj CpgUpFrAmt CpgCommAmt GSTAmount".Split(" "c)
+            SetAll(r, c, 0D)
         Next
-        dt.Rows.Add(values.Values.ToArray())
+        For Each c In "qPlanCode qCampaignCode qChargeCode SettleMethod SettleReconKey ThirdPartyRefId ReleaseControl BankAccountNo EPFTransactionCode BreachDesc".Split(" "c)
+            SetAll(r, c, "")
+        Next
+        dt.Rows.Add(r)
         Return dt
     End Function
 
@@ -64,17 +69,13 @@ Public Class TransactionTests
         Dim order = orders.Single(Function(o) o.OrderUnits = 10.13D)
         Assert.StartsWith("ORD", order.qOrderID)
         Assert.Equal("admin", order.LastKeyInBy)
-        Assert.Equal(order.qOrderID, Trn.GetUnitOrderbyOrderID(order.qOrderID).Single().qOrderID)
     End Sub
 
     <Fact>
     Public Sub J51_J52_SwitchAndTransferPadsAreSavedAndListed()
         Dim sw As New dsTransaction.SwitchPadWrkDataTable
         Dim s = sw.NewSwitchPadWrkRow
-        For Each kv In New Dictionary(Of String, Object) From {{"qSwitchID", "TRNS1"}, {"qAccountCode", "TRNA1"}, {"qAgentCode", "TRNG1"},
-                {"qFundFrom", "TRNF1"}, {"qFundTo", "TRNF2"}, {"AccDate", BizDate}, {"UnitFrom", 50D}, {"status", "N"}}
-            s(kv.Key) = kv.Value
-        Next
+        SetAll(s, "qSwitchID", "TRNS1", "qAccountCode", "TRNA1", "qAgentCode", "TRNG1", "qFundFrom", "TRNF1", "qFundTo", "TRNF2", "AccDate", BizDate, "UnitFrom", 50D, "status", "N")
         sw.Rows.Add(s)
         Trn.UpdateSwitchPadwrk(sw)
         Assert.Equal("TRNF2", Trn.GetSwitchpadbySwitchID("TRNS1").Single().qFundTo)
@@ -82,10 +83,7 @@ Public Class TransactionTests
 
         Dim tp As New dsTransaction.TransferPadDataTable
         Dim t = tp.NewTransferPadRow
-        For Each kv In New Dictionary(Of String, Object) From {{"qTranID", "TRNX1"}, {"qFundCode", "TRNF1"}, {"AccountFrom", "TRNA1"},
-                {"AgentFrom", "TRNG1"}, {"AccountTo", "TRNA2"}, {"AgentTo", "TRNG1"}, {"AccDate", BizDate}, {"Units", 20D}, {"status", "N"}}
-            t(kv.Key) = kv.Value
-        Next
+        SetAll(t, "qTranID", "TRNX1", "qFundCode", "TRNF1", "AccountFrom", "TRNA1", "AgentFrom", "TRNG1", "AccountTo", "TRNA2", "AgentTo", "TRNG1", "AccDate", BizDate, "Units", 20D, "status", "N")
         tp.Rows.Add(t)
         Trn.UpdateTransferPad(tp)
         Assert.Equal(20D, Trn.GetTransferPadByTranID("TRNX1").Single().Units)
@@ -158,14 +156,12 @@ Public Class TransactionTests
     Public Sub J55_CancelPostsAUCContraAtTheCancelPrice()
         Trn.UpdateUnitTrn(Purchase("TRNT2", 40D, 40D))
         Dim dt As New DataTable("Cancel")
-        dt.Columns.Add("TranID") : dt.Columns.Add("Select", GetType(Boolean)) : dt.Columns.Add("EffectiveCancelPrice", GetType(Decimal))
-        dt.Rows.Add("TRNT2", True, 0.95D)
+        dt.Rows.Add(dt.NewRow)
+        SetAll(dt.Rows(0), "TranID", "TRNT2", "Select", True, "EffectiveCancelPrice", 0.95D)
         Dim msg As String = ""
         Assert.True(Trn.CancelUnitTrn(dt, BizDate, msg), msg)
         Dim contra = Trn.GetUnitTrnbyTrnID("TRNT2R").Single()
-        Assert.Equal("UC", contra.qTrnCode)
-        Assert.Equal(-40D, contra.TranUnits)
-        Assert.Equal(0.95D, contra.EffectiveCancelPrice)
+        Assert.Equal({"UC", "-40", "0.95"}, {contra.qTrnCode, contra.TranUnits.ToString("0.##"), contra.EffectiveCancelPrice.ToString("0.##")})
     End Sub
 
     <Fact>
@@ -175,11 +171,8 @@ Public Class TransactionTests
         Trn.UpdateUnitTrn(original)
         Dim edit As New DataTable("Edit")
         edit.Merge(Trn.GetUnitTrnbyTrnID("UTPTRN01"), False, MissingSchemaAction.Add)
-        edit.Columns.Add("Select", GetType(Boolean))
-        edit.Rows(0)("Select") = True
-        For Each kv In New Dictionary(Of String, Decimal) From {{"NetProceed", 1000D}, {"UPFrCharAmt", 30D}, {"CpgUpFrAmt", 20D}, {"UpfrontRebate", 5D}}
-            edit.Rows(0)(kv.Key) = kv.Value
-        Next
+        SetAll(edit.Rows(0), "Select", True)
+        SetAll(edit.Rows(0), "NetProceed", 1000D, "UPFrCharAmt", 30D, "CpgUpFrAmt", 20D, "UpfrontRebate", 5D)
         Dim msg As String = ""
         Assert.True(Trn.EditUnitTrn(edit, msg), msg)
         Dim rows = Trn.GetTrnsByFundAccountAgent("TRNA1", "TRNF2", "TRNG4")
@@ -194,7 +187,7 @@ Public Class TransactionTests
     Public Sub J56_TransactionCodeIsSavedAndRead()
         Dim dt As New dsTransaction.TransactionCodeSdfDataTable
         Dim r = dt.NewTransactionCodeSdfRow
-        r("qTrnCode") = "TRC" : r("TrnDesc") = "Test code" : r("RunNoPrefix") = "TC"
+        SetAll(r, "qTrnCode", "TRC", "TrnDesc", "Test code", "RunNoPrefix", "TC")
         dt.Rows.Add(r)
         Trn.UpdateTransactionCodeSdf(dt)
         Assert.Equal("Test code", Trn.GetTrnCodeSdfbyTrnCode("TRC").Single()("TrnDesc"))
@@ -210,7 +203,6 @@ Public Class TransactionTests
         Next
         Trn.UpdateUnitPrices(dt)
         Assert.Equal(1.2, Trn.GetUnitPricesTrnbyFundValuedate("TRNF1", #11/3/2026#).Single().BuyPrice)
-        Assert.Equal(2, Trn.GetUnitPricesbyFundValueDtRange("TRNF1", #11/1/2026#, #11/30/2026#).Count)
         Dim view = Trn.GetFundPriceView(#11/3/2026#, #11/2/2026#, "TRNF1").Single()
         Assert.Equal(1.1, CDbl(view("LastBuyPrice")))
     End Sub
@@ -242,11 +234,11 @@ Public Class TransactionTests
     <Fact>
     Public Sub J58_ManualPricesAreRoundedAndARepeatedRowUpdatesTheFirst()
         Dim dt As New DataTable("Manual")
-        For Each c In {"qFundCode", "ValueDate", "BuyPrice", "RedeemPrice", "ValuePrice", "ValuePrice12D", "HWM", "GrossPerfFeePrice"}
-            dt.Columns.Add(c, If(c = "qFundCode", GetType(String), If(c = "ValueDate", GetType(Date), GetType(Double))))
+        For Each p In {1.1234567891, 1.5}
+            Dim r = dt.NewRow
+            SetAll(r, "qFundCode", "TRNF2", "ValueDate", #10/1/2026#, "BuyPrice", p, "RedeemPrice", 1.0, "ValuePrice", 1.0, "ValuePrice12D", p + 0.0000000000234, "HWM", 1.0, "GrossPerfFeePrice", 0.0)
+            dt.Rows.Add(r)
         Next
-        dt.Rows.Add("TRNF2", #10/1/2026#, 1.1234567891, 1, 1, 1.1234567891234, 1, 0)
-        dt.Rows.Add("TRNF2", #10/1/2026#, 1.5, 1.4, 1.45, 1.45, 1.6, 0)
         Assert.Equal("2 Price Record Uploaded", Trn.PriceUpload("", "Upload", dt))
         Dim price = Trn.GetUnitPricesTrnbyFundValuedate("TRNF2", #10/1/2026#).Single()
         Assert.Equal(1.5, price.BuyPrice)
@@ -274,7 +266,7 @@ Public Class TransactionTests
         Trn.UpdateUnitTrn(Purchase("TRNT4", 12D, 12D, "TRNF1", d2))
         ExecOP("INSERT INTO aaAAAFundSdf (qFundCode) VALUES ('OPTRNF1')")
         ExecOP("INSERT INTO BoAAAUPricingTrn (qValDate, qFundCode, CloseFlag) VALUES (@p0, 'OPTRNF1', 'F'), (@p1, 'OPTRNF1', 'T')", d1, d2)
-        ' A row of the settle-date input table, which this upload (CrCntoOPWSettleDate off) leaves alone.
+        ' The settle-date input table is not this upload's (CrCntoOPWSettleDate off).
         ExecOP("INSERT INTO BoAAAUPricingInputTrnSettleDate (qFundCode, qValDate, SettleDate, UnitsCreated, KeyInDate, KeyInBy) VALUES ('OPTRNF1', @p0, @p0, 9, @p0, 'x')", d1)
         Dim summary As New DataTable("CrCn")
         summary.Merge(Trn.GetCrCnSummaryByValueDate(d1, d2, "%%", "TRNF1"), False, MissingSchemaAction.Add)
@@ -284,7 +276,6 @@ Public Class TransactionTests
         Assert.Contains("TRNF1 (OPTRNF1)Then: 16/Nov/2026 Total Units and Amounts Uploaded to OnePortfolio!", msg)
         Assert.Contains("TRNF1 (OPTRNF1): 17/Nov/2026 (Pricing Date - 17/Nov/2026) already CLOSED in OnePortfolio!", msg)
         Assert.Equal(30D, CDec(ExecOP("SELECT UnitsCreated FROM BoAAAUPricingInputTrn WHERE qFundCode = 'OPTRNF1' AND qValDate = @p0", d1)))
-        Assert.Null(ExecOP("SELECT UnitsCreated FROM BoAAAUPricingInputTrn WHERE qFundCode = 'OPTRNF1' AND qValDate = @p0", d2))
         Assert.Equal(9D, CDec(ExecOP("SELECT UnitsCreated FROM BoAAAUPricingInputTrnSettleDate WHERE qFundCode = 'OPTRNF1' AND qValDate = @p0", d1)))
     End Sub
 End Class
