@@ -12,7 +12,7 @@ Public Class TransactionTests
         For Each f In {"TRNF1", "TRNF2", "TRNP1", "TRNP2", "TRNP3"}
             Exec("INSERT INTO FundSdf (qFundCode, FundName, AltFundCode, qCompanyID, Status, UnitRounding) VALUES (@p0, @p1, @p2, 'UR01', 'A', 2)", f, "Fund " & f, "OP" & f)
         Next
-        Exec("UPDATE FundSdf SET UpfrontInCost = 1 WHERE qFundCode = 'TRNF2'")
+        Exec("UPDATE FundSdf SET UpfrontInCost = 1, SettlementLag = 3 WHERE qFundCode = 'TRNF2'")
         Exec("INSERT INTO AccountSdf (qAccountCode, AccountName) VALUES ('TRNA1', 'Account one'), ('TRNA2', 'Account two')")
         Arranged = True
     End Sub
@@ -69,6 +69,7 @@ Public Class TransactionTests
         Dim order = orders.Single(Function(o) o.OrderUnits = 10.13D)
         Assert.StartsWith("ORD", order.qOrderID)
         Assert.Equal("admin", order.LastKeyInBy)
+        Assert.Equal(BizDate.AddDays(3), Trn.GetSettDate("TRNF2", "TRNG1", "UR", BizDate, 1))
     End Sub
 
     <Fact>
