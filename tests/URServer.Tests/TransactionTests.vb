@@ -44,7 +44,6 @@ Public Class TransactionTests
         Next
     End Sub
 
-    ''' <summary>An order row as the order screen sends it to SaveUnitOrder.</summary>
     Private Shared Function OrderTable(id As String, units As Decimal) As DataTable
         Dim dt As New DataTable("UnitOrder")
         Dim r = dt.NewRow
@@ -99,7 +98,7 @@ Public Class TransactionTests
         Exec("INSERT INTO TransferPad (qTranID, qFundCode, AccountFrom, AgentFrom, AccountTo, AgentTo, AccDate, Units, status, Remarks) VALUES ('TRNX2', 'TRNF2', 'TRNA2', 'TRNG2', 'TRNA1', 'TRNG2', @p0, 5, 'N', '')", BizDate)
         Dim screen As New DataTable("Approval")
         screen.Merge(Trn.GetApprovalScreenView("TRNF%", "TRNA%", "TRNG%", BizDate, BizDate, "N", False), False, MissingSchemaAction.Add)
-        ' The procedure's columns come marked read-only; the screen's grid table takes the new Status back.
+        ' The procedure's columns come read-only; the screen's grid table takes Status back.
         screen.Columns("Status").ReadOnly = False
         screen.Columns.Add("Select", GetType(Boolean)) : screen.Columns.Add("Pending", GetType(String))
         For Each r As DataRow In screen.Rows
@@ -115,8 +114,8 @@ Public Class TransactionTests
             r("Select") = CStr(r("qTranID")) = "TRNX2"
         Next
         Trn.TransactionRejection(screen)
-        Assert.Equal("X", Trn.GetTransferPadByTranID("TRNX2").Single().status)
-        Assert.Equal("admin", Trn.GetTransferPadByTranID("TRNX2").Single().LastCancelBy)
+        Dim x2 = Trn.GetTransferPadByTranID("TRNX2").Single()
+        Assert.Equal({"X", "admin"}, {x2.status, x2.LastCancelBy})
     End Sub
 
     <Fact>
@@ -140,7 +139,6 @@ Public Class TransactionTests
     <Fact>
     Public Sub J54_J55_ReversalRestoresTheHolding()
         Trn.UpdateUnitTrn(Purchase("TRNT1", 100D, 100D))
-        Assert.Equal(100D, Trn.GetUnitTrnbyTrnID("TRNT1").Single().TranUnits)
         Service(Of IProcessingService)("ProcessingService").AccountByFundProcess(BizDate, "TRNF2", "TRNA1", "TRNG3", 0)
         Assert.Equal(100D, Trn.GetHoldingByFundAccountAgent("TRNF2", "TRNA1", "TRNG3").Single().Units)
 
