@@ -1,0 +1,148 @@
+''' <summary>J61–J67: income distribution, equalisation, batch posting, holdings and cost roll, SOD/EOD and month-end steps.</summary>
+<Collection("Server")>
+Public Class ProcessingTests
+
+    Private Shared Function Sql(text As String, ParamArray values As Object()) As Object
+        Using cn = FendarenCommon.GetConnection(), cmd As New SqlCommand(text, cn)
+            cn.Open()
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>A holding lot: one UnitTrn row of a fund, account and agent.</summary>
+    Private Shared Sub Trn(id As String, fund As String, acc As String, accDate As Date, units As Decimal, Optional cost As Decimal = 0, Optional code As String = "UP", Optional rollCost As Boolean = False)
+        Sql("INSERT INTO UnitTrn (qTranID, qFundCode, qAccountCode, qAgentCode, AccDate, ValueDate, qTrnCode, TranUnits, TransCost, RollCost, qMasterID) VALUES (@p0, @p1, @p2, 'PRCG', @p3, @p3, @p4, @p5, @p6, @p7, '')",
+            id, fund, acc, accDate, code, units, cost, rollCost)
+    End Sub
+
+    ''' <summary>The untyped table the DataTable parameters take over WCF.</summary>
+    Private Shared Function Plain(rows As DataTable) As DataTable
+        Dim t As New DataTable("PerfFee")
+        t.Merge(rows)
+        Return t
+    End Function
+
+    Private Shared Function Transactions() As ITransactionService
+        Return Service(Of ITransactionService)("TransactionService")
+    End Function
+
+    Private Shared Function Processing() As IProcessingService
+        Return Service(Of IProcessingService)("ProcessingService")
+    End Function
+
+    <Fact>
+    Public Sub J61_DistributionSetupAndUnitsHeldAtTheExDate()
+        Trn("PRD-1", "PRD1", "PRDA1", #1/5/2026#, 100)
+        Trn("PRD-2", "PRD1", "PRDA2", #1/6/2026#, 50)
+        Trn("PRD-3", "PRD1", "PRDA2", #2/10/2026#, -20)
+        Sql("INSERT INTO IncomeDistributionEvent (qEventID, qFundCode, ExDate, EntitlementDate, Status) VALUES ('PRDE1', 'PRD1', @p0, @p0, 'N')", #1/31/2026#)
+        Dim client = Transactions()
+        Dim methods As New dsTransaction.IncomeDistMethodSdfDataTable
+        Dim method = methods.NewRow()
+        method("qAccountCode") = "PRDA1" : method("qFundCode") = "PRD1" : method("DistMethod") = "R"
+        methods.Rows.Add(method)
+        client.UpdateIncomeDisMethod(methods)
+        Assert.Equal("R", client.GetIncomeDistMethod("PRDA1", "PRD1")(0)("DistMethod"))
+        Dim events = client.GetIncomeDistEventbyID("PRDE1")
+        events(0)("DistributionPerUnit") = 0.05
+        client.UpdateIncomeDistEvent(events)
+        Assert.Equal(0.05, client.GetIncomeDistEventbyExDate(#1/31/2026#).Single(Function(r) r.qEventID = "PRDE1")("DistributionPerUnit"))
+        ' Units held at the ex-date count; the later redemption does not.
+        Dim units As Double, wthUnits As Double
+        client.GetIncomeDistUnitbyFund("PRD1", #1/31/2026#, "%", 0.05, units, wthUnits)
+        Assert.Equal(150.0, units)
+        Assert.Equal(0.0, wthUnits)
+        client.GetIncomeDistUnitbyFund("PRD1", #1/31/2026#, "R", 0.05, units, wthUnits)
+        Assert.Equal(100.0, units)
+        Assert.Equal(2, client.GetDistUnitByFundAccDetails("PRD1", #1/31/2026#, "%").Count)
+    End Sub
+
+    <Fact>
+    Public Sub J62_GenerateReinvestCancelAndReset()
+        Trn("PRG-1", "PRG1", "PRGA1", #1/5/2026#, 100)
+        Sql("INSERT INTO IncomeDistributionEvent (qEventID, qFundCode, ExDate, EntitlementDate, ReInvestDate, DistributionPerUnit, NewUnitPrice, Status) VALUES ('PRGE1', 'PRG1', @p0, @p0, @p1, 0.1, 0.5, 'N'), ('PRGE2', 'PRG1', @p0, @p0, @p1, 0.1, 0.5, 'N')", #1/31/2026#, #2/2/2026#)
+        Dim msg As String = ""
+        Processing().GenerateIncomeDistribution("PRGE1", msg, "INCDIST")
+        Assert.Equal("PRGE1 - Distribution Generated", msg)
+        msg = ""
+        Processing().GenerateIncomeDistribution("PRGE1|PRGE1", msg, "INCDIST")
+        Assert.Equal("PRGE1 - Reinvested;PRGE1 - already Processed!", msg)
+        ' 100 units x 0.1 reinvested at 0.5 = 20 units.
+        Assert.Equal(20D, CDec(Sql("SELECT SUM(TranUnits) FROM UnitTrn WHERE qEventID = 'PRGE1' AND qTrnCode = 'DR'")))
+        Dim client = Transactions()
+        client.CancelIncomeDistEvent("PRGE2|PRGE1", msg)
+        Assert.Equal("PRGE1 - Status must be N!;PRGE2 - Cancelled!", msg)
+        client.ResetIncomeDistribution("PRGE1", "PRG1", #1/31/2026#, msg)
+        Assert.Equal("N", client.GetIncomeDistEventbyID("PRGE1")(0).Status)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM UnitTrn WHERE qEventID = 'PRGE1'")))
+    End Sub
+
+    <Fact>
+    Public Sub J63_EqualisationGeneratedPostedReversedAndCancelled()
+        Sql("INSERT INTO FundSdf (qFundCode, PerfFeeRate) VALUES ('PRP1', 20)")
+        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, ValuePrice, HWM, GrossPerfFeePrice) VALUES ('PRP1', @p0, 1.1, 1.0, 1.2)", #3/31/2026#)
+        Trn("PRP-1", "PRP1", "PRPA1", #3/2/2026#, 1000)
+        Dim client = Transactions()
+        client.GenPerfFeeEqualisation(#3/31/2026#, #3/31/2026#, "PRP1", "PRPM", 0, 0, 0)
+        Dim rows = client.GetPerfFeeEqualisationData(#3/31/2026#, "PRP1")
+        ' (gross 1.2 - HWM 1.0) x 20% = 0.04 a unit, 40.00 on 1,000 units.
+        Assert.Equal(0.04, CDbl(rows(0)("PerfFeePayable")), 6)
+        Assert.Equal(40D, CDec(rows(0)("PerfFeePayableAmt")))
+        rows(0)("EqualCreditAmt") = 12 : rows(0)("EqualCreditUnit") = 10
+        client.SaveNProcessPerfFeeEqual(Plain(rows), #3/31/2026#, #3/31/2026#, "PRP1", "PRPM")
+        Dim eventId = CStr(rows(0)("qEventID"))
+        Assert.Equal(10D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qTranID = @p0 AND qTrnCode = 'CH'", eventId)))
+        rows = client.GetPerfFeeEqualisationData(#3/31/2026#, "PRP1")
+        Assert.Equal("T", rows(0)("UploadFlag"))
+        client.RevPerfFeeEqualUploadedTrn(Plain(rows), #4/1/2026#)
+        Assert.Equal(0D, CDec(Sql("SELECT SUM(TranUnits) FROM UnitTrn WHERE qFundCode = 'PRP1' AND qTrnCode = 'CH' OR qTranID LIKE @p0", eventId & "%R")))
+        rows = client.GetPerfFeeEqualisationData(#3/31/2026#, "PRP1")
+        Assert.Equal("F", rows(0)("UploadFlag"))
+        client.CancelPerfFeeEqualTrn(Plain(rows))
+        Assert.Equal("C", client.GetPerfFeeEqualisationData(#3/31/2026#, "PRP1")(0)("UploadFlag"))
+    End Sub
+
+    <Fact>
+    Public Sub J64_ApprovedPurchaseOrderIsPostedAtTheDayPrice()
+        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRO1', 'UR01', 2)")
+        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRO1', @p0, 0.5, 0.5, 0.5)", #12/10/2026#)
+        Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, GrossProceed, NetProceed, Status) VALUES ('PRO-1', @p0, @p0, 'UP', 'PRO1', 'PROA1', 'PRCG', 1000, 1000, 'A')", #12/10/2026#)
+        Dim msg As String = ""
+        Processing().UnitOrderProcessing(Nothing, "PRO1", msg)
+        Assert.Equal("PRO-1 - Processed!", msg)
+        Assert.Equal(2000D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRO-1'")))
+        Assert.Equal(2000D, CDec(Sql("SELECT Units FROM AccountByFundHst WHERE qFundCode = 'PRO1' AND qAccountCode = 'PROA1'")))
+    End Sub
+
+    <Fact>
+    Public Sub J65_RollCostAveragesTheOutgoingUnitsAndHoldingsAreRebuilt()
+        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, RedeemMethod) VALUES ('PRF1', 'UR01', 1)")
+        Trn("PRF-1", "PRF1", "PRFA1", #1/5/2026#, 100, 100)
+        Trn("PRF-2", "PRF1", "PRFA1", #1/6/2026#, 100, 300)
+        Trn("PRF-3", "PRF1", "PRFA1", #1/7/2026#, -50, 0, "UR", True)
+        Processing().RollTransactionCost("PRF1", "PRFA1", "PRCG", #1/1/2026#)
+        ' 400.00 for 200 units: 50 units leave at 2.00 each.
+        Assert.Equal(-100D, CDec(Sql("SELECT TransCost FROM UnitTrn WHERE qTranID = 'PRF-3'")))
+        Assert.Equal(150D, CDec(Sql("SELECT CumUnits FROM UnitTrn WHERE qTranID = 'PRF-3'")))
+        Processing().AccountByFundProcess(#1/31/2026#, "PRF1", "PRFA1", "PRCG", 1)
+        Assert.Equal(150D, CDec(Sql("SELECT Units FROM AccountByFundHst WHERE qFundCode = 'PRF1'")))
+    End Sub
+
+    <Fact>
+    Public Sub J66_J67_EndOfDayAndMonthEndStepsAdvanceTheirSequences()
+        Dim seq = CInt(Sql("SELECT CurrSequence FROM GlobalSdf"))
+        Dim msg As String = ""
+        Try
+            Processing().SODEODProcess("EOD", "EodAccByFundHst", False, msg)
+            Assert.Equal(seq + 1, CInt(Sql("SELECT CurrSequence FROM GlobalSdf")))
+            Processing().MonthEndExecution("EomUpdateClosingDate", 8, #1/31/2020#, #12/31/2019#, msg)
+            Assert.Equal(9, CInt(Sql("SELECT CurrCloseSequence FROM GlobalSdf")))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM ClosingDateHst WHERE ClosingDate = @p0", #1/31/2020#)))
+        Finally
+            Sql("UPDATE GlobalSdf SET CurrSequence = @p0, CurrCloseSequence = 1", seq)
+        End Try
+    End Sub
+End Class
