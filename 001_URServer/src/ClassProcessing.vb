@@ -729,7 +729,7 @@ NextOrder:
                 Dim daUnitTrn As New URServer.dsTransactionTableAdapters.UnitTrnTableAdapter
                 daUnitTrn.Connection = FendarenCommon.GetConnection()
                 Dim dtUnitTrn As New dsTransaction.UnitTrnDataTable
-                Dim dUnitTo, dPrice, dUnitFrom, dValueTo As Double
+                Dim dUnitTo, dPrice As Double, dUnitFrom As Double = 0, dValueTo As Double = 0
                 Dim sErrMsg As String = ""
                 Dim bFIFO As Boolean
                 If GetDesc("RedeemMethod", "FundSdf", "qFundCode", DRTransferPad.qFundCode) = "1" Then

@@ -118,6 +118,33 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
+    Public Sub J64_ApprovedSwitchPostsBothLegsAtEachFundPrice()
+        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRS1', 'UR01', 2), ('PRS2', 'UR01', 2)")
+        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRS1', @p0, 1, 1, 1), ('PRS2', @p0, 2, 2, 2)", #12/10/2026#)
+        Trn("PRS-1", "PRS1", "PRSA1", #12/1/2026#, 100)
+        Sql("INSERT INTO SwitchPadWrk (qSwitchID, qAccountCode, qAgentCode, qFundFrom, qFundTo, ValueDate, ValueDateTo, AccDate, AccDateTo, SettleDate, SettleDateTo, UnitFrom, UnitTo, ValueFrom, SwitchFee, UPFrCharRate, BaseCommRate, FullSwitch, status, statusTo, Remarks) VALUES ('PRS-W1', 'PRSA1', 'PRCG', 'PRS1', 'PRS2', @p0, @p0, @p0, @p0, @p0, @p0, 40, 0, 0, 0, 0, 0, 0, 'A', 'A', '')", #12/10/2026#)
+        Dim msg As String = ""
+        Assert.True(Processing().FundSwitchProcess(msg))
+        Assert.Contains("PRS-W1 - Processed!", msg)
+        Assert.Equal(-40D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRS-W1' AND qTrnCode = 'SO'")))
+        Assert.Equal(20D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRS-W1' AND qTrnCode = 'SI'")))
+    End Sub
+
+    <Fact>
+    Public Sub J64_EachTransferInARunTakesItsOwnFundPrice()
+        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRT1', 'UR01', 2), ('PRT2', 'UR01', 2)")
+        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, ValuePrice) VALUES ('PRT1', @p0, 1), ('PRT2', @p0, 3)", #12/10/2026#)
+        For Each t In {"PRT1", "PRT2"}
+            Trn(t & "-1", t, "PRTA1", #12/1/2026#, 100)
+            Sql("INSERT INTO TransferPad (qTranID, qFundCode, AccountFrom, AgentFrom, AccountTo, AgentTo, ValueDate, AccDate, Units, Value, TransferFee, FullTransfer, ExcludeCost, status, Remarks) VALUES (@p0, @p1, 'PRTA1', 'PRCG', 'PRTA2', 'PRCG', @p2, @p2, 10, 0, 0, 0, 0, 'A', '')", t & "-X", t, #12/10/2026#)
+        Next
+        Dim msg As String = ""
+        Assert.True(Processing().UnitTransferProcess(msg))
+        Assert.Equal(10D, CDec(Sql("SELECT GrossProceed FROM UnitTrn WHERE qOrderID = 'PRT1-X' AND qTrnCode = 'TI'")))
+        Assert.Equal(30D, CDec(Sql("SELECT GrossProceed FROM UnitTrn WHERE qOrderID = 'PRT2-X' AND qTrnCode = 'TI'")))
+    End Sub
+
+    <Fact>
     Public Sub J65_RollCostAveragesTheOutgoingUnitsAndHoldingsAreRebuilt()
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, RedeemMethod) VALUES ('PRF1', 'UR01', 1)")
         Trn("PRF-1", "PRF1", "PRFA1", #1/5/2026#, 100, 100)
