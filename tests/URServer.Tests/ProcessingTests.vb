@@ -145,6 +145,18 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
+    Public Sub J64_ReUnitisationReversesTheDayAndPostsItsOrdersAgain()
+        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRU1', 'UR01', 2)")
+        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRU1', @p0, 0.8, 0.8, 0.8)", #12/9/2026#)
+        Trn("PRU-1", "PRU1", "PRUA1", #12/9/2026#, 1000, 1000)
+        Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, GrossProceed, NetProceed, Status) VALUES ('PRU-O', @p0, @p0, 'UP', 'PRU1', 'PRUA1', 'PRCG', 400, 400, 'A')", #12/9/2026#)
+        Dim msg As String = "", err As String = ""
+        Assert.True(Transactions().ReUnitisationProcess("PRU1", #12/9/2026#, msg, err), err)
+        Assert.Equal(-1000D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qTranID = 'PRU-1R'")))
+        Assert.Equal(500D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRU-O'")))
+    End Sub
+
+    <Fact>
     Public Sub J65_RollCostAveragesTheOutgoingUnitsAndHoldingsAreRebuilt()
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, RedeemMethod) VALUES ('PRF1', 'UR01', 1)")
         Trn("PRF-1", "PRF1", "PRFA1", #1/5/2026#, 100, 100)
