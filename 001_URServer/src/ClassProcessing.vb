@@ -139,7 +139,7 @@ Public Class ClassProcessing
                         End If
                     Next
                     'Rebalancing for Gross/Net Value and the fees
-                    RebalancingRedemption(dtUnitTrn, iInc, dtUnitTrn(0).GrossProceed, dtUnitTrn(0).UPFrCharRate, dtUnitTrn(0).BankChargesAmt, dtUnitTrn(0).CpgUpFrAmt, dtUnitTrn(0).UpfrontRebate, dtUnitTrn(0).ServiceFee, dtUnitTrn(0).GSTAmount, ToUnit)
+                    RebalancingRedemption(dtUnitTrn, iInc, dtUnitTrn(0).GrossProceed, dtUnitTrn(0).UPFrCharAmt, dtUnitTrn(0).BankChargesAmt, dtUnitTrn(0).CpgUpFrAmt, dtUnitTrn(0).UpfrontRebate, dtUnitTrn(0).ServiceFee, dtUnitTrn(0).GSTAmount, -CDbl(dtUnitTrn.Compute("SUM(TranUnits)", "")))
                     ' Transactions are written first. The calls below pass each saved row's
                     ' qMasterID and qTranID.
                     daUnitTrn.Update(dtUnitTrn)
@@ -994,7 +994,7 @@ NextOrder:
                     DTUnitTrn(k).UpfrontRebate = Math.Round(DTUnitTrn(k).UpfrontRebate * Math.Abs(DTUnitTrn(k).TranUnits / v_dTotalUnit), 2)
                     DTUnitTrn(k).ServiceFee = Math.Round(DTUnitTrn(k).ServiceFee * Math.Abs(DTUnitTrn(k).TranUnits / v_dTotalUnit), 2)
                     DTUnitTrn(k).GSTAmount = Math.Round(DTUnitTrn(k).GSTAmount * Math.Abs(DTUnitTrn(k).TranUnits / v_dTotalUnit), 2)
-                    DTUnitTrn(k).NetProceed = Math.Round(DTUnitTrn(k).GrossProceed + DTUnitTrn(k).UPFrCharRate + DTUnitTrn(k).BankChargesAmt + DTUnitTrn(k).CpgUpFrAmt + DTUnitTrn(k).UpfrontRebate + DTUnitTrn(k).ServiceFee + DTUnitTrn(k).GSTAmount, 2)
+                    DTUnitTrn(k).NetProceed = Math.Round(DTUnitTrn(k).GrossProceed + DTUnitTrn(k).UPFrCharAmt + DTUnitTrn(k).BankChargesAmt + DTUnitTrn(k).CpgUpFrAmt + DTUnitTrn(k).UpfrontRebate + DTUnitTrn(k).ServiceFee + DTUnitTrn(k).GSTAmount, 2)
                     GrossProceed = Math.Round(GrossProceed - DTUnitTrn(k).GrossProceed, 2)
                     UPFrCharAmt = Math.Round(UPFrCharAmt - DTUnitTrn(k).UPFrCharAmt, 2)
                     BankChargesAmt = Math.Round(BankChargesAmt - DTUnitTrn(k).BankChargesAmt, 2)
@@ -1010,7 +1010,7 @@ NextOrder:
                     DTUnitTrn(k).UpfrontRebate = UpfrontRebate
                     DTUnitTrn(k).ServiceFee = ServiceFee
                     DTUnitTrn(k).GSTAmount = GSTAmount
-                    DTUnitTrn(k).NetProceed = DTUnitTrn(k).GrossProceed + DTUnitTrn(k).UPFrCharRate + DTUnitTrn(k).BankChargesAmt + DTUnitTrn(k).CpgUpFrAmt + DTUnitTrn(k).UpfrontRebate + DTUnitTrn(k).ServiceFee + DTUnitTrn(k).GSTAmount
+                    DTUnitTrn(k).NetProceed = DTUnitTrn(k).GrossProceed + DTUnitTrn(k).UPFrCharAmt + DTUnitTrn(k).BankChargesAmt + DTUnitTrn(k).CpgUpFrAmt + DTUnitTrn(k).UpfrontRebate + DTUnitTrn(k).ServiceFee + DTUnitTrn(k).GSTAmount
                 End If
 
             End If

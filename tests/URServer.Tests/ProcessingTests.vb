@@ -118,6 +118,28 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
+    Public Sub J64_FifoRedemptionSplitsItsChargeOverTheLotsItDraws()
+        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding, RedeemMethod) VALUES ('PRR1', 'UR01', 2, 1)")
+        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRR1', @p0, 2, 2, 2)", #12/10/2026#)
+        For Each lot In {"1", "2"}
+            Trn("PRR-" & lot, "PRR1", "PRRA1", #12/1/2026#, 100, 100)
+            Sql("UPDATE UnitTrn SET qMasterID = @p0 WHERE qTranID = @p1", "2026120" & lot & "~PRR-" & lot, "PRR-" & lot)
+            Sql("INSERT INTO AccountByFundHst (qFundCode, qAccountCode, qAgentCode, qMasterID, Units, Cost, Value) VALUES ('PRR1', 'PRRA1', 'PRCG', @p0, 100, 100, 100)", "2026120" & lot & "~PRR-" & lot)
+        Next
+        Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, OrderUnits, UPFrCharRate, Status) VALUES ('PRR-O', @p0, @p0, 'UR', 'PRR1', 'PRRA1', 'PRCG', -150, 0.01, 'A')", #12/10/2026#)
+        Dim msg As String = ""
+        Processing().UnitOrderProcessing(#12/10/2026#, "PRR1", msg)
+        Assert.Equal("PRR-O - Processed!", msg)
+        ' 150 units at 2.00 = -300.00 gross with a 3.00 charge: 100 and 50 units take 2.00 and 1.00 of it.
+        Using cn = FendarenCommon.GetConnection(), da As New SqlDataAdapter("SELECT TranUnits, GrossProceed, UPFrCharAmt, NetProceed FROM UnitTrn WHERE qOrderID = 'PRR-O' ORDER BY TranUnits", cn)
+            Dim t As New DataTable
+            da.Fill(t)
+            Assert.Equal({-100D, -200D, 2D, -198D}, t.Rows(0).ItemArray.Select(Function(v) CDec(v)))
+            Assert.Equal({-50D, -100D, 1D, -99D}, t.Rows(1).ItemArray.Select(Function(v) CDec(v)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J64_ApprovedSwitchPostsBothLegsAtEachFundPrice()
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRS1', 'UR01', 2), ('PRS2', 'UR01', 2)")
         Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRS1', @p0, 1, 1, 1), ('PRS2', @p0, 2, 2, 2)", #12/10/2026#)
