@@ -820,7 +820,7 @@ NextOrder:
                                 End If
                             Next
                             'Rebalancing for Gross/Net Value and the fees
-                            RebalancingRedemption(dtUnitTrn, iInc, -1 * dtUnitTrn(0).GrossProceed, dtUnitTrn(iInc).UPFrCharAmt, dtUnitTrn(iInc).BankChargesAmt, dtUnitTrn(iInc).CpgUpFrAmt, dtUnitTrn(iInc).UpfrontRebate, dtUnitTrn(iInc).ServiceFee, dtUnitTrn(iInc).GSTAmount, ToUnit)
+                            RebalancingRedemption(dtUnitTrn, iInc, -1 * dtUnitTrn(0).GrossProceed, dtUnitTrn(iInc).UPFrCharAmt, dtUnitTrn(iInc).BankChargesAmt, dtUnitTrn(iInc).CpgUpFrAmt, dtUnitTrn(iInc).UpfrontRebate, dtUnitTrn(iInc).ServiceFee, dtUnitTrn(iInc).GSTAmount, dUnitFrom)
                         Else
                             If r_sErrMsg = "" Then
                                 r_sErrMsg = DRTransferPad.qTranID & " - Cannot find transaction to transfer out : " & DRTransferPad.qFundCode & "-" & DRTransferPad.AccountFrom & "-" & DRTransferPad.AgentFrom
@@ -880,7 +880,7 @@ NextOrder:
             dRow.GSTAmount = 0
             dRow.CummUnitForRedeem = 0
             If v_FIFO = True Then
-                dRow.qMasterID = Format(dRow.AccDate, "yyyyMMdd") & "~" & dRow.qTranID
+                dRow.qMasterID = Format(DRTransferPad.AccDate, "yyyyMMdd") & "~" & dRow.qTranID
             Else
                 dRow.qMasterID = dRow.qAgentCode & "~" & dRow.qAccountCode & "~" & dRow.qFundCode
             End If

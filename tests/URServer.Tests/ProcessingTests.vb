@@ -25,6 +25,18 @@ Public Class ProcessingTests
         Return t
     End Function
 
+    ''' <summary>A FIFO fund (prefix & "1") with two 100-unit lots of account prefix & "A1", priced 2.00 on 10 Dec 2026.</summary>
+    Private Shared Sub FifoLots(prefix As String)
+        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding, RedeemMethod) VALUES (@p0, 'UR01', 2, 1)", prefix & "1")
+        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES (@p0, @p1, 2, 2, 2)", prefix & "1", #12/10/2026#)
+        For Each lot In {"1", "2"}
+            Dim master = "2026120" & lot & "~" & prefix & "-" & lot
+            Trn(prefix & "-" & lot, prefix & "1", prefix & "A1", #12/1/2026#, 100, 100)
+            Sql("UPDATE UnitTrn SET qMasterID = @p0 WHERE qTranID = @p1", master, prefix & "-" & lot)
+            Sql("INSERT INTO AccountByFundHst (qFundCode, qAccountCode, qAgentCode, qMasterID, Units, Cost, Value) VALUES (@p0, @p1, 'PRCG', @p2, 100, 100, 100)", prefix & "1", prefix & "A1", master)
+        Next
+    End Sub
+
     Private Shared Function Transactions() As ITransactionService
         Return Service(Of ITransactionService)("TransactionService")
     End Function
@@ -119,13 +131,7 @@ Public Class ProcessingTests
 
     <Fact>
     Public Sub J64_FifoRedemptionSplitsItsChargeOverTheLotsItDraws()
-        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding, RedeemMethod) VALUES ('PRR1', 'UR01', 2, 1)")
-        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRR1', @p0, 2, 2, 2)", #12/10/2026#)
-        For Each lot In {"1", "2"}
-            Trn("PRR-" & lot, "PRR1", "PRRA1", #12/1/2026#, 100, 100)
-            Sql("UPDATE UnitTrn SET qMasterID = @p0 WHERE qTranID = @p1", "2026120" & lot & "~PRR-" & lot, "PRR-" & lot)
-            Sql("INSERT INTO AccountByFundHst (qFundCode, qAccountCode, qAgentCode, qMasterID, Units, Cost, Value) VALUES ('PRR1', 'PRRA1', 'PRCG', @p0, 100, 100, 100)", "2026120" & lot & "~PRR-" & lot)
-        Next
+        FifoLots("PRR")
         Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, OrderUnits, UPFrCharRate, Status) VALUES ('PRR-O', @p0, @p0, 'UR', 'PRR1', 'PRRA1', 'PRCG', -150, 0.01, 'A')", #12/10/2026#)
         Dim msg As String = ""
         Processing().UnitOrderProcessing(#12/10/2026#, "PRR1", msg)
@@ -164,6 +170,18 @@ Public Class ProcessingTests
         Assert.True(Processing().UnitTransferProcess(msg))
         Assert.Equal(10D, CDec(Sql("SELECT GrossProceed FROM UnitTrn WHERE qOrderID = 'PRT1-X' AND qTrnCode = 'TI'")))
         Assert.Equal(30D, CDec(Sql("SELECT GrossProceed FROM UnitTrn WHERE qOrderID = 'PRT2-X' AND qTrnCode = 'TI'")))
+    End Sub
+
+    <Fact>
+    Public Sub J64_FifoTransferOpensALotAtItsOwnDateAndSplitsItsFee()
+        FifoLots("PRX")
+        Sql("INSERT INTO TransferPad (qTranID, qFundCode, AccountFrom, AgentFrom, AccountTo, AgentTo, ValueDate, AccDate, Units, Value, TransferFee, FullTransfer, ExcludeCost, status, Remarks) VALUES ('PRX-X', 'PRX1', 'PRXA1', 'PRCG', 'PRXA2', 'PRCG', @p0, @p0, 150, 0, 3, 0, 0, 'A', '')", #12/10/2026#)
+        Dim msg As String = ""
+        Processing().UnitTransferProcess(msg)
+        Assert.StartsWith("20261210~", CStr(Sql("SELECT qMasterID FROM UnitTrn WHERE qOrderID = 'PRX-X' AND qTrnCode = 'TI'")))
+        ' The 3.00 fee follows the units drawn from each lot: 100 and 50 of 150.
+        Assert.Equal(2D, CDec(Sql("SELECT ServiceFee FROM UnitTrn WHERE qOrderID = 'PRX-X' AND TranUnits = -100")))
+        Assert.Equal(1D, CDec(Sql("SELECT ServiceFee FROM UnitTrn WHERE qOrderID = 'PRX-X' AND TranUnits = -50")))
     End Sub
 
     <Fact>
