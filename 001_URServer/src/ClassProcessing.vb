@@ -526,7 +526,7 @@ NextOrder:
                                 If dtUnitTrn(0).qTrnCode <> "SI" Then
                                     iInc = iInc - 1
                                 End If
-                                RebalancingRedemption(dtUnitTrn, iInc, -1 * dValue, dtUnitTrn(iInc).UPFrCharAmt, dtUnitTrn(iInc).BankChargesAmt, dtUnitTrn(iInc).CpgUpFrAmt, dtUnitTrn(iInc).UpfrontRebate, dtUnitTrn(iInc).ServiceFee, dtUnitTrn(iInc).GSTAmount, ToUnit)
+                                RebalancingRedemption(dtUnitTrn, iInc, -1 * dValue, dtUnitTrn(iInc).UPFrCharAmt, dtUnitTrn(iInc).BankChargesAmt, dtUnitTrn(iInc).CpgUpFrAmt, dtUnitTrn(iInc).UpfrontRebate, dtUnitTrn(iInc).ServiceFee, dtUnitTrn(iInc).GSTAmount, dUnitFrom)
                             Else
                                 If r_sErrMsg = "" Then
                                     r_sErrMsg = DRSwitchPad.qSwitchID & " - Cannot find transaction to switch out : " & DRSwitchPad.qFundFrom & "-" & DRSwitchPad.qAccountCode & "-" & DRSwitchPad.qAgentCode

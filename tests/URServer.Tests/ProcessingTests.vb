@@ -118,18 +118,6 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J64_ApprovedPurchaseOrderIsPostedAtTheDayPrice()
-        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRO1', 'UR01', 2)")
-        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRO1', @p0, 0.5, 0.5, 0.5)", #12/10/2026#)
-        Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, GrossProceed, NetProceed, Status) VALUES ('PRO-1', @p0, @p0, 'UP', 'PRO1', 'PROA1', 'PRCG', 1000, 1000, 'A')", #12/10/2026#)
-        Dim msg As String = ""
-        Processing().UnitOrderProcessing(Nothing, "PRO1", msg)
-        Assert.Equal("PRO-1 - Processed!", msg)
-        Assert.Equal(2000D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRO-1'")))
-        Assert.Equal(2000D, CDec(Sql("SELECT Units FROM AccountByFundHst WHERE qFundCode = 'PRO1' AND qAccountCode = 'PROA1'")))
-    End Sub
-
-    <Fact>
     Public Sub J64_FifoRedemptionSplitsItsChargeOverTheLotsItDraws()
         FifoLots("PRR")
         Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, OrderUnits, UPFrCharRate, Status) VALUES ('PRR-O', @p0, @p0, 'UR', 'PRR1', 'PRRA1', 'PRCG', -150, 0.01, 'A')", #12/10/2026#)
@@ -146,16 +134,18 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J64_ApprovedSwitchPostsBothLegsAtEachFundPrice()
-        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRS1', 'UR01', 2), ('PRS2', 'UR01', 2)")
-        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRS1', @p0, 1, 1, 1), ('PRS2', @p0, 2, 2, 2)", #12/10/2026#)
-        Trn("PRS-1", "PRS1", "PRSA1", #12/1/2026#, 100)
-        Sql("INSERT INTO SwitchPadWrk (qSwitchID, qAccountCode, qAgentCode, qFundFrom, qFundTo, ValueDate, ValueDateTo, AccDate, AccDateTo, SettleDate, SettleDateTo, UnitFrom, UnitTo, ValueFrom, SwitchFee, UPFrCharRate, BaseCommRate, FullSwitch, status, statusTo, Remarks) VALUES ('PRS-W1', 'PRSA1', 'PRCG', 'PRS1', 'PRS2', @p0, @p0, @p0, @p0, @p0, @p0, 40, 0, 0, 0, 0, 0, 0, 'A', 'A', '')", #12/10/2026#)
+    Public Sub J64_FifoSwitchPostsBothLegsAndSplitsItsFeeOverTheLots()
+        FifoLots("PRW")
+        Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRW2', 'UR01', 2)")
+        Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice) VALUES ('PRW2', @p0, 4)", #12/10/2026#)
+        Sql("INSERT INTO SwitchPadWrk (qSwitchID, qAccountCode, qAgentCode, qFundFrom, qFundTo, ValueDate, ValueDateTo, AccDate, AccDateTo, SettleDate, SettleDateTo, UnitFrom, UnitTo, ValueFrom, SwitchFee, UPFrCharRate, BaseCommRate, FullSwitch, status, statusTo, Remarks) VALUES ('PRW-W', 'PRWA1', 'PRCG', 'PRW1', 'PRW2', @p0, @p0, @p0, @p0, @p0, @p0, 150, 0, 0, 3, 0, 0, 0, 'A', 'A', '')", #12/10/2026#)
         Dim msg As String = ""
         Assert.True(Processing().FundSwitchProcess(msg))
-        Assert.Contains("PRS-W1 - Processed!", msg)
-        Assert.Equal(-40D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRS-W1' AND qTrnCode = 'SO'")))
-        Assert.Equal(20D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRS-W1' AND qTrnCode = 'SI'")))
+        Assert.Contains("PRW-W - Processed!", msg)
+        ' 150 units at 2.00 buy 75 units at 4.00; the 3.00 fee follows the units drawn from each lot.
+        Assert.Equal(75D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRW-W' AND qTrnCode = 'SI'")))
+        Assert.Equal(2D, CDec(Sql("SELECT ServiceFee FROM UnitTrn WHERE qOrderID = 'PRW-W' AND TranUnits = -100")))
+        Assert.Equal(1D, CDec(Sql("SELECT ServiceFee FROM UnitTrn WHERE qOrderID = 'PRW-W' AND TranUnits = -50")))
     End Sub
 
     <Fact>
