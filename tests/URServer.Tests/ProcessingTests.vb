@@ -202,9 +202,13 @@ Public Class ProcessingTests
 
     <Fact>
     Public Sub J66_J67_EndOfDayAndMonthEndStepsAdvanceTheirSequences()
-        Dim seq = CInt(Sql("SELECT CurrSequence FROM GlobalSdf"))
+        Dim seq = CInt(Sql("SELECT CurrSequence FROM GlobalSdf")), bizDate = CDate(Sql("SELECT BizDate FROM GlobalSdf"))
         Dim msg As String = ""
         Try
+            ' Start-of-day steps wait for the end-of-day lock, which is off: the date stays.
+            Processing().SODEODProcess("SOD", "SodChangeBizDate", False, msg)
+            Assert.Equal(bizDate, CDate(Sql("SELECT BizDate FROM GlobalSdf")))
+            Assert.Equal(seq, CInt(Sql("SELECT CurrSequence FROM GlobalSdf")))
             Processing().SODEODProcess("EOD", "EodAccByFundHst", False, msg)
             Assert.Equal(seq + 1, CInt(Sql("SELECT CurrSequence FROM GlobalSdf")))
             Processing().MonthEndExecution("EomUpdateClosingDate", 8, #1/31/2020#, #12/31/2019#, msg)
