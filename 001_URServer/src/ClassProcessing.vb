@@ -139,7 +139,7 @@ Public Class ClassProcessing
                         End If
                     Next
                     'Rebalancing for Gross/Net Value and the fees
-                    RebalancingRedemption(dtUnitTrn, iInc, dtUnitTrn(0).GrossProceed, dtUnitTrn(0).UPFrCharRate, dtUnitTrn(0).BankChargesAmt, dtUnitTrn(0).CpgUpFrAmt, dtUnitTrn(0).UpfrontRebate, dtUnitTrn(0).ServiceFee, dtUnitTrn(0).GSTAmount, ToUnit)
+                    RebalancingRedemption(dtUnitTrn, iInc, dtUnitTrn(0).GrossProceed, dtUnitTrn(0).UPFrCharAmt, dtUnitTrn(0).BankChargesAmt, dtUnitTrn(0).CpgUpFrAmt, dtUnitTrn(0).UpfrontRebate, dtUnitTrn(0).ServiceFee, dtUnitTrn(0).GSTAmount, -CDbl(dtUnitTrn.Compute("SUM(TranUnits)", "")))
                     ' Transactions are written first. The calls below pass each saved row's
                     ' qMasterID and qTranID.
                     daUnitTrn.Update(dtUnitTrn)
@@ -526,7 +526,7 @@ NextOrder:
                                 If dtUnitTrn(0).qTrnCode <> "SI" Then
                                     iInc = iInc - 1
                                 End If
-                                RebalancingRedemption(dtUnitTrn, iInc, -1 * dValue, dtUnitTrn(iInc).UPFrCharAmt, dtUnitTrn(iInc).BankChargesAmt, dtUnitTrn(iInc).CpgUpFrAmt, dtUnitTrn(iInc).UpfrontRebate, dtUnitTrn(iInc).ServiceFee, dtUnitTrn(iInc).GSTAmount, ToUnit)
+                                RebalancingRedemption(dtUnitTrn, iInc, -1 * dValue, dtUnitTrn(iInc).UPFrCharAmt, dtUnitTrn(iInc).BankChargesAmt, dtUnitTrn(iInc).CpgUpFrAmt, dtUnitTrn(iInc).UpfrontRebate, dtUnitTrn(iInc).ServiceFee, dtUnitTrn(iInc).GSTAmount, dUnitFrom)
                             Else
                                 If r_sErrMsg = "" Then
                                     r_sErrMsg = DRSwitchPad.qSwitchID & " - Cannot find transaction to switch out : " & DRSwitchPad.qFundFrom & "-" & DRSwitchPad.qAccountCode & "-" & DRSwitchPad.qAgentCode
@@ -729,7 +729,7 @@ NextOrder:
                 Dim daUnitTrn As New URServer.dsTransactionTableAdapters.UnitTrnTableAdapter
                 daUnitTrn.Connection = FendarenCommon.GetConnection()
                 Dim dtUnitTrn As New dsTransaction.UnitTrnDataTable
-                Dim dUnitTo, dPrice, dUnitFrom, dValueTo As Double
+                Dim dUnitTo, dPrice As Double, dUnitFrom As Double = 0, dValueTo As Double = 0
                 Dim sErrMsg As String = ""
                 Dim bFIFO As Boolean
                 If GetDesc("RedeemMethod", "FundSdf", "qFundCode", DRTransferPad.qFundCode) = "1" Then
@@ -820,7 +820,7 @@ NextOrder:
                                 End If
                             Next
                             'Rebalancing for Gross/Net Value and the fees
-                            RebalancingRedemption(dtUnitTrn, iInc, -1 * dtUnitTrn(0).GrossProceed, dtUnitTrn(iInc).UPFrCharAmt, dtUnitTrn(iInc).BankChargesAmt, dtUnitTrn(iInc).CpgUpFrAmt, dtUnitTrn(iInc).UpfrontRebate, dtUnitTrn(iInc).ServiceFee, dtUnitTrn(iInc).GSTAmount, ToUnit)
+                            RebalancingRedemption(dtUnitTrn, iInc, -1 * dtUnitTrn(0).GrossProceed, dtUnitTrn(iInc).UPFrCharAmt, dtUnitTrn(iInc).BankChargesAmt, dtUnitTrn(iInc).CpgUpFrAmt, dtUnitTrn(iInc).UpfrontRebate, dtUnitTrn(iInc).ServiceFee, dtUnitTrn(iInc).GSTAmount, dUnitFrom)
                         Else
                             If r_sErrMsg = "" Then
                                 r_sErrMsg = DRTransferPad.qTranID & " - Cannot find transaction to transfer out : " & DRTransferPad.qFundCode & "-" & DRTransferPad.AccountFrom & "-" & DRTransferPad.AgentFrom
@@ -880,7 +880,7 @@ NextOrder:
             dRow.GSTAmount = 0
             dRow.CummUnitForRedeem = 0
             If v_FIFO = True Then
-                dRow.qMasterID = Format(dRow.AccDate, "yyyyMMdd") & "~" & dRow.qTranID
+                dRow.qMasterID = Format(DRTransferPad.AccDate, "yyyyMMdd") & "~" & dRow.qTranID
             Else
                 dRow.qMasterID = dRow.qAgentCode & "~" & dRow.qAccountCode & "~" & dRow.qFundCode
             End If
@@ -994,7 +994,7 @@ NextOrder:
                     DTUnitTrn(k).UpfrontRebate = Math.Round(DTUnitTrn(k).UpfrontRebate * Math.Abs(DTUnitTrn(k).TranUnits / v_dTotalUnit), 2)
                     DTUnitTrn(k).ServiceFee = Math.Round(DTUnitTrn(k).ServiceFee * Math.Abs(DTUnitTrn(k).TranUnits / v_dTotalUnit), 2)
                     DTUnitTrn(k).GSTAmount = Math.Round(DTUnitTrn(k).GSTAmount * Math.Abs(DTUnitTrn(k).TranUnits / v_dTotalUnit), 2)
-                    DTUnitTrn(k).NetProceed = Math.Round(DTUnitTrn(k).GrossProceed + DTUnitTrn(k).UPFrCharRate + DTUnitTrn(k).BankChargesAmt + DTUnitTrn(k).CpgUpFrAmt + DTUnitTrn(k).UpfrontRebate + DTUnitTrn(k).ServiceFee + DTUnitTrn(k).GSTAmount, 2)
+                    DTUnitTrn(k).NetProceed = Math.Round(DTUnitTrn(k).GrossProceed + DTUnitTrn(k).UPFrCharAmt + DTUnitTrn(k).BankChargesAmt + DTUnitTrn(k).CpgUpFrAmt + DTUnitTrn(k).UpfrontRebate + DTUnitTrn(k).ServiceFee + DTUnitTrn(k).GSTAmount, 2)
                     GrossProceed = Math.Round(GrossProceed - DTUnitTrn(k).GrossProceed, 2)
                     UPFrCharAmt = Math.Round(UPFrCharAmt - DTUnitTrn(k).UPFrCharAmt, 2)
                     BankChargesAmt = Math.Round(BankChargesAmt - DTUnitTrn(k).BankChargesAmt, 2)
@@ -1010,7 +1010,7 @@ NextOrder:
                     DTUnitTrn(k).UpfrontRebate = UpfrontRebate
                     DTUnitTrn(k).ServiceFee = ServiceFee
                     DTUnitTrn(k).GSTAmount = GSTAmount
-                    DTUnitTrn(k).NetProceed = DTUnitTrn(k).GrossProceed + DTUnitTrn(k).UPFrCharRate + DTUnitTrn(k).BankChargesAmt + DTUnitTrn(k).CpgUpFrAmt + DTUnitTrn(k).UpfrontRebate + DTUnitTrn(k).ServiceFee + DTUnitTrn(k).GSTAmount
+                    DTUnitTrn(k).NetProceed = DTUnitTrn(k).GrossProceed + DTUnitTrn(k).UPFrCharAmt + DTUnitTrn(k).BankChargesAmt + DTUnitTrn(k).CpgUpFrAmt + DTUnitTrn(k).UpfrontRebate + DTUnitTrn(k).ServiceFee + DTUnitTrn(k).GSTAmount
                 End If
 
             End If
