@@ -34,6 +34,19 @@ Public Class SessionTests
         client.UpdateSetting(setting)
     End Sub
 
+    ''' <summary>A local user, active from 1 Jan 2026, with no name.</summary>
+    Private Shared Sub AddUser(id As String, password As String)
+        Using cn = FendarenCommon.GetConnection()
+            cn.Open()
+            Using cmd As New SqlCommand("INSERT INTO _Users (qUserID, Password, CreatedDate, qCompanyID, LastPasswordChange, StartDate, EndDate, LastLogin, LastKeyInDate) VALUES (@id, @pw, @d, 'UR01', @d, @d, '2999-12-31', @d, @d)", cn)
+                cmd.Parameters.AddWithValue("@id", id)
+                cmd.Parameters.AddWithValue("@pw", FendarenCommon.PasswordHash512(password, id))
+                cmd.Parameters.Add("@d", SqlDbType.DateTime).Value = #1/1/2026#
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     Private Shared Function HasSession(user As String, ip As String) As Boolean
         Return Service(Of ISettingService)("SettingService").Get_UserSessions().Any(Function(s) s.U_ID = user AndAlso s.clientIPAddress = ip)
     End Function
@@ -84,12 +97,14 @@ Public Class SessionTests
 
     <Fact>
     Public Sub J02_SessionKickedByALogInElsewhereIsRefused()
+        ' A user of its own: the host keeps one kicked entry per user, from any earlier log-in elsewhere.
+        AddUser("HOSTK", "Kick1")
         SetSetting("Security_ConSession", "False")
         Try
-            LogIn("admin", "admin123", "10.2.2.1")
-            LogIn("admin", "admin123", "10.2.2.2")
-            Assert.False(Passes("admin", "10.2.2.1"))
-            Assert.True(Passes("admin", "10.2.2.2"))
+            LogIn("HOSTK", "Kick1", "10.2.2.1")
+            LogIn("HOSTK", "Kick1", "10.2.2.2")
+            Assert.False(Passes("HOSTK", "10.2.2.1"))
+            Assert.True(Passes("HOSTK", "10.2.2.2"))
         Finally
             SetSetting("Security_ConSession", "True")
         End Try
@@ -119,13 +134,7 @@ Public Class SessionTests
 
     <Fact>
     Public Sub J06_KnownDirectoryUserSignsIn()
-        Using cn = FendarenCommon.GetConnection()
-            cn.Open()
-            Using cmd As New SqlCommand("INSERT INTO _Users (qUserID, CreatedDate, qCompanyID, LastPasswordChange, StartDate, EndDate, LastLogin, LastKeyInDate) VALUES ('mroe', @d, 'UR01', @d, @d, '2999-12-31', @d, @d)", cn)
-                cmd.Parameters.Add("@d", SqlDbType.DateTime).Value = #1/1/2026#
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        AddUser("mroe", "")
         Assert.Equal(ClassSecurity.AuthenticationResult.Authorized, LogIn("mroe", "Secret2", "10.6.0.2", True))
         Dim settings = Service(Of ISettingService)("SettingService")
         Assert.Equal("", settings.GetUserByID("mroe")(0).FirstName)
