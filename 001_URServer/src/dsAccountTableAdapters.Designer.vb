@@ -23,61 +23,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class AccountSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -89,12 +37,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AccountSdf] SET [qAccountCode] = @qAccountCode, [qClientCode] = @qClientCode, [qAgentCode] = @qAgentCode, [qClientAddressCode] = @qClientAddressCode, [AccountCAT] = @AccountCAT, [AccountName] = @AccountName, [OriAccCode] = @OriAccCode, [BankAccountNo] = @BankAccountNo, [BankAccountNo2] = @BankAccountNo2, [DistBankAccNo1] = @DistBankAccNo1, [DistBankAccNo2] = @DistBankAccNo2, [qCompanyID] = @qCompanyID, [AccountRegDate] = @AccountRegDate, [InceptionDate] = @InceptionDate, [IndividualInstitutionRank] = @IndividualInstitutionRank, [DistributionChannel] = @DistributionChannel, [RegularPaymentMode] = @RegularPaymentMode, [RegularPaymentDate] = @RegularPaymentDate, [RegularPaymentAmount] = @RegularPaymentAmount, [RegularWDLDate] = @RegularWDLDate, [RegularWDLAmt] = @RegularWDLAmt, [RegularWDL] = @RegularWDL, [Frequency] = @Frequency, [SignatoryMethod] = @SignatoryMethod, [WholesaleFlag] = @WholesaleFlag, [JointFlag] = @JointFlag, [Status] = @Status, [DormantAlert] = @DormantAlert, [EPFInvestmentCode] = @EPFInvestmentCode, [NetWorthMillion] = @NetWorthMillion, [TimeHorizon] = @TimeHorizon, [RiskAppetite] = @RiskAppetite, [Cashflow] = @Cashflow, [EPFFlag] = @EPFFlag, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate, [LastApprovedBy] = @LastApprovedBy, [LastApprovedDate] = @LastApprovedDate WHERE ([qAccountCode] = @Original_qAccountCode)", columns, New String() {"qAccountCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(2) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -149,61 +92,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class AccountSdfHstTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -215,12 +106,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AccountSdfHst] SET [ActionDate] = @ActionDate, [qAccountCode] = @qAccountCode, [qClientCode] = @qClientCode, [qAgentCode] = @qAgentCode, [qClientAddressCode] = @qClientAddressCode, [AccountCAT] = @AccountCAT, [AccountName] = @AccountName, [OriAccCode] = @OriAccCode, [BankAccountNo] = @BankAccountNo, [BankAccountNo2] = @BankAccountNo2, [DistBankAccNo1] = @DistBankAccNo1, [DistBankAccNo2] = @DistBankAccNo2, [qCompanyID] = @qCompanyID, [AccountRegDate] = @AccountRegDate, [InceptionDate] = @InceptionDate, [IndividualInstitutionRank] = @IndividualInstitutionRank, [DistributionChannel] = @DistributionChannel, [RegularPaymentMode] = @RegularPaymentMode, [RegularPaymentDate] = @RegularPaymentDate, [RegularPaymentAmount] = @RegularPaymentAmount, [RegularWDLDate] = @RegularWDLDate, [RegularWDLAmt] = @RegularWDLAmt, [RegularWDL] = @RegularWDL, [Frequency] = @Frequency, [SignatoryMethod] = @SignatoryMethod, [WholesaleFlag] = @WholesaleFlag, [JointFlag] = @JointFlag, [Status] = @Status, [DormantAlert] = @DormantAlert, [EPFInvestmentCode] = @EPFInvestmentCode, [NetWorthMillion] = @NetWorthMillion, [TimeHorizon] = @TimeHorizon, [RiskAppetite] = @RiskAppetite, [Cashflow] = @Cashflow, [EPFFlag] = @EPFFlag, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate, [LastApprovedBy] = @LastApprovedBy, [LastApprovedDate] = @LastApprovedDate WHERE ([Id] = @Original_Id)", columns, New String() {"Id"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -258,61 +144,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class AccountSdf_AttachmentsTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -324,12 +158,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AccountSdf_Attachments] SET [qAccountCode] = @qAccountCode, [FileName] = @FileName, [UploadType] = @UploadType, [FileData] = @FileData, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qAccountCode] = @Original_qAccountCode) AND ([FileName] = @Original_FileName)", columns, New String() {"qAccountCode", "FileName"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -356,61 +185,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class AccountBeneficialSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -422,12 +199,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AccountBeneficialSdf] SET [qAccountCode] = @qAccountCode, [qClientCode] = @qClientCode, [BeneficialFlag] = @BeneficialFlag, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qAccountCode] = @Original_qAccountCode) AND ([qClientCode] = @Original_qClientCode)", columns, New String() {"qAccountCode", "qClientCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(2) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -504,61 +276,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class AccountByFundHstTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -568,12 +288,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AccountByFundHst] SET [qFundCode] = @qFundCode, [qAccountCode] = @qAccountCode, [qAgentCode] = @qAgentCode, [qMasterID] = @qMasterID, [CloseDate] = @CloseDate, [Units] = @Units, [Cost] = @Cost, [Value] = @Value, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qFundCode] = @Original_qFundCode) AND ([qAccountCode] = @Original_qAccountCode) AND ([qAgentCode] = @Original_qAgentCode) AND ([qMasterID] = @Original_qMasterID)", columns, New String() {"qFundCode", "qAccountCode", "qAgentCode", "qMasterID"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -657,61 +372,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class AccountCATSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -723,12 +386,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AccountCATSdf] SET [AccountCAT] = @AccountCAT, [Description] = @Description, [Corporate] = @Corporate, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate, [DistWTHTaxFlag] = @DistWTHTaxFlag WHERE ([AccountCAT] = @Original_AccountCAT)", columns, New String() {"AccountCAT"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -755,61 +413,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class BankAccountSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -821,12 +427,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BankAccountSdf] SET [qBankAccount] = @qBankAccount, [BankName] = @BankName, [BankAccountName] = @BankAccountName, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qBankAccount] = @Original_qBankAccount)", columns, New String() {"qBankAccount"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -853,61 +454,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class ClientSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -919,12 +468,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ClientSdf] SET [qClientCode] = @qClientCode, [qClientType] = @qClientType, [Salutation] = @Salutation, [Surname] = @Surname, [Firstname] = @Firstname, [OtherName] = @OtherName, [Gender] = @Gender, [MaritalStatus] = @MaritalStatus, [Race] = @Race, [Nationality] = @Nationality, [DateOfBirth] = @DateOfBirth, [Religion] = @Religion, [AnnualIncome] = @AnnualIncome, [SourceOfIncome] = @SourceOfIncome, [ICNumber] = @ICNumber, [Occupation] = @Occupation, [Tel] = @Tel, [Mobile] = @Mobile, [Email] = @Email, [Address] = @Address, [PostCode] = @PostCode, [City] = @City, [State] = @State, [Country] = @Country, [MailingAddress] = @MailingAddress, [MPostCode] = @MPostCode, [MCity] = @MCity, [MState] = @MState, [MCountry] = @MCountry, [Password] = @Password, [Signature] = @Signature, [SecondIdentifierID] = @SecondIdentifierID, [SecondIdentifierMaturityDT] = @SecondIdentifierMaturityDT, [ComRegNo] = @ComRegNo, [CorporateName] = @CorporateName, [NatureOfBusiness] = @NatureOfBusiness, [Department] = @Department, [InceptionDate] = @InceptionDate, [CorporateStatus] = @CorporateStatus, [CorporateIncomeSource] = @CorporateIncomeSource, [IncomeTaxNumber] = @IncomeTaxNumber, [ClientStatus] = @ClientStatus, [AutoEmail] = @AutoEmail, [qEmailSettingID] = @qEmailSettingID, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate, [LastApprovedBy] = @LastApprovedBy, [LastApprovedDate] = @LastApprovedDate, [EPFIslamic] = @EPFIslamic, [EPFIslamicEffectiveDate] = @EPFIslamicEffectiveDate, [RelatedOrNot] = @RelatedOrNot, [TContactPerson] = @TContactPerson, [TICNumber] = @TICNumber, [TTel] = @TTel, [TDesignation] = @TDesignation, [TMobile] = @TMobile, [TEmail] = @TEmail, [TSecContactPerson] = @TSecContactPerson, [TSecDesignation] = @TSecDesignation, [TSecICNumber] = @TSecICNumber, [TSecTel] = @TSecTel, [TSecMobile] = @TSecMobile, [TSecEmail] = @TSecEmail, [qCompanyID] = @qCompanyID WHERE ([qClientCode] = @Original_qClientCode)", columns, New String() {"qClientCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(3) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1004,61 +548,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class ClientTypeTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1070,12 +562,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ClientType] SET [qClientType] = @qClientType, [Description] = @Description, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qClientType] = @Original_qClientType)", columns, New String() {"qClientType"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1102,61 +589,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class ClientViewTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1168,12 +603,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ClientView] SET [ServiceDate] = @ServiceDate, [qAccountCode] = @qAccountCode, [Caller] = @Caller, [Type] = @Type, [ActionRequired] = @ActionRequired, [Remarks] = @Remarks WHERE ([ServiceID] = @Original_ServiceID)", columns, New String() {"ServiceID"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1200,61 +630,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class FundSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1266,12 +644,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[FundSdf] SET [qFundCode] = @qFundCode, [FundName] = @FundName, [FundCurrency] = @FundCurrency, [AltFundCode] = @AltFundCode, [qCompanyID] = @qCompanyID, [StartDate] = @StartDate, [Status] = @Status, [MaxUnits] = @MaxUnits, [qSwitchGroup] = @qSwitchGroup, [SwitchFlag] = @SwitchFlag, [qFundComCategory] = @qFundComCategory, [PriceRounding] = @PriceRounding, [UnitRounding] = @UnitRounding, [FeederManager] = @FeederManager, [FeederCom] = @FeederCom, [FeederTrailerRate] = @FeederTrailerRate, [MngFeeRate] = @MngFeeRate, [RedeemMethod] = @RedeemMethod, [qFundClassCode] = @qFundClassCode, [qFundType] = @qFundType, [qFundStructure] = @qFundStructure, [FundUniverse] = @FundUniverse, [IslamicFlag] = @IslamicFlag, [Benchmark] = @Benchmark, [FundTenure] = @FundTenure, [Manager] = @Manager, [Trustee] = @Trustee, [Custodian] = @Custodian, [SubCustodian] = @SubCustodian, [qBankAccountCode] = @qBankAccountCode, [SettlementLag] = @SettlementLag, [LaunchDate] = @LaunchDate, [MinFundSize] = @MinFundSize, [MinAccBalance] = @MinAccBalance, [MinInitInvAmt] = @MinInitInvAmt, [MinAddInvAmt] = @MinAddInvAmt, [InitialOfferPeriod] = @InitialOfferPeriod, [EndofIOP] = @EndofIOP, [MaturityDate] = @MaturityDate, [FinancialYearEnd] = @FinancialYearEnd, [DistributionPolicy] = @DistributionPolicy, [InvestmentPolicy] = @InvestmentPolicy, [TrailerFlag] = @TrailerFlag, [EPFApproved] = @EPFApproved, [EPFSchemeFlag] = @EPFSchemeFlag, [UpFrontCalcMethod] = @UpFrontCalcMethod, [FundClearBasis] = @FundClearBasis, [UpfrontInCost] = @UpfrontInCost, [ReInvWithCost] = @ReInvWithCost, [FXSource] = @FXSource, [MaxSettLagType] = @MaxSettLagType, [MaxSettLag] = @MaxSettLag, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate, [PerfFeeRate] = @PerfFeeRate, [HurdleRate] = @HurdleRate WHERE ([qFundCode] = @Original_qFundCode)", columns, New String() {"qFundCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(2) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1326,52 +699,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class FundSdfAltFundCodeTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1379,12 +709,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1407,61 +732,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class FundClassSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1473,12 +746,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[FundClassSdf] SET [qFundClassCode] = @qFundClassCode, [Description] = @Description, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qFundClassCode] = @Original_qFundClassCode)", columns, New String() {"qFundClassCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1505,61 +773,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class FundGrpSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1571,12 +787,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[FundGrpSdf] SET [qFundGrpCode] = @qFundGrpCode, [Description] = @Description, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qFundGrpCode] = @Original_qFundGrpCode)", columns, New String() {"qFundGrpCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1603,61 +814,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class FundGrpAssignSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1669,12 +828,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[FundGrpAssignSdf] SET [qFundGrpCode] = @qFundGrpCode, [qFundCode] = @qFundCode, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qFundGrpCode] = @Original_qFundGrpCode) AND ([qFundCode] = @Original_qFundCode)", columns, New String() {"qFundGrpCode", "qFundCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1701,61 +855,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class FundStructureSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1767,12 +869,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[FundStructureSdf] SET [qFundStructure] = @qFundStructure, [Description] = @Description, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qFundStructure] = @Original_qFundStructure)", columns, New String() {"qFundStructure"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1799,61 +896,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class FundTypeSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1865,12 +910,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[FundTypeSdf] SET [qFundType] = @qFundType, [Description] = @Description, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qFundType] = @Original_qFundType)", columns, New String() {"qFundType"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1897,61 +937,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class FundComCategorySdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1963,12 +951,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[FundComCategorySdf] SET [qFundComCategory] = @qFundComCategory, [Description] = @Description, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qFundComCategory] = @Original_qFundComCategory)", columns, New String() {"qFundComCategory"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1995,61 +978,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class TrailerComTypeSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2061,12 +992,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[TrailerComTypeSdf] SET [qTrailerComType] = @qTrailerComType, [Description] = @Description, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qTrailerComType] = @Original_qTrailerComType)", columns, New String() {"qTrailerComType"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2093,61 +1019,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class SwitchGroupSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2159,12 +1033,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[SwitchGroupSdf] SET [qSwitchGroup] = @qSwitchGroup, [Description] = @Description, [LastKeyInBy] = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE ([qSwitchGroup] = @Original_qSwitchGroup)", columns, New String() {"qSwitchGroup"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2202,52 +1071,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class sp_AccountbyFundProcessTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2255,12 +1081,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2298,50 +1119,7 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class sp_EOMAccountbyFundProcessTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
+        Inherits Global.URServer.TableAdapterBase
 
         Public Property CommandTimeout() As Integer
             Get
@@ -2354,7 +1132,7 @@ Namespace dsAccountTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2362,12 +1140,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2425,52 +1198,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class sp_UpdateAccountDormantStatusTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2478,12 +1208,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2509,52 +1234,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class v_AccountbyFundHstbyHistoryDateTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2562,12 +1244,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2588,52 +1265,9 @@ Namespace dsAccountTableAdapters
     End Class
 
     Partial Public Class v_AccountClientTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Private ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2641,12 +1275,7 @@ Namespace dsAccountTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection

@@ -4,13 +4,7 @@ Option Explicit On
 Namespace dsAgentTableAdapters
 
     Partial Public Class AgentSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -18,52 +12,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -74,7 +22,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -91,12 +39,7 @@ Namespace dsAgentTableAdapters
                 "LastKeyInDate = @LastKeyInDate WHERE qAgentCode = @Original_qAgentCode", New String() {"qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -148,13 +91,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgencySdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -162,52 +99,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -218,7 +109,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -231,12 +122,7 @@ Namespace dsAgentTableAdapters
                 "@LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgencyCode = @Original_qAgencyCode", New String() {"qAgencyCode", "AgencyName", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgencyCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -262,13 +148,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgentSdfHstTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -276,36 +156,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-            End Set
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -316,7 +166,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -334,11 +184,6 @@ Namespace dsAgentTableAdapters
                 "@Original_Id", New String() {"ActionDate", "qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {"Id"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
         Public Overloads Overridable Function Update(ByVal dataTable As dsAgent.AgentSdfHstDataTable) As Integer
             Return Me.Adapter.Update(dataTable)
         End Function
@@ -346,13 +191,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgentRankingDetailsTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -360,43 +199,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -407,7 +209,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -415,12 +217,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -446,13 +243,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgentComCategorySdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -460,52 +251,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -516,7 +261,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -530,12 +275,7 @@ Namespace dsAgentTableAdapters
                 "= @Original_qAgentComCategory", New String() {"qAgentComCategory", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentComCategory"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -587,13 +327,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgentTypeSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -601,52 +335,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -657,7 +345,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -670,12 +358,7 @@ Namespace dsAgentTableAdapters
                 "@LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentType = @Original_qAgentType", New String() {"qAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentType"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -701,13 +384,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class SubAgentTypeSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -715,52 +392,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -771,7 +402,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -785,12 +416,7 @@ Namespace dsAgentTableAdapters
                 "@Original_qSubAgentType", New String() {"qSubAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qSubAgentType"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -816,13 +442,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class CommChartSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -830,52 +450,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -886,7 +460,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -903,12 +477,7 @@ Namespace dsAgentTableAdapters
                 "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(2) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -972,13 +541,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class CommRelationshipSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -986,52 +549,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1042,7 +559,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1059,12 +576,7 @@ Namespace dsAgentTableAdapters
                 "qAgentComCategory = @Original_qAgentComCategory", New String() {"MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"MstRank", "SubRank", "qAgentComCategory"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1095,13 +607,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class v_AgentAccountHstTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -1109,43 +615,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1156,7 +625,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1164,12 +633,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1194,13 +658,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class v_AgentOverrideHistoryTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -1208,43 +666,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1255,7 +676,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1263,12 +684,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1293,13 +709,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class v_AgentTrailerHstTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -1307,43 +717,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1354,7 +727,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1362,12 +735,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1392,13 +760,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgentGroupSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -1406,52 +768,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1462,7 +778,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1475,12 +791,7 @@ Namespace dsAgentTableAdapters
                 "= @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentGrpCode = @Original_qAgentGrpCode", New String() {"qAgentGrpCode", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1506,13 +817,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgentFundTrailerSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -1520,52 +825,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1576,7 +835,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1591,12 +850,7 @@ Namespace dsAgentTableAdapters
                 "qAgentGrpCode = @Original_qAgentGrpCode AND qFundCode = @Original_qFundCode", New String() {"qAgentGrpCode", "qFundCode", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode", "qFundCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1640,13 +894,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgentGroupAssignSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -1654,52 +902,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1710,7 +912,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1725,12 +927,7 @@ Namespace dsAgentTableAdapters
                 "@Original_qAgentGrpCode AND qAgentCode = @Original_qAgentCode", New String() {"qAgentGrpCode", "qAgentCode", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode", "qAgentCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(2) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1789,13 +986,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class TrailerCommSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -1803,52 +994,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1859,7 +1004,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1878,12 +1023,7 @@ Namespace dsAgentTableAdapters
                 "@Original_Rank AND EffectiveDate = @Original_EffectiveDate", New String() {"qFundComCategory", "qAgentComCategory", "Rank", "EffectiveDate", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qFundComCategory", "qAgentComCategory", "Rank", "EffectiveDate"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -1916,13 +1056,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class spGetAgentAccountCommSumTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -1930,43 +1064,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -1977,7 +1074,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -1985,12 +1082,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2016,13 +1108,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class spGetAgentAccountCommDetailsTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -2030,43 +1116,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -2077,7 +1126,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2085,12 +1134,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2116,13 +1160,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class spGetAgentListingTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -2130,43 +1168,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -2177,7 +1178,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2185,12 +1186,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2214,13 +1210,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class MasterAgentHstTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -2228,52 +1218,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -2284,7 +1228,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2303,12 +1247,7 @@ Namespace dsAgentTableAdapters
                 "@Original_qSubAgentCode", New String() {"HistDate", "qAgentCode", "qSubAgentCode", "MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"HistDate", "qAgentCode", "qSubAgentCode"})
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2339,13 +1278,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class AgentPaymentTrnTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -2353,43 +1286,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -2400,7 +1296,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2408,12 +1304,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2438,13 +1329,7 @@ Namespace dsAgentTableAdapters
     End Class
 
     Partial Public Class spBulkCreateCommChartTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        Inherits Global.URServer.TableAdapterBase
 
         Private _clearBeforeFill As Boolean
 
@@ -2452,43 +1337,6 @@ Namespace dsAgentTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
-
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
 
         Public Property ClearBeforeFill() As Boolean
             Get
@@ -2499,7 +1347,7 @@ Namespace dsAgentTableAdapters
             End Set
         End Property
 
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
@@ -2507,12 +1355,7 @@ Namespace dsAgentTableAdapters
             Me._adapter.TableMappings.Add(tableMapping)
         End Sub
 
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -2537,46 +1380,9 @@ Namespace dsAgentTableAdapters
     '''The agents' month-end procedures and payment statements, which fill no table.
     '''</summary>
     Partial Public Class QueriesTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
 
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        Me.CommandCollection(i).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-
-        Private Sub InitConnection()
-            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
-        End Sub
-
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(8) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection

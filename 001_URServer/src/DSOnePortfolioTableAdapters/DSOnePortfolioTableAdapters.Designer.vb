@@ -9,61 +9,9 @@ Namespace DSOnePortfolioTableAdapters
     '''Represents the connection and commands used to retrieve and save data.
     '''</summary>
     Partial Public Class BoAAAUPricingInputTrnTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
         
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-        
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-        
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-        
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-        
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-        
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-        
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrn] ([qFundCode], [qValDate], [FlagUnitBon"& _ 
                 "us], [FlagUnitOnly], [UnitsBonus], [UnitsCreated], [UnitsReInvest], [UnitsRedeem"& _ 
@@ -80,12 +28,12 @@ Namespace DSOnePortfolioTableAdapters
                 " @Original_qFundCode AND [qValDate] = @Original_qValDate)", New String() {"qFundCode", "qValDate", "FlagUnitBonus", "FlagUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "KeyInDate", "KeyInBy"}, New String() {"qFundCode", "qValDate"})
         End Sub
         
-        Private Sub InitConnection()
+        Protected Overrides Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
             Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.OnePortConnectionString
         End Sub
         
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -142,61 +90,9 @@ Namespace DSOnePortfolioTableAdapters
     '''Represents the connection and commands used to retrieve and save data.
     '''</summary>
     Partial Public Class BoAAAUPricingInputTrnSettleDateTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
         
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-        
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-        
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-        
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-        
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-        
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-        
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrnSettleDate] ([qFundCode], [qValDate], [S"& _ 
                 "ettleDate], [FlagUnitBonus], [FlagUnitOnly], [UnitsBonus], [UnitsCreated], [Unit"& _ 
@@ -215,12 +111,12 @@ Namespace DSOnePortfolioTableAdapters
                 "ginal_qValDate AND [SettleDate] = @Original_SettleDate)", New String() {"qFundCode", "qValDate", "SettleDate", "FlagUnitBonus", "FlagUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "KeyInDate", "KeyInBy"}, New String() {"qFundCode", "qValDate", "SettleDate"})
         End Sub
         
-        Private Sub InitConnection()
+        Protected Overrides Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
             Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.OnePortConnectionString
         End Sub
         
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -286,61 +182,9 @@ Namespace DSOnePortfolioTableAdapters
     '''Represents the connection and commands used to retrieve and save data.
     '''</summary>
     Partial Public Class BoAAAUPricingInputTrnPerfEqualTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
         
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-        
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-        
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-        
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-        
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-        
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-        
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrnPerfEqual] ([qFundCode], [qValDate], [Se"& _ 
                 "ttleDate], [FlagUnitBonus], [FlagUnitOnly], [FlagRedeemUnitOnly], [UnitsBonus], "& _ 
@@ -364,12 +208,12 @@ Namespace DSOnePortfolioTableAdapters
                 "e)", New String() {"qFundCode", "qValDate", "SettleDate", "FlagUnitBonus", "FlagUnitOnly", "FlagRedeemUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "EqualCreditUnit", "EqualCreditAmt", "ContRedeemUnit", "ContRedeemAmt", "KeyInDate", "KeyInBy"}, New String() {"qFundCode", "qValDate", "SettleDate"})
         End Sub
         
-        Private Sub InitConnection()
+        Protected Overrides Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
             Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.OnePortConnectionString
         End Sub
         
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -435,70 +279,18 @@ Namespace DSOnePortfolioTableAdapters
     '''Represents the connection and commands used to retrieve and save data.
     '''</summary>
     Partial Public Class _SettingTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
         
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-        
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-        
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-        
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-        
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-        
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-        
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
         End Sub
         
-        Private Sub InitConnection()
+        Protected Overrides Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
             Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.OnePortConnectionString
         End Sub
         
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
@@ -524,70 +316,18 @@ Namespace DSOnePortfolioTableAdapters
     '''Represents the connection and commands used to retrieve and save data.
     '''</summary>
     Partial Public Class aaAAAFundSdfTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Global.URServer.TableAdapterBase
         
-        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
-        
-        Private _connection As Global.System.Data.SqlClient.SqlConnection
-        
-        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
-        
-        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
-            Get
-                If (Me._adapter Is Nothing) Then
-                    Me.InitAdapter
-                End If
-                Return Me._adapter
-            End Get
-        End Property
-        
-        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me.InitConnection
-                End If
-                Return Me._connection
-            End Get
-            Set
-                Me._connection = value
-                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
-                    Me.Adapter.InsertCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
-                    Me.Adapter.DeleteCommand.Connection = value
-                End If
-                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
-                    Me.Adapter.UpdateCommand.Connection = value
-                End If
-                Dim i As Integer = 0
-                Do While (i < Me.CommandCollection.Length)
-                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
-                    End If
-                    i = (i + 1)
-                Loop
-            End Set
-        End Property
-        
-        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
-            Get
-                If (Me._commandCollection Is Nothing) Then
-                    Me.InitCommandCollection
-                End If
-                Return Me._commandCollection
-            End Get
-        End Property
-        
-        Private Sub InitAdapter()
+        Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
         End Sub
         
-        Private Sub InitConnection()
+        Protected Overrides Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
             Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.OnePortConnectionString
         End Sub
         
-        Private Sub InitCommandCollection()
+        Protected Overrides Sub InitCommandCollection()
             Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(0) {}
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection

@@ -1,0 +1,71 @@
+''' <summary>
+''' What every TableAdapter of this project's typed datasets shares: the data adapter, the connection (set on each of
+''' the adapter's commands when it is set) and the command collection, each made on first use by InitAdapter,
+''' InitConnection (the UNITREG connection string unless overridden) and InitCommandCollection.
+''' </summary>
+Public MustInherit Class TableAdapterBase
+    Inherits Global.System.ComponentModel.Component
+
+    Protected _adapter As Global.System.Data.SqlClient.SqlDataAdapter
+
+    Protected _connection As Global.System.Data.SqlClient.SqlConnection
+
+    Protected _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+
+    Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
+        Get
+            If (Me._adapter Is Nothing) Then
+                Me.InitAdapter()
+            End If
+            Return Me._adapter
+        End Get
+    End Property
+
+    Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
+        Get
+            If (Me._connection Is Nothing) Then
+                Me.InitConnection()
+            End If
+            Return Me._connection
+        End Get
+        Set
+            Me._connection = Value
+            If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                Me.Adapter.InsertCommand.Connection = Value
+            End If
+            If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
+                Me.Adapter.DeleteCommand.Connection = Value
+            End If
+            If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                Me.Adapter.UpdateCommand.Connection = Value
+            End If
+            For Each command As Global.System.Data.SqlClient.SqlCommand In Me.CommandCollection
+                If (Not (command) Is Nothing) Then
+                    command.Connection = Value
+                End If
+            Next
+        End Set
+    End Property
+
+    Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
+        Get
+            If (Me._commandCollection Is Nothing) Then
+                Me.InitCommandCollection()
+            End If
+            Return Me._commandCollection
+        End Get
+    End Property
+
+    Protected Overridable Sub InitAdapter()
+        Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
+    End Sub
+
+    Protected Overridable Sub InitConnection()
+        Me._connection = New Global.System.Data.SqlClient.SqlConnection()
+        Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
+    End Sub
+
+    Protected Overridable Sub InitCommandCollection()
+        Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(-1) {}
+    End Sub
+End Class
