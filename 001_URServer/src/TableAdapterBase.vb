@@ -69,3 +69,19 @@ Public MustInherit Class TableAdapterBase
         Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(-1) {}
     End Sub
 End Class
+
+''' <summary>An insert, update or delete command of a TableAdapter, its parameters named after its columns ("@col") and,
+''' for the original values the row had, "@Original_col".</summary>
+Friend NotInheritable Class AdapterCommand
+    Friend Shared Function Create(ByVal connection As Global.System.Data.SqlClient.SqlConnection, ByVal commandText As String, ByVal columns() As String, ByVal originalColumns() As String) As Global.System.Data.SqlClient.SqlCommand
+        Dim command As Global.System.Data.SqlClient.SqlCommand = New Global.System.Data.SqlClient.SqlCommand(commandText, connection)
+        command.CommandType = Global.System.Data.CommandType.Text
+        For Each column As String In columns
+            command.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter() With {.ParameterName = "@" & column, .SourceColumn = column, .SourceVersion = Global.System.Data.DataRowVersion.Current})
+        Next
+        For Each column As String In originalColumns
+            command.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter() With {.ParameterName = "@Original_" & column, .SourceColumn = column, .SourceVersion = Global.System.Data.DataRowVersion.Original})
+        Next
+        Return command
+    End Function
+End Class

@@ -8,20 +8,6 @@ Namespace dsAccountTableAdapters
     'Not from the DataSet designer: builds the Insert, Update and Delete commands of the adapters below.
     'Each column goes in as @column (current value) and each key column as @Original_column (original value);
     'a parameter's SQL type follows the value it is given.
-    Friend NotInheritable Class AdapterCommand
-        Friend Shared Function Create(ByVal connection As Global.System.Data.SqlClient.SqlConnection, ByVal commandText As String, ByVal columns() As String, ByVal originalColumns() As String) As Global.System.Data.SqlClient.SqlCommand
-            Dim command As Global.System.Data.SqlClient.SqlCommand = New Global.System.Data.SqlClient.SqlCommand(commandText, connection)
-            command.CommandType = Global.System.Data.CommandType.Text
-            For Each column As String In columns
-                command.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter() With {.ParameterName = "@" & column, .SourceColumn = column, .SourceVersion = Global.System.Data.DataRowVersion.Current})
-            Next
-            For Each column As String In originalColumns
-                command.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter() With {.ParameterName = "@Original_" & column, .SourceColumn = column, .SourceVersion = Global.System.Data.DataRowVersion.Original})
-            Next
-            Return command
-        End Function
-    End Class
-
     Partial Public Class AccountSdfTableAdapter
         Inherits Global.URServer.TableAdapterBase
 

@@ -28,12 +28,12 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentSdf WHERE qAgentCode = @Original_qAgentCode", New String() {}, New String() {"qAgentCode"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM AgentSdf WHERE qAgentCode = @Original_qAgentCode", New String() {}, New String() {"qAgentCode"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, " & _
                 "qAgentComCategory, Rank, qMasterAgentCode, Status, LastKeyInBy, LastKeyInDate) VALUES " & _
                 "(@qAgentCode, @AgentName, @qAgencyCode, @qAgentType, @qSubAgentType, @qAgentComCategory, @Rank, " & _
                 "@qMasterAgentCode, @Status, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentSdf SET qAgentCode = @qAgentCode, AgentName = @AgentName, qAgencyCode = @qAgencyCode, " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE AgentSdf SET qAgentCode = @qAgentCode, AgentName = @AgentName, qAgencyCode = @qAgencyCode, " & _
                 "qAgentType = @qAgentType, qSubAgentType = @qSubAgentType, qAgentComCategory = @qAgentComCategory, " & _
                 "Rank = @Rank, qMasterAgentCode = @qMasterAgentCode, Status = @Status, LastKeyInBy = @LastKeyInBy, " & _
                 "LastKeyInDate = @LastKeyInDate WHERE qAgentCode = @Original_qAgentCode", New String() {"qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentCode"})
@@ -115,10 +115,10 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgencySdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgencySdf WHERE qAgencyCode = @Original_qAgencyCode", New String() {}, New String() {"qAgencyCode"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgencySdf (qAgencyCode, AgencyName, LastKeyInBy, LastKeyInDate) VALUES (@qAgencyCode, " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM AgencySdf WHERE qAgencyCode = @Original_qAgencyCode", New String() {}, New String() {"qAgencyCode"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO AgencySdf (qAgencyCode, AgencyName, LastKeyInBy, LastKeyInDate) VALUES (@qAgencyCode, " & _
                 "@AgencyName, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgencyCode", "AgencyName", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgencySdf SET qAgencyCode = @qAgencyCode, AgencyName = @AgencyName, LastKeyInBy = " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE AgencySdf SET qAgencyCode = @qAgencyCode, AgencyName = @AgencyName, LastKeyInBy = " & _
                 "@LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgencyCode = @Original_qAgencyCode", New String() {"qAgencyCode", "AgencyName", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgencyCode"})
         End Sub
 
@@ -172,12 +172,12 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentSdfHst"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentSdfHst WHERE Id = @Original_Id", New String() {}, New String() {"Id"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentSdfHst (ActionDate, qAgentCode, AgentName, qAgencyCode, qAgentType, " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM AgentSdfHst WHERE Id = @Original_Id", New String() {}, New String() {"Id"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO AgentSdfHst (ActionDate, qAgentCode, AgentName, qAgencyCode, qAgentType, " & _
                 "qSubAgentType, qAgentComCategory, Rank, qMasterAgentCode, Status, LastKeyInBy, LastKeyInDate) " & _
                 "VALUES (@ActionDate, @qAgentCode, @AgentName, @qAgencyCode, @qAgentType, @qSubAgentType, " & _
                 "@qAgentComCategory, @Rank, @qMasterAgentCode, @Status, @LastKeyInBy, @LastKeyInDate)", New String() {"ActionDate", "qAgentCode", "AgentName", "qAgencyCode", "qAgentType", "qSubAgentType", "qAgentComCategory", "Rank", "qMasterAgentCode", "Status", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentSdfHst SET ActionDate = @ActionDate, qAgentCode = @qAgentCode, AgentName = " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE AgentSdfHst SET ActionDate = @ActionDate, qAgentCode = @qAgentCode, AgentName = " & _
                 "@AgentName, qAgencyCode = @qAgencyCode, qAgentType = @qAgentType, qSubAgentType = @qSubAgentType, " & _
                 "qAgentComCategory = @qAgentComCategory, Rank = @Rank, qMasterAgentCode = @qMasterAgentCode, " & _
                 "Status = @Status, LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE Id = " & _
@@ -267,10 +267,10 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentComCategorySdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentComCategorySdf WHERE qAgentComCategory = @Original_qAgentComCategory", New String() {}, New String() {"qAgentComCategory"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentComCategorySdf (qAgentComCategory, Description, LastKeyInBy, LastKeyInDate) " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM AgentComCategorySdf WHERE qAgentComCategory = @Original_qAgentComCategory", New String() {}, New String() {"qAgentComCategory"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO AgentComCategorySdf (qAgentComCategory, Description, LastKeyInBy, LastKeyInDate) " & _
                 "VALUES (@qAgentComCategory, @Description, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentComCategory", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentComCategorySdf SET qAgentComCategory = @qAgentComCategory, Description = " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE AgentComCategorySdf SET qAgentComCategory = @qAgentComCategory, Description = " & _
                 "@Description, LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentComCategory " & _
                 "= @Original_qAgentComCategory", New String() {"qAgentComCategory", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentComCategory"})
         End Sub
@@ -351,10 +351,10 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentTypeSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentTypeSdf WHERE qAgentType = @Original_qAgentType", New String() {}, New String() {"qAgentType"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentTypeSdf (qAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM AgentTypeSdf WHERE qAgentType = @Original_qAgentType", New String() {}, New String() {"qAgentType"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO AgentTypeSdf (qAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
                 "(@qAgentType, @Description, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentTypeSdf SET qAgentType = @qAgentType, Description = @Description, LastKeyInBy = " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE AgentTypeSdf SET qAgentType = @qAgentType, Description = @Description, LastKeyInBy = " & _
                 "@LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentType = @Original_qAgentType", New String() {"qAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentType"})
         End Sub
 
@@ -408,10 +408,10 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "SubAgentTypeSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM SubAgentTypeSdf WHERE qSubAgentType = @Original_qSubAgentType", New String() {}, New String() {"qSubAgentType"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO SubAgentTypeSdf (qSubAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM SubAgentTypeSdf WHERE qSubAgentType = @Original_qSubAgentType", New String() {}, New String() {"qSubAgentType"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO SubAgentTypeSdf (qSubAgentType, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
                 "(@qSubAgentType, @Description, @LastKeyInBy, @LastKeyInDate)", New String() {"qSubAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE SubAgentTypeSdf SET qSubAgentType = @qSubAgentType, Description = @Description, " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE SubAgentTypeSdf SET qSubAgentType = @qSubAgentType, Description = @Description, " & _
                 "LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qSubAgentType = " & _
                 "@Original_qSubAgentType", New String() {"qSubAgentType", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qSubAgentType"})
         End Sub
@@ -466,12 +466,12 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "CommChartSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM CommChartSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM CommChartSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
                 "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT", New String() {}, New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO CommChartSdf (qFundComCategory, qAgentComCategory, AccountCAT, CommRate, LastKeyInBy, " & _
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO CommChartSdf (qFundComCategory, qAgentComCategory, AccountCAT, CommRate, LastKeyInBy, " & _
                 "LastKeyInDate) VALUES (@qFundComCategory, @qAgentComCategory, @AccountCAT, @CommRate, " & _
                 "@LastKeyInBy, @LastKeyInDate)", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE CommChartSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE CommChartSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
                 "@qAgentComCategory, AccountCAT = @AccountCAT, CommRate = @CommRate, LastKeyInBy = @LastKeyInBy, " & _
                 "LastKeyInDate = @LastKeyInDate WHERE qFundComCategory = @Original_qFundComCategory AND " & _
                 "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT"})
@@ -565,12 +565,12 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "CommRelationshipSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM CommRelationshipSdf WHERE MstRank = @Original_MstRank AND SubRank = @Original_SubRank " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM CommRelationshipSdf WHERE MstRank = @Original_MstRank AND SubRank = @Original_SubRank " & _
                 "AND qAgentComCategory = @Original_qAgentComCategory", New String() {}, New String() {"MstRank", "SubRank", "qAgentComCategory"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO CommRelationshipSdf (MstRank, SubRank, qAgentComCategory, OverrideRate, LastKeyInBy, " & _
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO CommRelationshipSdf (MstRank, SubRank, qAgentComCategory, OverrideRate, LastKeyInBy, " & _
                 "LastKeyInDate) VALUES (@MstRank, @SubRank, @qAgentComCategory, @OverrideRate, @LastKeyInBy, " & _
                 "@LastKeyInDate)", New String() {"MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE CommRelationshipSdf SET MstRank = @MstRank, SubRank = @SubRank, qAgentComCategory = " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE CommRelationshipSdf SET MstRank = @MstRank, SubRank = @SubRank, qAgentComCategory = " & _
                 "@qAgentComCategory, OverrideRate = @OverrideRate, LastKeyInBy = @LastKeyInBy, LastKeyInDate = " & _
                 "@LastKeyInDate WHERE MstRank = @Original_MstRank AND SubRank = @Original_SubRank AND " & _
                 "qAgentComCategory = @Original_qAgentComCategory", New String() {"MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"MstRank", "SubRank", "qAgentComCategory"})
@@ -784,10 +784,10 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentGroupSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentGroupSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode", New String() {}, New String() {"qAgentGrpCode"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentGroupSdf (qAgentGrpCode, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM AgentGroupSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode", New String() {}, New String() {"qAgentGrpCode"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO AgentGroupSdf (qAgentGrpCode, Description, LastKeyInBy, LastKeyInDate) VALUES " & _
                 "(@qAgentGrpCode, @Description, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentGrpCode", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentGroupSdf SET qAgentGrpCode = @qAgentGrpCode, Description = @Description, LastKeyInBy " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE AgentGroupSdf SET qAgentGrpCode = @qAgentGrpCode, Description = @Description, LastKeyInBy " & _
                 "= @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentGrpCode = @Original_qAgentGrpCode", New String() {"qAgentGrpCode", "Description", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode"})
         End Sub
 
@@ -841,11 +841,11 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentFundTrailerSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentFundTrailerSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode AND qFundCode = " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM AgentFundTrailerSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode AND qFundCode = " & _
                 "@Original_qFundCode", New String() {}, New String() {"qAgentGrpCode", "qFundCode"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentFundTrailerSdf (qAgentGrpCode, qFundCode, TrailerRate, LastKeyInBy, " & _
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO AgentFundTrailerSdf (qAgentGrpCode, qFundCode, TrailerRate, LastKeyInBy, " & _
                 "LastKeyInDate) VALUES (@qAgentGrpCode, @qFundCode, @TrailerRate, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentGrpCode", "qFundCode", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentFundTrailerSdf SET qAgentGrpCode = @qAgentGrpCode, qFundCode = @qFundCode, " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE AgentFundTrailerSdf SET qAgentGrpCode = @qAgentGrpCode, qFundCode = @qFundCode, " & _
                 "TrailerRate = @TrailerRate, LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE " & _
                 "qAgentGrpCode = @Original_qAgentGrpCode AND qFundCode = @Original_qFundCode", New String() {"qAgentGrpCode", "qFundCode", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode", "qFundCode"})
         End Sub
@@ -918,11 +918,11 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "AgentGroupAssignSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM AgentGroupAssignSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode AND qAgentCode = " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM AgentGroupAssignSdf WHERE qAgentGrpCode = @Original_qAgentGrpCode AND qAgentCode = " & _
                 "@Original_qAgentCode", New String() {}, New String() {"qAgentGrpCode", "qAgentCode"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO AgentGroupAssignSdf (qAgentGrpCode, qAgentCode, LastKeyInBy, LastKeyInDate) VALUES " & _
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO AgentGroupAssignSdf (qAgentGrpCode, qAgentCode, LastKeyInBy, LastKeyInDate) VALUES " & _
                 "(@qAgentGrpCode, @qAgentCode, @LastKeyInBy, @LastKeyInDate)", New String() {"qAgentGrpCode", "qAgentCode", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE AgentGroupAssignSdf SET qAgentGrpCode = @qAgentGrpCode, qAgentCode = @qAgentCode, " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE AgentGroupAssignSdf SET qAgentGrpCode = @qAgentGrpCode, qAgentCode = @qAgentCode, " & _
                 "LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qAgentGrpCode = " & _
                 "@Original_qAgentGrpCode AND qAgentCode = @Original_qAgentCode", New String() {"qAgentGrpCode", "qAgentCode", "LastKeyInBy", "LastKeyInDate"}, New String() {"qAgentGrpCode", "qAgentCode"})
         End Sub
@@ -1010,13 +1010,13 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "TrailerCommSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM TrailerCommSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM TrailerCommSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
                 "qAgentComCategory = @Original_qAgentComCategory AND Rank = @Original_Rank AND EffectiveDate = " & _
                 "@Original_EffectiveDate", New String() {}, New String() {"qFundComCategory", "qAgentComCategory", "Rank", "EffectiveDate"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO TrailerCommSdf (qFundComCategory, qAgentComCategory, Rank, EffectiveDate, " & _
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO TrailerCommSdf (qFundComCategory, qAgentComCategory, Rank, EffectiveDate, " & _
                 "TrailerRate, LastKeyInBy, LastKeyInDate) VALUES (@qFundComCategory, @qAgentComCategory, @Rank, " & _
                 "@EffectiveDate, @TrailerRate, @LastKeyInBy, @LastKeyInDate)", New String() {"qFundComCategory", "qAgentComCategory", "Rank", "EffectiveDate", "TrailerRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE TrailerCommSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE TrailerCommSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
                 "@qAgentComCategory, Rank = @Rank, EffectiveDate = @EffectiveDate, TrailerRate = @TrailerRate, " & _
                 "LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE qFundComCategory = " & _
                 "@Original_qFundComCategory AND qAgentComCategory = @Original_qAgentComCategory AND Rank = " & _
@@ -1234,13 +1234,13 @@ Namespace dsAgentTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "MasterAgentHst"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM MasterAgentHst WHERE HistDate = @Original_HistDate AND qAgentCode = " & _
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM MasterAgentHst WHERE HistDate = @Original_HistDate AND qAgentCode = " & _
                 "@Original_qAgentCode AND qSubAgentCode = @Original_qSubAgentCode", New String() {}, New String() {"HistDate", "qAgentCode", "qSubAgentCode"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO MasterAgentHst (HistDate, qAgentCode, qSubAgentCode, MstRank, SubRank, " & _
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO MasterAgentHst (HistDate, qAgentCode, qSubAgentCode, MstRank, SubRank, " & _
                 "qAgentComCategory, OverrideRate, LastKeyInBy, LastKeyInDate) VALUES (@HistDate, @qAgentCode, " & _
                 "@qSubAgentCode, @MstRank, @SubRank, @qAgentComCategory, @OverrideRate, @LastKeyInBy, " & _
                 "@LastKeyInDate)", New String() {"HistDate", "qAgentCode", "qSubAgentCode", "MstRank", "SubRank", "qAgentComCategory", "OverrideRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE MasterAgentHst SET HistDate = @HistDate, qAgentCode = @qAgentCode, qSubAgentCode = " & _
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE MasterAgentHst SET HistDate = @HistDate, qAgentCode = @qAgentCode, qSubAgentCode = " & _
                 "@qSubAgentCode, MstRank = @MstRank, SubRank = @SubRank, qAgentComCategory = @qAgentComCategory, " & _
                 "OverrideRate = @OverrideRate, LastKeyInBy = @LastKeyInBy, LastKeyInDate = @LastKeyInDate WHERE " & _
                 "HistDate = @Original_HistDate AND qAgentCode = @Original_qAgentCode AND qSubAgentCode = " & _

@@ -235,10 +235,10 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CounterPartySdf] ([qCPCode], [CPName], [LastKeyInDate], [Last"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CounterPartySdf] ([qCPCode], [CPName], [LastKeyInDate], [Last"& _ 
                 "KeyInBy]) VALUES (@qCPCode, @CPName, @LastKeyInDate, @LastKeyInBy)", New String() {"qCPCode", "CPName", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CounterPartySdf] WHERE ([qCPCode] = @Original_qCPCode)", New String() {}, New String() {"qCPCode"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CounterPartySdf] SET [qCPCode] = @qCPCode, [CPName] = @CPName, [La"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CounterPartySdf] WHERE ([qCPCode] = @Original_qCPCode)", New String() {}, New String() {"qCPCode"})
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CounterPartySdf] SET [qCPCode] = @qCPCode, [CPName] = @CPName, [La"& _ 
                 "stKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qCPCode] = @"& _ 
                 "Original_qCPCode)", New String() {"qCPCode", "CPName", "LastKeyInDate", "LastKeyInBy"}, New String() {"qCPCode"})
         End Sub
@@ -277,12 +277,12 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CurrencySdf] ([qCurrencyCode], [CurrencyDesc], [LastKeyInDate"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CurrencySdf] ([qCurrencyCode], [CurrencyDesc], [LastKeyInDate"& _ 
                 "], [LastKeyInBy]) VALUES (@qCurrencyCode, @CurrencyDesc, @LastKeyInDate, @LastKe"& _ 
                 "yInBy)", New String() {"qCurrencyCode", "CurrencyDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CurrencySdf] WHERE ([qCurrencyCode] = @Original_qCurrencyCode"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CurrencySdf] WHERE ([qCurrencyCode] = @Original_qCurrencyCode"& _ 
                 ")", New String() {}, New String() {"qCurrencyCode"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CurrencySdf] SET [qCurrencyCode] = @qCurrencyCode, [CurrencyDesc] "& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CurrencySdf] SET [qCurrencyCode] = @qCurrencyCode, [CurrencyDesc] "& _ 
                 "= @CurrencyDesc, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy "& _ 
                 "WHERE ([qCurrencyCode] = @Original_qCurrencyCode)", New String() {"qCurrencyCode", "CurrencyDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qCurrencyCode"})
         End Sub
@@ -321,14 +321,14 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[aaAAACurrencyRateSdf] ([CurrDate], [qCommCurrency], [qPriceCu"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[aaAAACurrencyRateSdf] ([CurrDate], [qCommCurrency], [qPriceCu"& _ 
                 "rrency], [FXSource], [ExchangeRate], [LastKeyInDate], [LastKeyInBy]) VALUES (@Cu"& _ 
                 "rrDate, @qCommCurrency, @qPriceCurrency, @FXSource, @ExchangeRate, @LastKeyInDat"& _ 
                 "e, @LastKeyInBy)", New String() {"CurrDate", "qCommCurrency", "qPriceCurrency", "FXSource", "ExchangeRate", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[aaAAACurrencyRateSdf] WHERE ([CurrDate] = @Original_CurrDate "& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[aaAAACurrencyRateSdf] WHERE ([CurrDate] = @Original_CurrDate "& _ 
                 "AND [qCommCurrency] = @Original_qCommCurrency AND [qPriceCurrency] = @Original_q"& _ 
                 "PriceCurrency AND [FXSource] = @Original_FXSource)", New String() {}, New String() {"CurrDate", "qCommCurrency", "qPriceCurrency", "FXSource"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[aaAAACurrencyRateSdf] SET [CurrDate] = @CurrDate, [qCommCurrency] "& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[aaAAACurrencyRateSdf] SET [CurrDate] = @CurrDate, [qCommCurrency] "& _ 
                 "= @qCommCurrency, [qPriceCurrency] = @qPriceCurrency, [FXSource] = @FXSource, [E"& _ 
                 "xchangeRate] = @ExchangeRate, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = "& _ 
                 "@LastKeyInBy WHERE ([CurrDate] = @Original_CurrDate AND [qCommCurrency] = @Origi"& _ 
@@ -381,11 +381,11 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BenchMarkSdf] ([qBenchmark], [BenchmarkDesc], [LastKeyInDate]"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BenchMarkSdf] ([qBenchmark], [BenchmarkDesc], [LastKeyInDate]"& _ 
                 ", [LastKeyInBy]) VALUES (@qBenchmark, @BenchmarkDesc, @LastKeyInDate, @LastKeyIn"& _ 
                 "By)", New String() {"qBenchmark", "BenchmarkDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[BenchMarkSdf] WHERE ([qBenchmark] = @Original_qBenchmark)", New String() {}, New String() {"qBenchmark"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BenchMarkSdf] SET [qBenchmark] = @qBenchmark, [BenchmarkDesc] = @B"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[BenchMarkSdf] WHERE ([qBenchmark] = @Original_qBenchmark)", New String() {}, New String() {"qBenchmark"})
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BenchMarkSdf] SET [qBenchmark] = @qBenchmark, [BenchmarkDesc] = @B"& _ 
                 "enchmarkDesc, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHE"& _ 
                 "RE ([qBenchmark] = @Original_qBenchmark)", New String() {"qBenchmark", "BenchmarkDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qBenchmark"})
         End Sub
@@ -440,14 +440,14 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CampaignSdf] ([qCampaignCode], [CampaignDesc], [qFundCode], ["& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CampaignSdf] ([qCampaignCode], [CampaignDesc], [qFundCode], ["& _ 
                 "qAgentCode], [qAccountCode], [StartDate], [EndDate], [CampaignUpfrontRate], [Cam"& _ 
                 "paignCommRate], [LastKeyInDate], [LastKeyInBy]) VALUES (@qCampaignCode, @Campaig"& _ 
                 "nDesc, @qFundCode, @qAgentCode, @qAccountCode, @StartDate, @EndDate, @CampaignUp"& _ 
                 "frontRate, @CampaignCommRate, @LastKeyInDate, @LastKeyInBy)", New String() {"qCampaignCode", "CampaignDesc", "qFundCode", "qAgentCode", "qAccountCode", "StartDate", "EndDate", "CampaignUpfrontRate", "CampaignCommRate", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CampaignSdf] WHERE ([qCampaignCode] = @Original_qCampaignCode"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[CampaignSdf] WHERE ([qCampaignCode] = @Original_qCampaignCode"& _ 
                 ")", New String() {}, New String() {"qCampaignCode"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CampaignSdf] SET [qCampaignCode] = @qCampaignCode, [CampaignDesc] "& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[CampaignSdf] SET [qCampaignCode] = @qCampaignCode, [CampaignDesc] "& _ 
                 "= @CampaignDesc, [qFundCode] = @qFundCode, [qAgentCode] = @qAgentCode, [qAccount"& _ 
                 "Code] = @qAccountCode, [StartDate] = @StartDate, [EndDate] = @EndDate, [Campaign"& _ 
                 "UpfrontRate] = @CampaignUpfrontRate, [CampaignCommRate] = @CampaignCommRate, [La"& _ 
@@ -524,15 +524,15 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[ChargeCodeSdf] ([qChargeCode], [ChargeDesc], [CalcBasis], [Th"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[ChargeCodeSdf] ([qChargeCode], [ChargeDesc], [CalcBasis], [Th"& _ 
                 "resholdAmt1], [ThresholdAmt2], [ThresholdAmt3], [ThresholdAmt4], [ChargeRate1], "& _ 
                 "[ChargeRate2], [ChargeRate3], [ChargeRate4], [FixAmt1], [FixAmt2], [FixAmt3], [F"& _ 
                 "ixAmt4], [Maximum], [Minimum], [LastKeyInDate], [LastKeyInBy]) VALUES (@qChargeC"& _ 
                 "ode, @ChargeDesc, @CalcBasis, @ThresholdAmt1, @ThresholdAmt2, @ThresholdAmt3, @T"& _ 
                 "hresholdAmt4, @ChargeRate1, @ChargeRate2, @ChargeRate3, @ChargeRate4, @FixAmt1, "& _ 
                 "@FixAmt2, @FixAmt3, @FixAmt4, @Maximum, @Minimum, @LastKeyInDate, @LastKeyInBy)", New String() {"qChargeCode", "ChargeDesc", "CalcBasis", "ThresholdAmt1", "ThresholdAmt2", "ThresholdAmt3", "ThresholdAmt4", "ChargeRate1", "ChargeRate2", "ChargeRate3", "ChargeRate4", "FixAmt1", "FixAmt2", "FixAmt3", "FixAmt4", "Maximum", "Minimum", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[ChargeCodeSdf] WHERE ([qChargeCode] = @Original_qChargeCode)", New String() {}, New String() {"qChargeCode"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ChargeCodeSdf] SET [qChargeCode] = @qChargeCode, [ChargeDesc] = @C"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[ChargeCodeSdf] WHERE ([qChargeCode] = @Original_qChargeCode)", New String() {}, New String() {"qChargeCode"})
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ChargeCodeSdf] SET [qChargeCode] = @qChargeCode, [ChargeDesc] = @C"& _ 
                 "hargeDesc, [CalcBasis] = @CalcBasis, [ThresholdAmt1] = @ThresholdAmt1, [Threshol"& _ 
                 "dAmt2] = @ThresholdAmt2, [ThresholdAmt3] = @ThresholdAmt3, [ThresholdAmt4] = @Th"& _ 
                 "resholdAmt4, [ChargeRate1] = @ChargeRate1, [ChargeRate2] = @ChargeRate2, [Charge"& _ 
@@ -576,10 +576,10 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[PlanSdf] ([qPlanCode], [PlanDesc], [LastKeyInDate], [LastKeyI"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[PlanSdf] ([qPlanCode], [PlanDesc], [LastKeyInDate], [LastKeyI"& _ 
                 "nBy]) VALUES (@qPlanCode, @PlanDesc, @LastKeyInDate, @LastKeyInBy)", New String() {"qPlanCode", "PlanDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[PlanSdf] WHERE ([qPlanCode] = @Original_qPlanCode)", New String() {}, New String() {"qPlanCode"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[PlanSdf] SET [qPlanCode] = @qPlanCode, [PlanDesc] = @PlanDesc, [La"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[PlanSdf] WHERE ([qPlanCode] = @Original_qPlanCode)", New String() {}, New String() {"qPlanCode"})
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[PlanSdf] SET [qPlanCode] = @qPlanCode, [PlanDesc] = @PlanDesc, [La"& _ 
                 "stKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qPlanCode] ="& _ 
                 " @Original_qPlanCode)", New String() {"qPlanCode", "PlanDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qPlanCode"})
         End Sub
@@ -618,12 +618,12 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[aaAAARunningNoPrefSdf] ([qPrefix], [PrefixSep], [ResetByYear]"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[aaAAARunningNoPrefSdf] ([qPrefix], [PrefixSep], [ResetByYear]"& _ 
                 ", [FinYear], [ResetByMth], [FinMth], [NoOfYear], [RunNoLength], [CurRunNo]) VALU"& _ 
                 "ES (@qPrefix, @PrefixSep, @ResetByYear, @FinYear, @ResetByMth, @FinMth, @NoOfYea"& _ 
                 "r, @RunNoLength, @CurRunNo)", New String() {"qPrefix", "PrefixSep", "ResetByYear", "FinYear", "ResetByMth", "FinMth", "NoOfYear", "RunNoLength", "CurRunNo"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[aaAAARunningNoPrefSdf] WHERE ([qPrefix] = @Original_qPrefix)", New String() {}, New String() {"qPrefix"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[aaAAARunningNoPrefSdf] SET [qPrefix] = @qPrefix, [PrefixSep] = @Pr"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[aaAAARunningNoPrefSdf] WHERE ([qPrefix] = @Original_qPrefix)", New String() {}, New String() {"qPrefix"})
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[aaAAARunningNoPrefSdf] SET [qPrefix] = @qPrefix, [PrefixSep] = @Pr"& _ 
                 "efixSep, [ResetByYear] = @ResetByYear, [FinYear] = @FinYear, [ResetByMth] = @Res"& _ 
                 "etByMth, [FinMth] = @FinMth, [NoOfYear] = @NoOfYear, [RunNoLength] = @RunNoLengt"& _ 
                 "h, [CurRunNo] = @CurRunNo WHERE ([qPrefix] = @Original_qPrefix)", New String() {"qPrefix", "PrefixSep", "ResetByYear", "FinYear", "ResetByMth", "FinMth", "NoOfYear", "RunNoLength", "CurRunNo"}, New String() {"qPrefix"})
@@ -663,11 +663,11 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[ReportWizardSdf] ([qRepID], [qRepGrp], [RepName], [RepFileNam"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[ReportWizardSdf] ([qRepID], [qRepGrp], [RepName], [RepFileNam"& _ 
                 "e], [ReportType], [SeqNo], [LastKeyInDate], [LastKeyInBy]) VALUES (@qRepID, @qRe"& _ 
                 "pGrp, @RepName, @RepFileName, @ReportType, @SeqNo, @LastKeyInDate, @LastKeyInBy)", New String() {"qRepID", "qRepGrp", "RepName", "RepFileName", "ReportType", "SeqNo", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[ReportWizardSdf] WHERE ([qRepID] = @Original_qRepID)", New String() {}, New String() {"qRepID"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ReportWizardSdf] SET [qRepID] = @qRepID, [qRepGrp] = @qRepGrp, [Re"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[ReportWizardSdf] WHERE ([qRepID] = @Original_qRepID)", New String() {}, New String() {"qRepID"})
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[ReportWizardSdf] SET [qRepID] = @qRepID, [qRepGrp] = @qRepGrp, [Re"& _ 
                 "pName] = @RepName, [RepFileName] = @RepFileName, [ReportType] = @ReportType, [Se"& _ 
                 "qNo] = @SeqNo, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WH"& _ 
                 "ERE ([qRepID] = @Original_qRepID)", New String() {"qRepID", "qRepGrp", "RepName", "RepFileName", "ReportType", "SeqNo", "LastKeyInDate", "LastKeyInBy"}, New String() {"qRepID"})
@@ -777,13 +777,13 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[_EmailSetting] ([qEmailSettingID], [EmailAddress], [EmailUser"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[_EmailSetting] ([qEmailSettingID], [EmailAddress], [EmailUser"& _ 
                 "], [EmailPassword], [EmailHost], [EmailPort], [LastKeyInDate], [LastKeyInBy]) VA"& _ 
                 "LUES (@qEmailSettingID, @EmailAddress, @EmailUser, @EmailPassword, @EmailHost, @"& _ 
                 "EmailPort, @LastKeyInDate, @LastKeyInBy)", New String() {"qEmailSettingID", "EmailAddress", "EmailUser", "EmailPassword", "EmailHost", "EmailPort", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[_EmailSetting] WHERE ([qEmailSettingID] = @Original_qEmailSet"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[_EmailSetting] WHERE ([qEmailSettingID] = @Original_qEmailSet"& _ 
                 "tingID)", New String() {}, New String() {"qEmailSettingID"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[_EmailSetting] SET [qEmailSettingID] = @qEmailSettingID, [EmailAdd"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[_EmailSetting] SET [qEmailSettingID] = @qEmailSettingID, [EmailAdd"& _ 
                 "ress] = @EmailAddress, [EmailUser] = @EmailUser, [EmailPassword] = @EmailPasswor"& _ 
                 "d, [EmailHost] = @EmailHost, [EmailPort] = @EmailPort, [LastKeyInDate] = @LastKe"& _ 
                 "yInDate, [LastKeyInBy] = @LastKeyInBy WHERE ([qEmailSettingID] = @Original_qEmai"& _ 
@@ -835,12 +835,12 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[AttributeSdf] ([qAttributeCode], [qAttribute], [AttributeDesc"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[AttributeSdf] ([qAttributeCode], [qAttribute], [AttributeDesc"& _ 
                 "], [LastKeyInDate], [LastKeyInBy]) VALUES (@qAttributeCode, @qAttribute, @Attrib"& _ 
                 "uteDesc, @LastKeyInDate, @LastKeyInBy)", New String() {"qAttributeCode", "qAttribute", "AttributeDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[AttributeSdf] WHERE ([qAttributeCode] = @Original_qAttributeC"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[AttributeSdf] WHERE ([qAttributeCode] = @Original_qAttributeC"& _ 
                 "ode AND [qAttribute] = @Original_qAttribute)", New String() {}, New String() {"qAttributeCode", "qAttribute"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AttributeSdf] SET [qAttributeCode] = @qAttributeCode, [qAttribute]"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AttributeSdf] SET [qAttributeCode] = @qAttributeCode, [qAttribute]"& _ 
                 " = @qAttribute, [AttributeDesc] = @AttributeDesc, [LastKeyInDate] = @LastKeyInDa"& _ 
                 "te, [LastKeyInBy] = @LastKeyInBy WHERE ([qAttributeCode] = @Original_qAttributeC"& _ 
                 "ode AND [qAttribute] = @Original_qAttribute)", New String() {"qAttributeCode", "qAttribute", "AttributeDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qAttributeCode", "qAttribute"})
@@ -887,12 +887,12 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[AttributeCodeSdf] ([qAttributeCode], [AttributeCodeDesc], [La"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[AttributeCodeSdf] ([qAttributeCode], [AttributeCodeDesc], [La"& _ 
                 "stKeyInDate], [LastKeyInBy]) VALUES (@qAttributeCode, @AttributeCodeDesc, @LastK"& _ 
                 "eyInDate, @LastKeyInBy)", New String() {"qAttributeCode", "AttributeCodeDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[AttributeCodeSdf] WHERE ([qAttributeCode] = @Original_qAttrib"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[AttributeCodeSdf] WHERE ([qAttributeCode] = @Original_qAttrib"& _ 
                 "uteCode)", New String() {}, New String() {"qAttributeCode"})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AttributeCodeSdf] SET [qAttributeCode] = @qAttributeCode, [Attribu"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[AttributeCodeSdf] SET [qAttributeCode] = @qAttributeCode, [Attribu"& _ 
                 "teCodeDesc] = @AttributeCodeDesc, [LastKeyInDate] = @LastKeyInDate, [LastKeyInBy"& _ 
                 "] = @LastKeyInBy WHERE ([qAttributeCode] = @Original_qAttributeCode)", New String() {"qAttributeCode", "AttributeCodeDesc", "LastKeyInDate", "LastKeyInBy"}, New String() {"qAttributeCode"})
         End Sub
@@ -931,7 +931,7 @@ Namespace dsGeneralSDFTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[_EmailNotification] ([GroupIdentifier], [EmailTo], [EmailCc],"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[_EmailNotification] ([GroupIdentifier], [EmailTo], [EmailCc],"& _ 
                 " [EmailSubject], [EmailBody], [Status], [StatusReason], [MsgId], [LastKeyInDate]"& _ 
                 ", [LastKeyInBy], [ReportType], [qFundCode], [Attachment]) VALUES (@GroupIdentifi"& _ 
                 "er, @EmailTo, @EmailCc, @EmailSubject, @EmailBody, @Status, @StatusReason, @MsgI"& _ 

@@ -13,8 +13,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "UnitTrn"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitTrn] WHERE (([qTranID] = @Original_qTranID))", New String() {}, New String() {"qTranID"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitTrn] ([qTranID], [qOrderID], [qSettleID], [qChargeCode], [qCampaign"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitTrn] WHERE (([qTranID] = @Original_qTranID))", New String() {}, New String() {"qTranID"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitTrn] ([qTranID], [qOrderID], [qSettleID], [qChargeCode], [qCampaign"& _ 
                 "Code], [qPlanCode], [AccDate], [ValueDate], [PayDate], [RevDate], [qTrnCode], [qFundCode],"& _ 
                 " [qAccountCode], [qAgentCode], [qEventID], [TransCost], [TranUnits], [CumUnits], [TranrPri"& _ 
                 "ce], [GrossProceed], [UPFrCharRate], [UPFrCharAmt], [GSTAmount], [BaseCommRate], [BaseComm"& _ 
@@ -33,7 +33,7 @@ Namespace dsTransactionTableAdapters
                 "ntrol, @BankAccountNo, @RollCost, @qMasterID, @DistTaxableInc, @DistLocalTax, @DistForeign"& _ 
                 "Tax, @DistNonAllowExp, @DistNonTaxableInc, @DistDE, @Remarks, @DistUnits, @DistWTHTax, @HW"& _ 
                 "M)", New String() {"qTranID", "qOrderID", "qSettleID", "qChargeCode", "qCampaignCode", "qPlanCode", "AccDate", "ValueDate", "PayDate", "RevDate", "qTrnCode", "qFundCode", "qAccountCode", "qAgentCode", "qEventID", "TransCost", "TranUnits", "CumUnits", "TranrPrice", "GrossProceed", "UPFrCharRate", "UPFrCharAmt", "GSTAmount", "BaseCommRate", "BaseCommAmt", "BankChargesAmt", "CpgUpFrAmt", "CpgCommAmt", "UpfrontRebate", "CommAdj", "NetProceed", "ServiceFee", "EffectiveCancelPrice", "SettleReconKey", "SettleFlag", "ReversalFlag", "RevBy", "LastKeyInBy", "LastKeyInDate", "CummUnitForRedeem", "ThirdPartyRefId", "EPFTransactionCode", "ReleaseControl", "BankAccountNo", "RollCost", "qMasterID", "DistTaxableInc", "DistLocalTax", "DistForeignTax", "DistNonAllowExp", "DistNonTaxableInc", "DistDE", "Remarks", "DistUnits", "DistWTHTax", "HWM"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitTrn] SET [qTranID] = @qTranID, [qOrderID] = @qOrderID, [qSettleID] = @qS"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitTrn] SET [qTranID] = @qTranID, [qOrderID] = @qOrderID, [qSettleID] = @qS"& _ 
                 "ettleID, [qChargeCode] = @qChargeCode, [qCampaignCode] = @qCampaignCode, [qPlanCode] = @qP"& _ 
                 "lanCode, [AccDate] = @AccDate, [ValueDate] = @ValueDate, [PayDate] = @PayDate, [RevDate] ="& _ 
                 " @RevDate, [qTrnCode] = @qTrnCode, [qFundCode] = @qFundCode, [qAccountCode] = @qAccountCod"& _ 
@@ -274,8 +274,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "UnitOrder"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitOrder] WHERE (([qOrderID] = @Original_qOrderID))", New String() {}, New String() {"qOrderID"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitOrder] ([qOrderID], [TradeDate], [ValueDate], [qTrnCode], [qFundCod"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitOrder] WHERE (([qOrderID] = @Original_qOrderID))", New String() {}, New String() {"qOrderID"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitOrder] ([qOrderID], [TradeDate], [ValueDate], [qTrnCode], [qFundCod"& _ 
                 "e], [qAccountCode], [qAgentCode], [qPlanCode], [qChargecode], [qCampaignCode], [ExpSettleD"& _ 
                 "ate], [ActSettleDate], [SettleMethod], [SettleFlag], [BankAccountNo], [SettleReconKey], [O"& _ 
                 "rderUnits], [OrderPrice], [GrossProceed], [UPFrCharRate], [UPFrCharAmt], [GSTAmount], [Bas"& _ 
@@ -291,7 +291,7 @@ Namespace dsTransactionTableAdapters
                 "d, @EPFTransactionCode, @ReleaseControl, @Remarks, @BreachFlag, @BreachDesc, @ApprovalRema"& _ 
                 "rks, @FullRedemption, @LastCancelBy, @LastCancelDate, @LastKeyInBy, @LastKeyInDate, @LastA"& _ 
                 "pprovedBy, @LastApprovedDate)", New String() {"qOrderID", "TradeDate", "ValueDate", "qTrnCode", "qFundCode", "qAccountCode", "qAgentCode", "qPlanCode", "qChargecode", "qCampaignCode", "ExpSettleDate", "ActSettleDate", "SettleMethod", "SettleFlag", "BankAccountNo", "SettleReconKey", "OrderUnits", "OrderPrice", "GrossProceed", "UPFrCharRate", "UPFrCharAmt", "GSTAmount", "BaseCommRate", "BaseCommAmt", "BankChargesAmt", "CpgUpFrAmt", "CpgCommAmt", "UpfrontRebate", "CommAdj", "NetProceed", "Status", "ThirdPartyRefId", "EPFTransactionCode", "ReleaseControl", "Remarks", "BreachFlag", "BreachDesc", "ApprovalRemarks", "FullRedemption", "LastCancelBy", "LastCancelDate", "LastKeyInBy", "LastKeyInDate", "LastApprovedBy", "LastApprovedDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitOrder] SET [qOrderID] = @qOrderID, [TradeDate] = @TradeDate, [ValueDate]"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitOrder] SET [qOrderID] = @qOrderID, [TradeDate] = @TradeDate, [ValueDate]"& _ 
                 " = @ValueDate, [qTrnCode] = @qTrnCode, [qFundCode] = @qFundCode, [qAccountCode] = @qAccoun"& _ 
                 "tCode, [qAgentCode] = @qAgentCode, [qPlanCode] = @qPlanCode, [qChargecode] = @qChargecode,"& _ 
                 " [qCampaignCode] = @qCampaignCode, [ExpSettleDate] = @ExpSettleDate, [ActSettleDate] = @Ac"& _ 
@@ -451,8 +451,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "SwitchPadWrk"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[SwitchPadWrk] WHERE (([qSwitchID] = @Original_qSwitchID))", New String() {}, New String() {"qSwitchID"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[SwitchPadWrk] ([qSwitchID], [qAccountCode], [qAgentCode], [qFundFrom], "& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[SwitchPadWrk] WHERE (([qSwitchID] = @Original_qSwitchID))", New String() {}, New String() {"qSwitchID"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[SwitchPadWrk] ([qSwitchID], [qAccountCode], [qAgentCode], [qFundFrom], "& _ 
                 "[qFundTo], [ValueDate], [ValueDateTo], [AccDate], [AccDateTo], [SettleDate], [SettleDateTo"& _ 
                 "], [UnitFrom], [UnitTo], [ValueFrom], [SwitchFee], [UPFrCharRate], [BaseCommRate], [FullSw"& _ 
                 "itch], [status], [statusTo], [Remarks], [LastApprovedBy], [LastApprovedDate], [LastCancelB"& _ 
@@ -460,7 +460,7 @@ Namespace dsTransactionTableAdapters
                 ", @ValueDate, @ValueDateTo, @AccDate, @AccDateTo, @SettleDate, @SettleDateTo, @UnitFrom, @"& _ 
                 "UnitTo, @ValueFrom, @SwitchFee, @UPFrCharRate, @BaseCommRate, @FullSwitch, @status, @statu"& _ 
                 "sTo, @Remarks, @LastApprovedBy, @LastApprovedDate, @LastCancelBy, @LastCancelDate)", New String() {"qSwitchID", "qAccountCode", "qAgentCode", "qFundFrom", "qFundTo", "ValueDate", "ValueDateTo", "AccDate", "AccDateTo", "SettleDate", "SettleDateTo", "UnitFrom", "UnitTo", "ValueFrom", "SwitchFee", "UPFrCharRate", "BaseCommRate", "FullSwitch", "status", "statusTo", "Remarks", "LastApprovedBy", "LastApprovedDate", "LastCancelBy", "LastCancelDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[SwitchPadWrk] SET [qSwitchID] = @qSwitchID, [qAccountCode] = @qAccountCode, "& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[SwitchPadWrk] SET [qSwitchID] = @qSwitchID, [qAccountCode] = @qAccountCode, "& _ 
                 "[qAgentCode] = @qAgentCode, [qFundFrom] = @qFundFrom, [qFundTo] = @qFundTo, [ValueDate] = "& _ 
                 "@ValueDate, [ValueDateTo] = @ValueDateTo, [AccDate] = @AccDate, [AccDateTo] = @AccDateTo, "& _ 
                 "[SettleDate] = @SettleDate, [SettleDateTo] = @SettleDateTo, [UnitFrom] = @UnitFrom, [UnitT"& _ 
@@ -682,14 +682,14 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "TransferPad"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[TransferPad] WHERE (([qTranID] = @Original_qTranID))", New String() {}, New String() {"qTranID"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[TransferPad] ([qTranID], [qFundCode], [AccountFrom], [AgentFrom], [Acco"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[TransferPad] WHERE (([qTranID] = @Original_qTranID))", New String() {}, New String() {"qTranID"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[TransferPad] ([qTranID], [qFundCode], [AccountFrom], [AgentFrom], [Acco"& _ 
                 "untTo], [AgentTo], [ValueDate], [AccDate], [Units], [Value], [TransferFee], [FullTransfer]"& _ 
                 ", [ExcludeCost], [status], [Remarks], [LastApprovedBy], [LastApprovedDate], [LastCancelBy]"& _ 
                 ", [LastCancelDate]) VALUES (@qTranID, @qFundCode, @AccountFrom, @AgentFrom, @AccountTo, @A"& _ 
                 "gentTo, @ValueDate, @AccDate, @Units, @Value, @TransferFee, @FullTransfer, @ExcludeCost, @"& _ 
                 "status, @Remarks, @LastApprovedBy, @LastApprovedDate, @LastCancelBy, @LastCancelDate)", New String() {"qTranID", "qFundCode", "AccountFrom", "AgentFrom", "AccountTo", "AgentTo", "ValueDate", "AccDate", "Units", "Value", "TransferFee", "FullTransfer", "ExcludeCost", "status", "Remarks", "LastApprovedBy", "LastApprovedDate", "LastCancelBy", "LastCancelDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[TransferPad] SET [qTranID] = @qTranID, [qFundCode] = @qFundCode, [AccountFro"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[TransferPad] SET [qTranID] = @qTranID, [qFundCode] = @qFundCode, [AccountFro"& _ 
                 "m] = @AccountFrom, [AgentFrom] = @AgentFrom, [AccountTo] = @AccountTo, [AgentTo] = @AgentT"& _ 
                 "o, [ValueDate] = @ValueDate, [AccDate] = @AccDate, [Units] = @Units, [Value] = @Value, [Tr"& _ 
                 "ansferFee] = @TransferFee, [FullTransfer] = @FullTransfer, [ExcludeCost] = @ExcludeCost, ["& _ 
@@ -885,13 +885,13 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "UnitPricesTrn"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitPricesTrn] WHERE (([qFundCode] = @Original_qFundCode) AND ([ValueDa"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[UnitPricesTrn] WHERE (([qFundCode] = @Original_qFundCode) AND ([ValueDa"& _ 
                 "te] = @Original_ValueDate))", New String() {}, New String() {"qFundCode", "ValueDate"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitPricesTrn] ([qFundCode], [ValueDate], [BuyPrice], [RedeemPrice], [V"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[UnitPricesTrn] ([qFundCode], [ValueDate], [BuyPrice], [RedeemPrice], [V"& _ 
                 "aluePrice], [ValuePrice12D], [HWM], [GrossPerfFeePrice], [LastKeyInBy], [LastKeyInDate]) V"& _ 
                 "ALUES (@qFundCode, @ValueDate, @BuyPrice, @RedeemPrice, @ValuePrice, @ValuePrice12D, @HWM,"& _ 
                 " @GrossPerfFeePrice, @LastKeyInBy, @LastKeyInDate)", New String() {"qFundCode", "ValueDate", "BuyPrice", "RedeemPrice", "ValuePrice", "ValuePrice12D", "HWM", "GrossPerfFeePrice", "LastKeyInBy", "LastKeyInDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitPricesTrn] SET [qFundCode] = @qFundCode, [ValueDate] = @ValueDate, [BuyP"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[UnitPricesTrn] SET [qFundCode] = @qFundCode, [ValueDate] = @ValueDate, [BuyP"& _ 
                 "rice] = @BuyPrice, [RedeemPrice] = @RedeemPrice, [ValuePrice] = @ValuePrice, [ValuePrice12"& _ 
                 "D] = @ValuePrice12D, [HWM] = @HWM, [GrossPerfFeePrice] = @GrossPerfFeePrice, [LastKeyInBy]"& _ 
                 " = @LastKeyInBy, [LastKeyInDate] = @LastKeyInDate WHERE (([qFundCode] = @Original_qFundCod"& _ 
@@ -1289,11 +1289,11 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "IncomeDistMethodSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[IncomeDistMethodSdf] WHERE (([qAccountCode] = @Original_qAccountCode) A"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[IncomeDistMethodSdf] WHERE (([qAccountCode] = @Original_qAccountCode) A"& _ 
                 "ND ([qFundCode] = @Original_qFundCode))", New String() {}, New String() {"qAccountCode", "qFundCode"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[IncomeDistMethodSdf] ([qAccountCode], [qFundCode], [DistMethod]) VALUES"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[IncomeDistMethodSdf] ([qAccountCode], [qFundCode], [DistMethod]) VALUES"& _ 
                 " (@qAccountCode, @qFundCode, @DistMethod)", New String() {"qAccountCode", "qFundCode", "DistMethod"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[IncomeDistMethodSdf] SET [qAccountCode] = @qAccountCode, [qFundCode] = @qFun"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[IncomeDistMethodSdf] SET [qAccountCode] = @qAccountCode, [qFundCode] = @qFun"& _ 
                 "dCode, [DistMethod] = @DistMethod WHERE (([qAccountCode] = @Original_qAccountCode) AND ([q"& _ 
                 "FundCode] = @Original_qFundCode))", New String() {"qAccountCode", "qFundCode", "DistMethod"}, New String() {"qAccountCode", "qFundCode"})
         End Sub
@@ -1333,8 +1333,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "IncomeDistributionEvent"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[IncomeDistributionEvent] WHERE (([qEventID] = @Original_qEventID))", New String() {}, New String() {"qEventID"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[IncomeDistributionEvent] ([qEventID], [Description], [DistType], [DistN"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[IncomeDistributionEvent] WHERE (([qEventID] = @Original_qEventID))", New String() {}, New String() {"qEventID"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[IncomeDistributionEvent] ([qEventID], [Description], [DistType], [DistN"& _ 
                 "o], [qFundCode], [EntitlementDate], [ExDate], [PaymentDate], [ReInvestDate], [GrossDistPer"& _ 
                 "Unit], [DistributionPerUnit], [TotalUnits], [TaxRate], [ReinvestAmt], [DividendEqualizatio"& _ 
                 "n], [TotalDistribution], [TaxableIncome], [LocalTaxation], [ForeignTaxation], [NonAllowabl"& _ 
@@ -1348,7 +1348,7 @@ Namespace dsTransactionTableAdapters
                 "BeforeDistribution, @WTHTaxRate, @WTHTaxAmt, @ReinvestUnit, @WTHTaxUnit, @Status, @StatusD"& _ 
                 "esc, @LastExecRecCount, @TotalRecords, @LastKeyInBy, @LastKeyInDate, @LastApprovedBy, @Las"& _ 
                 "tApprovedDate)", New String() {"qEventID", "Description", "DistType", "DistNo", "qFundCode", "EntitlementDate", "ExDate", "PaymentDate", "ReInvestDate", "GrossDistPerUnit", "DistributionPerUnit", "TotalUnits", "TaxRate", "ReinvestAmt", "DividendEqualization", "TotalDistribution", "TaxableIncome", "LocalTaxation", "ForeignTaxation", "NonAllowableExp", "NonTaxableInc", "NetDistAmount", "NewUnitPrice", "NAVBeforeDistribution", "WTHTaxRate", "WTHTaxAmt", "ReinvestUnit", "WTHTaxUnit", "Status", "StatusDesc", "LastExecRecCount", "TotalRecords", "LastKeyInBy", "LastKeyInDate", "LastApprovedBy", "LastApprovedDate"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[IncomeDistributionEvent] SET [qEventID] = @qEventID, [Description] = @Descri"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[IncomeDistributionEvent] SET [qEventID] = @qEventID, [Description] = @Descri"& _ 
                 "ption, [DistType] = @DistType, [DistNo] = @DistNo, [qFundCode] = @qFundCode, [EntitlementD"& _ 
                 "ate] = @EntitlementDate, [ExDate] = @ExDate, [PaymentDate] = @PaymentDate, [ReInvestDate] "& _ 
                 "= @ReInvestDate, [GrossDistPerUnit] = @GrossDistPerUnit, [DistributionPerUnit] = @Distribu"& _ 
@@ -1905,11 +1905,11 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "TransactionCodeSdf"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[TransactionCodeSdf] WHERE (([qTrnCode] = @Original_qTrnCode))", New String() {}, New String() {"qTrnCode"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[TransactionCodeSdf] ([qTrnCode], [TrnDesc], [EPFTrnCode], [EPFTrnCodeRe"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[TransactionCodeSdf] WHERE (([qTrnCode] = @Original_qTrnCode))", New String() {}, New String() {"qTrnCode"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[TransactionCodeSdf] ([qTrnCode], [TrnDesc], [EPFTrnCode], [EPFTrnCodeRe"& _ 
                 "v], [RunNoPrefix], [LastKeyInDate], [LastKeyInBy]) VALUES (@qTrnCode, @TrnDesc, @EPFTrnCod"& _ 
                 "e, @EPFTrnCodeRev, @RunNoPrefix, @LastKeyInDate, @LastKeyInBy)", New String() {"qTrnCode", "TrnDesc", "EPFTrnCode", "EPFTrnCodeRev", "RunNoPrefix", "LastKeyInDate", "LastKeyInBy"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[TransactionCodeSdf] SET [qTrnCode] = @qTrnCode, [TrnDesc] = @TrnDesc, [EPFTr"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[TransactionCodeSdf] SET [qTrnCode] = @qTrnCode, [TrnDesc] = @TrnDesc, [EPFTr"& _ 
                 "nCode] = @EPFTrnCode, [EPFTrnCodeRev] = @EPFTrnCodeRev, [RunNoPrefix] = @RunNoPrefix, [Las"& _ 
                 "tKeyInDate] = @LastKeyInDate, [LastKeyInBy] = @LastKeyInBy WHERE (([qTrnCode] = @Original_"& _ 
                 "qTrnCode))", New String() {"qTrnCode", "TrnDesc", "EPFTrnCode", "EPFTrnCodeRev", "RunNoPrefix", "LastKeyInDate", "LastKeyInBy"}, New String() {"qTrnCode"})
@@ -2261,8 +2261,8 @@ Namespace dsTransactionTableAdapters
             tableMapping.SourceTable = "Table"
             tableMapping.DataSetTable = "PerfFeeEqualisationTrn"
             Me._adapter.TableMappings.Add(tableMapping)
-            Me._adapter.DeleteCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[PerfFeeEqualisationTrn] WHERE (([qEventID] = @Original_qEventID))", New String() {}, New String() {"qEventID"})
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[PerfFeeEqualisationTrn] ([qEventID], [ValueDate], [AccDate], [qMasterID"& _ 
+            Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM [dbo].[PerfFeeEqualisationTrn] WHERE (([qEventID] = @Original_qEventID))", New String() {}, New String() {"qEventID"})
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[PerfFeeEqualisationTrn] ([qEventID], [ValueDate], [AccDate], [qMasterID"& _ 
                 "], [qAccountCode], [qAgentCode], [qFundCode], [Units], [AccountHWM], [FundHWM], [NAVPrice]"& _ 
                 ", [GrossPerfFeePrice], [PerfFeeRate], [HurdleRate], [PerfFeePayable], [HurdlePrice], [Equa"& _ 
                 "lCreditIssue], [EqualCreditLoss], [ContRedemption], [TrueValuePerShare], [EqualCreditAmt],"& _ 
@@ -2273,7 +2273,7 @@ Namespace dsTransactionTableAdapters
                 "alCreditIssue, @EqualCreditLoss, @ContRedemption, @TrueValuePerShare, @EqualCreditAmt, @Eq"& _ 
                 "ualCreditUnit, @ContRedeemAmt, @ContRedeemUnit, @RedeemFlag, @UploadFlag, @KeyInBy, @KeyIn"& _ 
                 "Date, @RedeemTrnID, @PerfFeePayableAmt)", New String() {"qEventID", "ValueDate", "AccDate", "qMasterID", "qAccountCode", "qAgentCode", "qFundCode", "Units", "AccountHWM", "FundHWM", "NAVPrice", "GrossPerfFeePrice", "PerfFeeRate", "HurdleRate", "PerfFeePayable", "HurdlePrice", "EqualCreditIssue", "EqualCreditLoss", "ContRedemption", "TrueValuePerShare", "EqualCreditAmt", "EqualCreditUnit", "ContRedeemAmt", "ContRedeemUnit", "RedeemFlag", "UploadFlag", "KeyInBy", "KeyInDate", "RedeemTrnID", "PerfFeePayableAmt"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[PerfFeeEqualisationTrn] SET [qEventID] = @qEventID, [ValueDate] = @ValueDate"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[PerfFeeEqualisationTrn] SET [qEventID] = @qEventID, [ValueDate] = @ValueDate"& _ 
                 ", [AccDate] = @AccDate, [qMasterID] = @qMasterID, [qAccountCode] = @qAccountCode, [qAgentC"& _ 
                 "ode] = @qAgentCode, [qFundCode] = @qFundCode, [Units] = @Units, [AccountHWM] = @AccountHWM"& _ 
                 ", [FundHWM] = @FundHWM, [NAVPrice] = @NAVPrice, [GrossPerfFeePrice] = @GrossPerfFeePrice, "& _ 

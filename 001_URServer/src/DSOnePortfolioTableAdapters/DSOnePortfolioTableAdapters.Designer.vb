@@ -13,13 +13,13 @@ Namespace DSOnePortfolioTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrn] ([qFundCode], [qValDate], [FlagUnitBon"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrn] ([qFundCode], [qValDate], [FlagUnitBon"& _ 
                 "us], [FlagUnitOnly], [UnitsBonus], [UnitsCreated], [UnitsReInvest], [UnitsRedeem"& _ 
                 "], [DollarBonus], [DollarCreated], [DollarRedeem], [DollarReinvest], [KeyInDate]"& _ 
                 ", [KeyInBy]) VALUES (@qFundCode, @qValDate, @FlagUnitBonus, @FlagUnitOnly, @Unit"& _ 
                 "sBonus, @UnitsCreated, @UnitsReInvest, @UnitsRedeem, @DollarBonus, @DollarCreate"& _ 
                 "d, @DollarRedeem, @DollarReinvest, @KeyInDate, @KeyInBy)", New String() {"qFundCode", "qValDate", "FlagUnitBonus", "FlagUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "KeyInDate", "KeyInBy"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrn] SET [qFundCode] = @qFundCode, [qValDate] = "& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrn] SET [qFundCode] = @qFundCode, [qValDate] = "& _ 
                 "@qValDate, [FlagUnitBonus] = @FlagUnitBonus, [FlagUnitOnly] = @FlagUnitOnly, [Un"& _ 
                 "itsBonus] = @UnitsBonus, [UnitsCreated] = @UnitsCreated, [UnitsReInvest] = @Unit"& _ 
                 "sReInvest, [UnitsRedeem] = @UnitsRedeem, [DollarBonus] = @DollarBonus, [DollarCr"& _ 
@@ -94,14 +94,14 @@ Namespace DSOnePortfolioTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrnSettleDate] ([qFundCode], [qValDate], [S"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrnSettleDate] ([qFundCode], [qValDate], [S"& _ 
                 "ettleDate], [FlagUnitBonus], [FlagUnitOnly], [UnitsBonus], [UnitsCreated], [Unit"& _ 
                 "sReInvest], [UnitsRedeem], [DollarBonus], [DollarCreated], [DollarRedeem], [Doll"& _ 
                 "arReinvest], [KeyInDate], [KeyInBy]) VALUES (@qFundCode, @qValDate, @SettleDate,"& _ 
                 " @FlagUnitBonus, @FlagUnitOnly, @UnitsBonus, @UnitsCreated, @UnitsReInvest, @Uni"& _ 
                 "tsRedeem, @DollarBonus, @DollarCreated, @DollarRedeem, @DollarReinvest, @KeyInDa"& _ 
                 "te, @KeyInBy)", New String() {"qFundCode", "qValDate", "SettleDate", "FlagUnitBonus", "FlagUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "KeyInDate", "KeyInBy"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrnSettleDate] SET [qFundCode] = @qFundCode, [qV"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrnSettleDate] SET [qFundCode] = @qFundCode, [qV"& _ 
                 "alDate] = @qValDate, [SettleDate] = @SettleDate, [FlagUnitBonus] = @FlagUnitBonu"& _ 
                 "s, [FlagUnitOnly] = @FlagUnitOnly, [UnitsBonus] = @UnitsBonus, [UnitsCreated] = "& _ 
                 "@UnitsCreated, [UnitsReInvest] = @UnitsReInvest, [UnitsRedeem] = @UnitsRedeem, ["& _ 
@@ -186,7 +186,7 @@ Namespace DSOnePortfolioTableAdapters
         
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
-            Me._adapter.InsertCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrnPerfEqual] ([qFundCode], [qValDate], [Se"& _ 
+            Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[BoAAAUPricingInputTrnPerfEqual] ([qFundCode], [qValDate], [Se"& _ 
                 "ttleDate], [FlagUnitBonus], [FlagUnitOnly], [FlagRedeemUnitOnly], [UnitsBonus], "& _ 
                 "[UnitsCreated], [UnitsReInvest], [UnitsRedeem], [DollarBonus], [DollarCreated], "& _ 
                 "[DollarRedeem], [DollarReinvest], [EqualCreditUnit], [EqualCreditAmt], [ContRede"& _ 
@@ -195,7 +195,7 @@ Namespace DSOnePortfolioTableAdapters
                 "UnitsCreated, @UnitsReInvest, @UnitsRedeem, @DollarBonus, @DollarCreated, @Dolla"& _ 
                 "rRedeem, @DollarReinvest, @EqualCreditUnit, @EqualCreditAmt, @ContRedeemUnit, @C"& _ 
                 "ontRedeemAmt, @KeyInDate, @KeyInBy)", New String() {"qFundCode", "qValDate", "SettleDate", "FlagUnitBonus", "FlagUnitOnly", "FlagRedeemUnitOnly", "UnitsBonus", "UnitsCreated", "UnitsReInvest", "UnitsRedeem", "DollarBonus", "DollarCreated", "DollarRedeem", "DollarReinvest", "EqualCreditUnit", "EqualCreditAmt", "ContRedeemUnit", "ContRedeemAmt", "KeyInDate", "KeyInBy"}, New String() {})
-            Me._adapter.UpdateCommand = Global.URServer.dsAccountTableAdapters.AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrnPerfEqual] SET [qFundCode] = @qFundCode, [qVa"& _ 
+            Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE [dbo].[BoAAAUPricingInputTrnPerfEqual] SET [qFundCode] = @qFundCode, [qVa"& _ 
                 "lDate] = @qValDate, [SettleDate] = @SettleDate, [FlagUnitBonus] = @FlagUnitBonus"& _ 
                 ", [FlagUnitOnly] = @FlagUnitOnly, [FlagRedeemUnitOnly] = @FlagRedeemUnitOnly, [U"& _ 
                 "nitsBonus] = @UnitsBonus, [UnitsCreated] = @UnitsCreated, [UnitsReInvest] = @Uni"& _ 
