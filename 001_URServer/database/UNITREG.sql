@@ -1091,7 +1091,7 @@ CREATE TABLE dbo.FundSdf (
     MinAddInvAmt decimal(18, 4) NOT NULL DEFAULT (0),
     InitialOfferPeriod datetime NOT NULL DEFAULT (GETDATE()),
     EndofIOP datetime NOT NULL DEFAULT (GETDATE()),
-    MaturityDate datetime NOT NULL DEFAULT (GETDATE()),
+    MaturityDate datetime NOT NULL DEFAULT ('9999-12-31'),
     FinancialYearEnd datetime NOT NULL DEFAULT (GETDATE()),
     DistributionPolicy nvarchar(50) NOT NULL DEFAULT (''),
     InvestmentPolicy nvarchar(50) NOT NULL DEFAULT (''),
