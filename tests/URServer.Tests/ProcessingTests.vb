@@ -221,44 +221,46 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J66_J67_AnEndOfDayStartOfDayAndMonthEndCycleRunsEveryStep()
-        ' Moved to 30 Dec 2026, clear of other tests' orders pending approval on the seeded date.
+    Public Sub J66_J67_AnEndOfDayMonthEndAndStartOfDayCycleRunsEveryStep()
+        ' Moved to 31 Dec 2026, a month end clear of other tests' orders pending approval on the seeded date.
         Dim seeded = {Sql("SELECT BizDate FROM GlobalSdf"), Sql("SELECT LstBizDate FROM GlobalSdf"), Sql("SELECT EODLock FROM GlobalSdf"), Sql("SELECT CurrSequence FROM GlobalSdf"), Sql("SELECT CurrCloseSequence FROM GlobalSdf")}
-        Sql("UPDATE GlobalSdf SET BizDate = @p0, LstBizDate = @p1, EODLock = 0, CurrSequence = 5, CurrCloseSequence = 1", #12/30/2026#, #12/29/2026#)
-        Sql("INSERT INTO FundSdf (qFundCode, AltFundCode, qCompanyID, UnitRounding, Status, MaturityDate) VALUES ('STP1', 'OPSTP1', 'UR01', 2, 'A', @p0)", #12/31/2026#)
+        Sql("UPDATE GlobalSdf SET BizDate = @p0, LstBizDate = @p1, EODLock = 0, CurrSequence = 5, CurrCloseSequence = 1", #12/31/2026#, #12/30/2026#)
+        Sql("INSERT INTO FundSdf (qFundCode, AltFundCode, qCompanyID, UnitRounding, Status, MaturityDate) VALUES ('STP1', 'OPSTP1', 'UR01', 2, 'A', @p0)", #1/4/2027#)
         Using cn = FendarenCommon.GetConnectionOnePort(), cmd As New SqlCommand("INSERT INTO BoAAAUPricingTrn (qValDate, qFundCode, BuyPrice, SellPrice, ValPrice, HWM, GrossPerfFeePrice) VALUES (@p0, 'OPSTP1', 1.5, 1.4, 1.45, 0, 0); INSERT INTO aaAAAFundSdf (qFundCode) VALUES ('OPSTP1')", cn)
             cn.Open()
-            cmd.Parameters.AddWithValue("@p0", #12/30/2026#)
+            cmd.Parameters.AddWithValue("@p0", #12/31/2026#)
             cmd.ExecuteNonQuery()
         End Using
-        Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, GrossProceed, NetProceed, Status) VALUES ('STP-O', @p0, @p0, 'UP', 'STP1', 'STPA1', 'STPG', 150, 150, 'A')", #12/30/2026#)
+        Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, GrossProceed, NetProceed, Status) VALUES ('STP-O', @p0, @p0, 'UP', 'STP1', 'STPA1', 'STPG', 150, 150, 'A')", #12/31/2026#)
         Dim steps = Service(Of IUtilitiesService)("UtilitiesService")
         Dim msg As String = ""
         Try
-            For Each root In {"EOD", "SOD"}
+            For Each root In {"EOD", "EOM", "SOD"}
                 For Each s In steps.GetProcessSequecebyRootScript(root)
+                    If root = "EOM" Then
+                        Processing().MonthEndExecution(s.qScriptID, s.Sequence, #12/31/2026#, #11/30/2026#, msg)
+                        Continue For
+                    End If
                     Processing().SODEODProcess(root, s.qScriptID, False, msg)
                     If root = "EOD" Then Assert.Equal(s.Sequence Mod 11 + 1, CInt(Sql("SELECT CurrSequence FROM GlobalSdf")))
                 Next
-                Assert.Equal(root = "EOD", CBool(Sql("SELECT EODLock FROM GlobalSdf")))
+                Assert.Equal(root <> "SOD", CBool(Sql("SELECT EODLock FROM GlobalSdf")))
             Next
-            Assert.Equal(1.5, CDbl(Sql("SELECT BuyPrice FROM UnitPricesTrn WHERE qFundCode = 'STP1' AND ValueDate = @p0", #12/30/2026#)))
+            Assert.Equal(1.5, CDbl(Sql("SELECT BuyPrice FROM UnitPricesTrn WHERE qFundCode = 'STP1' AND ValueDate = @p0", #12/31/2026#)))
             ' The batch step posts the approved order at the imported price: 150.00 at 1.50.
             Assert.Equal(100D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'STP-O'")))
-            ' Its 100 units go to OnePortfolio; on the next day the fund matures: a full redemption order awaits approval.
+            ' Its 100 units go to OnePortfolio; on the next working day the fund matures: a full redemption order awaits approval.
             Using cn = FendarenCommon.GetConnectionOnePort(), cmd As New SqlCommand("SELECT UnitsCreated FROM BoAAAUPricingInputTrn WHERE qFundCode = 'OPSTP1'", cn)
                 cn.Open()
                 Assert.Equal(100D, CDec(cmd.ExecuteScalar()))
             End Using
             Assert.Equal("N", Sql("SELECT Status FROM UnitOrder WHERE qOrderID = 'MSTP1STPA1' AND qTrnCode = 'UR'"))
-            Assert.Equal(#12/31/2026#, CDate(Sql("SELECT BizDate FROM GlobalSdf")))
-            Assert.Equal(5, CInt(Sql("SELECT CurrSequence FROM GlobalSdf")))
-            For Each s In steps.GetProcessSequecebyRootScript("EOM")
-                Processing().MonthEndExecution(s.qScriptID, s.Sequence, #12/31/2026#, #11/30/2026#, msg)
-            Next
             ' EomPP is no month-end step: the close sequence stops after EomUpdateClosingDate.
             Assert.Equal(9, CInt(Sql("SELECT CurrCloseSequence FROM GlobalSdf")))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM ClosingDateHst WHERE ClosingDate = @p0", #12/31/2026#)))
+            ' New Year's Day and the weekend are skipped.
+            Assert.Equal(#1/4/2027#, CDate(Sql("SELECT BizDate FROM GlobalSdf")))
+            Assert.Equal(5, CInt(Sql("SELECT CurrSequence FROM GlobalSdf")))
         Finally
             Sql("UPDATE GlobalSdf SET BizDate = @p0, LstBizDate = @p1, EODLock = @p2, CurrSequence = @p3, CurrCloseSequence = @p4", seeded)
             Sql("DELETE FROM ClosingDateHst WHERE ClosingDate = @p0", #12/31/2026#)
