@@ -2,7 +2,9 @@
 # Puts the service certificate "FendarenCA" (self-signed, with its private key) into Mono's LocalMachine My store,
 # where FendarenURServer looks it up by subject name. Does nothing when it is already there.
 set -euo pipefail
-if certmgr -list -c -m My 2>/dev/null | grep -q "CN=FendarenCA"; then exit 0; fi
+# The list is read whole first: grep -q closing the pipe early would fail the pipeline (pipefail) and add another copy.
+listed=$(certmgr -list -c -m My 2>/dev/null || true)
+if grep -q "CN=FendarenCA" <<<"$listed"; then exit 0; fi
 dir=$(mktemp -d)
 trap 'rm -rf "$dir"' EXIT
 openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=FendarenCA" \
