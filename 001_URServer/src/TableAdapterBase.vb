@@ -12,6 +12,8 @@ Public MustInherit Class TableAdapterBase
 
     Protected _commandCollection() As Global.System.Data.SqlClient.SqlCommand
 
+    Public Property ClearBeforeFill() As Boolean = True
+
     Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
         Get
             If (Me._adapter Is Nothing) Then

@@ -422,22 +422,6 @@ Namespace dsGeneralSDFTableAdapters
     Partial Public Class CampaignSdfTableAdapter
         Inherits Global.URServer.TableAdapterBase
         
-        Private _clearBeforeFill As Boolean
-        
-        Public Sub New()
-            MyBase.New
-            Me.ClearBeforeFill = true
-        End Sub
-        
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-        
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO [dbo].[CampaignSdf] ([qCampaignCode], [CampaignDesc], [qFundCode], ["& _ 

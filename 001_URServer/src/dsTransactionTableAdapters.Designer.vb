@@ -2048,22 +2048,6 @@ Namespace dsTransactionTableAdapters
     Partial Public Class pGetCrCnSumbyValueDateTableAdapter
         Inherits Global.URServer.TableAdapterBase
         
-        Private _clearBeforeFill As Boolean
-        
-        Public Sub New()
-            MyBase.New
-            Me.ClearBeforeFill = true
-        End Sub
-        
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-        
         Protected Overrides Sub InitAdapter()
             Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
