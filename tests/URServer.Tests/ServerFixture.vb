@@ -56,7 +56,10 @@ Public Class ServerFixture
         Dim deadline = DateTime.Now.AddSeconds(60)
         Do Until ready()
             If p.HasExited OrElse DateTime.Now > deadline Then
-                Dispose()
+                Try
+                    Dispose()
+                Catch ex As InvalidOperationException
+                End Try
                 Throw New InvalidOperationException(name & " did not start: " & Log.ToString())
             End If
             Threading.Thread.Sleep(200)
@@ -90,9 +93,12 @@ Public Class ServerFixture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         SqlConnection.ClearAllPools()
+        ' J01: Enter stops the server (StopService) and the program ends.
+        Dim stopped As Boolean = True
         If Server IsNot Nothing AndAlso Not Server.HasExited Then
             Server.StandardInput.WriteLine()
-            If Not Server.WaitForExit(10000) Then Server.Kill()
+            stopped = Server.WaitForExit(10000)
+            If Not stopped Then Server.Kill()
         End If
         For Each p In StandIns
             If Not p.HasExited Then p.Kill() : p.WaitForExit(5000)
@@ -101,6 +107,7 @@ Public Class ServerFixture
             Directory.Delete(DataDir, True)
         Catch ex As IOException
         End Try
+        If Not stopped Then Throw New InvalidOperationException("URServer did not stop on Enter")
     End Sub
 End Class
 

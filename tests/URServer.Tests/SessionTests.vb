@@ -52,7 +52,7 @@ Public Class SessionTests
     End Function
 
     <Fact>
-    Public Sub J01_EveryServiceAddressAnswersAndStopServiceClosesThem()
+    Public Sub J01_EveryServiceAddressAnswers()
         Assert.NotNull(Service(Of IAccountService)("AccountService").GetSwitchGroup())
         Assert.Equal(0, Service(Of IAgentService)("AgentService").GetAgentbyAgentCode("HOST0").Count)
         Assert.True(Service(Of IUtilitiesService)("UtilitiesService").GlobalData().Count > 0)
@@ -64,14 +64,6 @@ Public Class SessionTests
         Assert.Equal(Date.Today, Basic(Of ISecurityService)("SecurityService").GetServerTime().Date)
         Assert.Equal("You entered: 1", Basic(Of IService1)("Service1").GetData(1))
 
-        ' A second instance in this process, on its own port (its settings class is Friend: set through the base class).
-        Dim settings = CType(GetType(FendarenURServer).Assembly.GetType("URServer.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
-        settings("URBaseWebServiceAddress") = "http://127.0.0.1:8096/URServer"
-        Dim server As New FendarenURServer
-        server.Run(False)
-        Assert.True(ServerFixture.PortAnswers(8096))
-        server.StopService()
-        Assert.False(ServerFixture.PortAnswers(8096))
     End Sub
 
     <Fact>
