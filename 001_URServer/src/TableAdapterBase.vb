@@ -67,6 +67,29 @@ Public MustInherit Class TableAdapterBase
         Me._connection.ConnectionString = Global.URServer.My.MySettings.Default.UNITREGConnectionString
     End Sub
 
+    ''' <summary>Runs one of the adapter's commands, opening its connection for the call when it is closed.</summary>
+    Protected Shared Function ExecuteNonQuery(ByVal command As Global.System.Data.SqlClient.SqlCommand) As Integer
+        Return OnConnection(command, Function() command.ExecuteNonQuery())
+    End Function
+
+    Protected Shared Function ExecuteScalar(ByVal command As Global.System.Data.SqlClient.SqlCommand) As Object
+        Return OnConnection(command, Function() command.ExecuteScalar())
+    End Function
+
+    Private Shared Function OnConnection(Of T)(ByVal command As Global.System.Data.SqlClient.SqlCommand, ByVal execute As Global.System.Func(Of T)) As T
+        Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
+        If ((command.Connection.State And Global.System.Data.ConnectionState.Open) <> Global.System.Data.ConnectionState.Open) Then
+            command.Connection.Open()
+        End If
+        Try
+            Return execute()
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                command.Connection.Close()
+            End If
+        End Try
+    End Function
+
     Protected Overridable Sub InitCommandCollection()
         Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(-1) {}
     End Sub

@@ -52,19 +52,7 @@ Namespace dsAgentTableAdapters
         Public Overloads Overridable Function DeleteByAgentCode(ByVal qAgentCode As String) As Integer
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(1)
             command.Parameters(0).Value = If((qAgentCode Is Nothing), CType(Global.System.DBNull.Value,Object), qAgentCode)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -224,19 +212,7 @@ Namespace dsAgentTableAdapters
         Public Overloads Overridable Function pDeleteAgentComCategorybyqAgentComCategory(ByVal qAgentComCategory As String) As Integer
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(1)
             command.Parameters(0).Value = If((qAgentComCategory Is Nothing), CType(Global.System.DBNull.Value,Object), qAgentComCategory)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -1127,19 +1103,7 @@ Namespace dsAgentTableAdapters
         Public Overloads Overridable Function GetLastCloseDate(ByVal ValDate As Date) As Global.System.Nullable(Of Date)
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(0)
             command.Parameters(0).Value = CType(ValDate,Date)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Object
-            Try
-                returnValue = command.ExecuteScalar
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Object = ExecuteScalar(command)
             If ((returnValue Is Nothing) _
                         OrElse (returnValue.GetType Is GetType(Global.System.DBNull))) Then
                 Return New Global.System.Nullable(Of Date)()
@@ -1153,19 +1117,7 @@ Namespace dsAgentTableAdapters
             command.Parameters(0).Value = CType(HistDate,Date)
             command.Parameters(1).Value = If((AgentComCategory Is Nothing), CType(Global.System.DBNull.Value,Object), AgentComCategory)
             command.Parameters(2).Value = If((User Is Nothing), CType(Global.System.DBNull.Value,Object), User)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -1176,19 +1128,7 @@ Namespace dsAgentTableAdapters
             command.Parameters(2).Value = If((AgentCode Is Nothing), CType(Global.System.DBNull.Value,Object), AgentCode)
             command.Parameters(3).Value = If((FundCode Is Nothing), CType(Global.System.DBNull.Value,Object), FundCode)
             command.Parameters(4).Value = If((AccountCode Is Nothing), CType(Global.System.DBNull.Value,Object), AccountCode)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -1197,19 +1137,7 @@ Namespace dsAgentTableAdapters
             command.Parameters(0).Value = CType(CloseDate,Date)
             command.Parameters(1).Value = CType(LastCloseDate,Date)
             command.Parameters(2).Value = If((AgentCode Is Nothing), CType(Global.System.DBNull.Value,Object), AgentCode)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -1220,19 +1148,7 @@ Namespace dsAgentTableAdapters
             command.Parameters(2).Value = If((AgentCode Is Nothing), CType(Global.System.DBNull.Value,Object), AgentCode)
             command.Parameters(3).Value = If((FundCode Is Nothing), CType(Global.System.DBNull.Value,Object), FundCode)
             command.Parameters(4).Value = If((AccountCode Is Nothing), CType(Global.System.DBNull.Value,Object), AccountCode)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -1242,19 +1158,7 @@ Namespace dsAgentTableAdapters
             command.Parameters(1).Value = CType(LastCloseDate,Date)
             command.Parameters(2).Value = If((AgentCode Is Nothing), CType(Global.System.DBNull.Value,Object), AgentCode)
             command.Parameters(3).Value = If((User Is Nothing), CType(Global.System.DBNull.Value,Object), User)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -1266,19 +1170,7 @@ Namespace dsAgentTableAdapters
             command.Parameters(3).Value = CType(Amount,Decimal)
             command.Parameters(4).Value = If((PaymentRef Is Nothing), CType(Global.System.DBNull.Value,Object), PaymentRef)
             command.Parameters(5).Value = If((User Is Nothing), CType(Global.System.DBNull.Value,Object), User)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -1287,19 +1179,7 @@ Namespace dsAgentTableAdapters
             command.Parameters(0).Value = CType(qPaymentID,Integer)
             command.Parameters(1).Value = CType(RevDate,Date)
             command.Parameters(2).Value = If((User Is Nothing), CType(Global.System.DBNull.Value,Object), User)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 
@@ -1308,19 +1188,7 @@ Namespace dsAgentTableAdapters
             command.Parameters(0).Value = If((PaymentRef Is Nothing), CType(Global.System.DBNull.Value,Object), PaymentRef)
             command.Parameters(1).Value = If((User Is Nothing), CType(Global.System.DBNull.Value,Object), User)
             command.Parameters(2).Value = CType(qPaymentID,Integer)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
 

@@ -210,19 +210,7 @@ Namespace dsGeneralSDFTableAdapters
                 command.Parameters(2).Value = CType(UploadBy,String)
             End If
             command.Parameters(3).Value = CType(UploadDate,Date)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try 
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
     End Class
@@ -961,19 +949,7 @@ Namespace dsGeneralSDFTableAdapters
             Else
                 command.Parameters(2).Value = CType(MsgId,String)
             End If
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try 
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         

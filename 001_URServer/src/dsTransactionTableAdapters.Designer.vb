@@ -213,19 +213,7 @@ Namespace dsTransactionTableAdapters
             command.Parameters(3).Value = If(qTrnCode Is Nothing, CType(Global.System.DBNull.Value, Object), qTrnCode)
             command.Parameters(4).Value = If(qCompanyID Is Nothing, CType(Global.System.DBNull.Value, Object), qCompanyID)
             command.Parameters(5).Value = CType(Actual,Integer)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Object
-            Try
-                returnValue = command.ExecuteScalar
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Object = ExecuteScalar(command)
             If ((returnValue Is Nothing) _
                         OrElse (returnValue.GetType Is GetType(Global.System.DBNull))) Then
                 Return Nothing
@@ -238,19 +226,7 @@ Namespace dsTransactionTableAdapters
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(9)
             command.Parameters(0).Value = If(qAccountCode Is Nothing, CType(Global.System.DBNull.Value, Object), qAccountCode)
             command.Parameters(1).Value = CType(AccDate,Date)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Object
-            Try
-                returnValue = command.ExecuteScalar
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Object = ExecuteScalar(command)
             If ((returnValue Is Nothing) _
                         OrElse (returnValue.GetType Is GetType(Global.System.DBNull))) Then
                 Return Nothing
@@ -950,19 +926,7 @@ Namespace dsTransactionTableAdapters
         Public Overloads Overridable Function DeleteUnitPricesTrnbyValuedate(ByVal ValueDate As Date) As Integer
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(2)
             command.Parameters(0).Value = CType(ValueDate,Date)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         
@@ -970,19 +934,7 @@ Namespace dsTransactionTableAdapters
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(3)
             command.Parameters(0).Value = CType(FromDate,Date)
             command.Parameters(1).Value = CType(ToDate,Date)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         
@@ -1500,19 +1452,7 @@ Namespace dsTransactionTableAdapters
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(0)
             command.Parameters(0).Value = If(qEventID Is Nothing, CType(Global.System.DBNull.Value, Object), qEventID)
             command.Parameters(1).Value = If(UserName Is Nothing, CType(Global.System.DBNull.Value, Object), UserName)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         
@@ -1547,19 +1487,7 @@ Namespace dsTransactionTableAdapters
             command.Parameters(1).Value = If(qFundCode Is Nothing, CType(Global.System.DBNull.Value, Object), qFundCode)
             command.Parameters(2).Value = CType(ExDate,Date)
             command.Parameters(3).Value = If(UserName Is Nothing, CType(Global.System.DBNull.Value, Object), UserName)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         
@@ -1749,19 +1677,7 @@ Namespace dsTransactionTableAdapters
             command.Parameters(1).Value = If(qAccountCode Is Nothing, CType(Global.System.DBNull.Value, Object), qAccountCode)
             command.Parameters(2).Value = If(qAgentCode Is Nothing, CType(Global.System.DBNull.Value, Object), qAgentCode)
             command.Parameters(3).Value = CType(AccDate,Date)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         
@@ -1796,19 +1712,7 @@ Namespace dsTransactionTableAdapters
             command.Parameters(1).Value = If(qFundCode Is Nothing, CType(Global.System.DBNull.Value, Object), qFundCode)
             command.Parameters(2).Value = If(qAccountCode Is Nothing, CType(Global.System.DBNull.Value, Object), qAccountCode)
             command.Parameters(3).Value = If(qAgentCode Is Nothing, CType(Global.System.DBNull.Value, Object), qAgentCode)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         
@@ -2327,19 +2231,7 @@ Namespace dsTransactionTableAdapters
             command.Parameters(3).Value = If(qMasterID Is Nothing, CType(Global.System.DBNull.Value, Object), qMasterID)
             command.Parameters(4).Value = CType(TranPrice,Double)
             command.Parameters(5).Value = CType(Units,Double)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open) _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Object
-            Try
-                returnValue = command.ExecuteScalar
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Object = ExecuteScalar(command)
             If ((returnValue Is Nothing) _
                         OrElse (returnValue.GetType Is GetType(Global.System.DBNull))) Then
                 Return Nothing

@@ -54,18 +54,7 @@ Namespace DSOnePortfolioTableAdapters
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(1)
             command.Parameters(0).Value = CType(ValueDate,Date)
             command.Parameters(1).Value = CType(FundCode,String)
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Try 
-                Return command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Return ExecuteNonQuery(command)
         End Function
         
         Public Overloads Overridable Function GetDataByFundNDate(ByVal FundCode As String, ByVal ValueDate As Date) As DSOnePortfolio.BoAAAUPricingInputTrnDataTable
@@ -143,19 +132,7 @@ Namespace DSOnePortfolioTableAdapters
             Else
                 command.Parameters(1).Value = CType(FundCode,String)
             End If
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try 
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         
@@ -240,19 +217,7 @@ Namespace DSOnePortfolioTableAdapters
             Else
                 command.Parameters(1).Value = CType(FundCode,String)
             End If
-            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
-            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
-                        <> Global.System.Data.ConnectionState.Open) Then
-                command.Connection.Open
-            End If
-            Dim returnValue As Integer
-            Try 
-                returnValue = command.ExecuteNonQuery
-            Finally
-                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
-                    command.Connection.Close
-                End If
-            End Try
+            Dim returnValue As Integer = ExecuteNonQuery(command)
             Return returnValue
         End Function
         
