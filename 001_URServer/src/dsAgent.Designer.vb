@@ -945,6 +945,12 @@ Partial Public Class dsAgent
 
         Private columnLastKeyInDate As Global.System.Data.DataColumn
 
+        Private columnUpfrontRate As Global.System.Data.DataColumn
+
+        Private columnRedeemRate As Global.System.Data.DataColumn
+
+        Private columnChargeCode As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New
             Me.TableName = "CommChartSdf"
@@ -988,6 +994,9 @@ Partial Public Class dsAgent
             Me.columnCommRate = MyBase.Columns("CommRate")
             Me.columnLastKeyInBy = MyBase.Columns("LastKeyInBy")
             Me.columnLastKeyInDate = MyBase.Columns("LastKeyInDate")
+            Me.columnUpfrontRate = MyBase.Columns("UpfrontRate")
+            Me.columnRedeemRate = MyBase.Columns("RedeemRate")
+            Me.columnChargeCode = MyBase.Columns("ChargeCode")
         End Sub
 
         Private Sub InitClass()
@@ -1003,6 +1012,12 @@ Partial Public Class dsAgent
             MyBase.Columns.Add(Me.columnLastKeyInBy)
             Me.columnLastKeyInDate = New Global.System.Data.DataColumn("LastKeyInDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastKeyInDate)
+            Me.columnUpfrontRate = New Global.System.Data.DataColumn("UpfrontRate", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnUpfrontRate)
+            Me.columnRedeemRate = New Global.System.Data.DataColumn("RedeemRate", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRedeemRate)
+            Me.columnChargeCode = New Global.System.Data.DataColumn("ChargeCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnChargeCode)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnqFundComCategory, Me.columnqAgentComCategory, Me.columnAccountCAT}, true))
             Me.columnqFundComCategory.AllowDBNull = false
             Me.columnqFundComCategory.MaxLength = 15
@@ -1012,6 +1027,13 @@ Partial Public Class dsAgent
             Me.columnAccountCAT.MaxLength = 8
             Me.columnCommRate.AllowDBNull = false
             Me.columnLastKeyInBy.MaxLength = 50
+            Me.columnUpfrontRate.AllowDBNull = false
+            Me.columnUpfrontRate.DefaultValue = CType(0R,Double)
+            Me.columnRedeemRate.AllowDBNull = false
+            Me.columnRedeemRate.DefaultValue = CType(0R,Double)
+            Me.columnChargeCode.AllowDBNull = false
+            Me.columnChargeCode.DefaultValue = CType("",String)
+            Me.columnChargeCode.MaxLength = 20
         End Sub
 
         Public Function NewCommChartSdfRow() As CommChartSdfRow

@@ -317,12 +317,12 @@ Namespace dsAgentTableAdapters
             Me._adapter.DeleteCommand = AdapterCommand.Create(Me.Connection, "DELETE FROM CommChartSdf WHERE qFundComCategory = @Original_qFundComCategory AND " & _
                 "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT", New String() {}, New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT"})
             Me._adapter.InsertCommand = AdapterCommand.Create(Me.Connection, "INSERT INTO CommChartSdf (qFundComCategory, qAgentComCategory, AccountCAT, CommRate, LastKeyInBy, " & _
-                "LastKeyInDate) VALUES (@qFundComCategory, @qAgentComCategory, @AccountCAT, @CommRate, " & _
-                "@LastKeyInBy, @LastKeyInDate)", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate"}, New String() {})
+                "LastKeyInDate, UpfrontRate, RedeemRate, ChargeCode) VALUES (@qFundComCategory, @qAgentComCategory, @AccountCAT, @CommRate, " & _
+                "@LastKeyInBy, @LastKeyInDate, @UpfrontRate, @RedeemRate, @ChargeCode)", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate", "UpfrontRate", "RedeemRate", "ChargeCode"}, New String() {})
             Me._adapter.UpdateCommand = AdapterCommand.Create(Me.Connection, "UPDATE CommChartSdf SET qFundComCategory = @qFundComCategory, qAgentComCategory = " & _
                 "@qAgentComCategory, AccountCAT = @AccountCAT, CommRate = @CommRate, LastKeyInBy = @LastKeyInBy, " & _
-                "LastKeyInDate = @LastKeyInDate WHERE qFundComCategory = @Original_qFundComCategory AND " & _
-                "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate"}, New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT"})
+                "LastKeyInDate = @LastKeyInDate, UpfrontRate = @UpfrontRate, RedeemRate = @RedeemRate, ChargeCode = @ChargeCode WHERE qFundComCategory = @Original_qFundComCategory AND " & _
+                "qAgentComCategory = @Original_qAgentComCategory AND AccountCAT = @Original_AccountCAT", New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT", "CommRate", "LastKeyInBy", "LastKeyInDate", "UpfrontRate", "RedeemRate", "ChargeCode"}, New String() {"qFundComCategory", "qAgentComCategory", "AccountCAT"})
         End Sub
 
         Protected Overrides Sub InitCommandCollection()

@@ -85,8 +85,9 @@ Public Class GeneralTests
         Exec("INSERT INTO FundSdf (qFundCode, FundName, qFundComCategory, MinInitInvAmt) VALUES ('GENF2', 'Gen fund', 'GF', 1000);
               INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, qAgentComCategory) VALUES ('GENA2', 'Gen agent', 'X', 'X', 'X', 'GA');
               INSERT INTO AccountSdf (qAccountCode, qClientCode, AccountCAT) VALUES ('GENACC2', 'GENC0', 'GCAT');
-              INSERT INTO CommChartSdf (qFundComCategory, qAgentComCategory, AccountCAT, UpfrontRate, RedeemRate, ChargeCode) VALUES ('GF', 'GA', 'GCAT', 0.05, 0.01, 'GENCC');
               INSERT INTO CampaignSdf (qCampaignCode, qFundCode, qAgentCode, StartDate, EndDate, CampaignUpfrontRate, CampaignCommRate) VALUES ('GENCMP2', 'GENF2', 'GENA2', '2026-01-01', '2026-12-31', 0.01, 0.005)")
+        ' The chart row's rates and charge code are saved through the agent service (J27).
+        Service(Of IAgentService)("AgentService").UpdateCommChart(Rows(New dsAgent.CommChartSdfDataTable, {"GF", "GA", "GCAT", 0.0, "t", Nothing, 0.05, 0.01, "GENCC"}))
         Dim quote = svc.GetUnitOrderChargesDetails("GENF2", "GENA2", 10000, "", "GENCMP2", "GENACC2", "B", 0, False)(0)
         Assert.Equal({500.0, 0.05, 200.0, 0.02, -100.0, 50.0}, {"UpFrontAmount", "UpfrontRate", "CommAmount", "CommRate", "CpgUpFrontAmt", "CpgCommAmt"}.Select(Function(c) CDbl(quote(c))))
         Assert.Equal("GENCC", quote("ChargeCode"))
