@@ -2593,7 +2593,8 @@ END
 GO
 
 -- Units and amounts created, redeemed and reinvested per fund, value date and settle date, with
--- the equalisation amounts of the value date, for the upload to OnePortfolio.
+-- the equalisation amounts of the value date, for the upload to OnePortfolio; and a zero row for a distribution reset
+-- to "N" whose reinvestment date has no transaction left, so that the upload takes its reinvestment back.
 CREATE PROCEDURE dbo.pGetCrCnSumbyValueDate @StartDate datetime, @EndDate datetime, @FundUniverse nvarchar(50), @qFundCode nvarchar(15)
 AS
 BEGIN
@@ -2616,7 +2617,13 @@ BEGIN
     FROM dbo.UnitTrn u JOIN dbo.FundSdf f ON f.qFundCode = u.qFundCode
     WHERE u.ValueDate BETWEEN @StartDate AND @EndDate AND u.qFundCode LIKE @qFundCode AND ISNULL(f.FundUniverse, N'') LIKE @FundUniverse
     GROUP BY u.qFundCode, f.AltFundCode, u.ValueDate, u.PayDate
-    ORDER BY u.qFundCode, u.ValueDate, u.PayDate
+    UNION ALL
+    SELECT DISTINCT e.qFundCode, f.AltFundCode, e.ReInvestDate, e.ReInvestDate, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0
+    FROM dbo.IncomeDistributionEvent e JOIN dbo.FundSdf f ON f.qFundCode = e.qFundCode
+    WHERE e.Status = 'N' AND e.StatusDesc = 'Reset' AND e.ReInvestDate BETWEEN @StartDate AND @EndDate AND e.qFundCode LIKE @qFundCode
+        AND ISNULL(f.FundUniverse, N'') LIKE @FundUniverse
+        AND NOT EXISTS (SELECT 1 FROM dbo.UnitTrn x WHERE x.qFundCode = e.qFundCode AND x.ValueDate = e.ReInvestDate)
+    ORDER BY 1, 3, 4
 END
 GO
 

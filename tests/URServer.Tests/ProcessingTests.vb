@@ -75,21 +75,40 @@ Public Class ProcessingTests
     <Fact>
     Public Sub J62_GenerateReinvestCancelAndReset()
         Trn("PRG-1", "PRG1", "PRGA1", #1/5/2026#, 100)
+        Sql("INSERT INTO FundSdf (qFundCode, AltFundCode, qCompanyID) VALUES ('PRG1', 'OPPRG1', 'UR01')")
         Sql("INSERT INTO IncomeDistributionEvent (qEventID, qFundCode, ExDate, EntitlementDate, ReInvestDate, DistributionPerUnit, NewUnitPrice, Status) VALUES ('PRGE1', 'PRG1', @p0, @p0, @p1, 0.1, 0.5, 'N'), ('PRGE2', 'PRG1', @p0, @p0, @p1, 0.1, 0.5, 'N')", #1/31/2026#, #2/2/2026#)
-        Dim msg As String = ""
-        Processing().GenerateIncomeDistribution("PRGE1", msg, "INCDIST")
-        Assert.Equal("PRGE1 - Distribution Generated", msg)
-        msg = ""
-        Processing().GenerateIncomeDistribution("PRGE1|PRGE1", msg, "INCDIST")
-        Assert.Equal("PRGE1 - Reinvested;PRGE1 - already Processed!", msg)
-        ' 100 units x 0.1 reinvested at 0.5 = 20 units.
-        Assert.Equal(20D, CDec(Sql("SELECT SUM(TranUnits) FROM UnitTrn WHERE qEventID = 'PRGE1' AND qTrnCode = 'DR'")))
-        Dim client = Transactions()
-        client.CancelIncomeDistEvent("PRGE2|PRGE1", msg)
-        Assert.Equal("PRGE1 - Status must be N!;PRGE2 - Cancelled!", msg)
-        client.ResetIncomeDistribution("PRGE1", "PRG1", #1/31/2026#, msg)
-        Assert.Equal("N", client.GetIncomeDistEventbyID("PRGE1")(0).Status)
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM UnitTrn WHERE qEventID = 'PRGE1'")))
+        Dim OnePort = Function(text As String)
+                          Using cn = FendarenCommon.GetConnectionOnePort(), cmd As New SqlCommand(text, cn)
+                              cn.Open()
+                              Return cmd.ExecuteScalar()
+                          End Using
+                      End Function
+        OnePort("INSERT INTO aaAAAFundSdf (qFundCode) VALUES ('OPPRG1')")
+        Sql("UPDATE _Setting SET S_Value = 'True' WHERE S_Name = 'AutoOPReInvIntegration'")
+        Try
+            Dim msg As String = ""
+            Processing().GenerateIncomeDistribution("PRGE1", msg, "INCDIST")
+            Assert.Equal("PRGE1 - Distribution Generated", msg)
+            msg = ""
+            Processing().GenerateIncomeDistribution("PRGE1|PRGE1", msg, "INCDIST")
+            Assert.StartsWith("PRGE1 - Reinvested;", msg)
+            Assert.EndsWith(";PRGE1 - already Processed!", msg)
+            ' 100 units x 0.1 reinvested at 0.5 = 20 units, sent to OnePortfolio under the fund's alternative code.
+            Assert.Equal(20D, CDec(Sql("SELECT SUM(TranUnits) FROM UnitTrn WHERE qEventID = 'PRGE1' AND qTrnCode = 'DR'")))
+            Const reinvested = "SELECT UnitsReInvest FROM BoAAAUPricingInputTrn WHERE qFundCode = 'OPPRG1' AND qValDate = '2026-02-02'"
+            Assert.Equal(20D, CDec(OnePort(reinvested)))
+            Dim client = Transactions()
+            msg = ""
+            client.CancelIncomeDistEvent("PRGE2|PRGE1", msg)
+            Assert.Equal("PRGE1 - Status must be N!;PRGE2 - Cancelled!", msg)
+            client.ResetIncomeDistribution("PRGE1", "PRG1", #1/31/2026#, msg)
+            Assert.Equal("N", client.GetIncomeDistEventbyID("PRGE1")(0).Status)
+            Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM UnitTrn WHERE qEventID = 'PRGE1'")))
+            ' The reset takes the reinvestment back out of OnePortfolio.
+            Assert.Equal(0D, CDec(OnePort(reinvested)))
+        Finally
+            Sql("UPDATE _Setting SET S_Value = 'False' WHERE S_Name = 'AutoOPReInvIntegration'")
+        End Try
     End Sub
 
     <Fact>
