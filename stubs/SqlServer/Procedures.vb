@@ -121,7 +121,9 @@ Public Class Session
         c.CommandTimeout = 10
         For Each n In tr.UsedVars
             If Not vars.ContainsKey(n) Then Throw New SqlError(137, "Must declare the scalar variable """ & n & """.")
-            c.Parameters.Add(New SqliteParameter(n, ToSqlite(vars(n).Value)))
+            Dim v = vars(n).Value ' a whole value of a decimal or float variable stays real, as the columns do
+            If TypeOf v Is Long AndAlso "df".IndexOf(vars(n).Type.Kind) >= 0 Then v = CDbl(v)
+            c.Parameters.Add(New SqliteParameter(n, ToSqlite(v)))
         Next
         Return c
     End Function

@@ -551,6 +551,8 @@ Public Class Translator
                 cons.Add(s) : Continue For
             End If
             Dim p = a + 2, typ = If(a + 1 < b, t(a + 1).Text, "")
+            ' "decimal real(18,4)": REAL affinity, so whole values stay real and "/" divides as on SQL Server
+            If a + 1 < b AndAlso t(a + 1).IsW("decimal", "numeric", "money", "smallmoney") Then typ &= " real"
             If p < b AndAlso t(p).IsP("(") Then
                 Dim c = Match(t, p)
                 typ &= "(" & Regex.Replace(Raw(t, p + 1, c), "max", "-1", RegexOptions.IgnoreCase) & ")"

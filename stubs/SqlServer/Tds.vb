@@ -12,6 +12,7 @@ Public Class ColType
         Dim s = decl.Trim().ToLowerInvariant(), args As String() = {}
         Dim p = s.IndexOf("("c)
         If p >= 0 Then args = s.Substring(p + 1).TrimEnd(")"c).Split(","c) : s = s.Substring(0, p).Trim()
+        If s.EndsWith(" real") Then s = s.Substring(0, s.Length - 5) ' "decimal real": see Translator.CreateTable
         Dim c As New ColType
         Select Case s
             Case "int", "integer" : c.Kind = "i"c : c.Size = 4

@@ -208,15 +208,15 @@ Public Class ProcessingTests
     <Fact>
     Public Sub J65_RollCostAveragesTheOutgoingUnitsAndHoldingsAreRebuilt()
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, RedeemMethod) VALUES ('PRF1', 'UR01', 1)")
-        Trn("PRF-1", "PRF1", "PRFA1", #1/5/2026#, 100, 100)
-        Trn("PRF-2", "PRF1", "PRFA1", #1/6/2026#, 100, 300)
-        Trn("PRF-3", "PRF1", "PRFA1", #1/7/2026#, -50, 0, "UR", True)
+        Trn("PRF-1", "PRF1", "PRFA1", #1/5/2026#, 200, 250)
+        Trn("PRF-2", "PRF1", "PRFA1", #1/6/2026#, 300, 450)
+        Trn("PRF-3", "PRF1", "PRFA1", #1/7/2026#, -100, 0, "UR", True)
         Processing().RollTransactionCost("PRF1", "PRFA1", "PRCG", #1/1/2026#)
-        ' 400.00 for 200 units: 50 units leave at 2.00 each.
-        Assert.Equal(-100D, CDec(Sql("SELECT TransCost FROM UnitTrn WHERE qTranID = 'PRF-3'")))
-        Assert.Equal(150D, CDec(Sql("SELECT CumUnits FROM UnitTrn WHERE qTranID = 'PRF-3'")))
+        ' 700.00 for 500 units (whole sums): 100 units leave at 1.40 each.
+        Assert.Equal(-140D, CDec(Sql("SELECT TransCost FROM UnitTrn WHERE qTranID = 'PRF-3'")))
+        Assert.Equal(400D, CDec(Sql("SELECT CumUnits FROM UnitTrn WHERE qTranID = 'PRF-3'")))
         Processing().AccountByFundProcess(#1/31/2026#, "PRF1", "PRFA1", "PRCG", 1)
-        Assert.Equal(150D, CDec(Sql("SELECT Units FROM AccountByFundHst WHERE qFundCode = 'PRF1'")))
+        Assert.Equal({400D, 560D}, {"Units", "Value"}.Select(Function(c) CDec(Sql("SELECT " & c & " FROM AccountByFundHst WHERE qFundCode = 'PRF1'"))))
     End Sub
 
     <Fact>
