@@ -1570,55 +1570,52 @@ BEGIN
 END
 GO
 
--- Plain form without dynamic SQL: code/description rows of @TableName, for the tables of this section listed
--- here; only the row whose code is @Key when @Key is given. The column list, @Option, criteria, order and filter are not applied.
+-- Code/description rows of any table: the column list's first column as Code and its second as Description; only
+-- the row whose code is @Key when @Key is given; @Criteria and @FilterBy added as conditions when given; ordered by
+-- @OrderBy when given, else by the code. @Option is not applied.
 CREATE PROCEDURE dbo.sp_ComponentDefaultLookUp @ColumnsList nvarchar(max) = NULL, @TableName nvarchar(100), @Option int = 0,
     @Key nvarchar(100) = NULL, @Criteria nvarchar(max) = NULL, @OrderBy nvarchar(200) = NULL, @FilterBy nvarchar(200) = NULL
 AS
 BEGIN
     SET NOCOUNT ON
-    SELECT qCompanyID AS Code, CompanyName AS Description FROM dbo.aaAAACompanySdf WHERE @TableName = 'aaAAACompanySdf' AND qCompanyID = ISNULL(@Key, qCompanyID)
-    UNION ALL SELECT qRole, Title FROM dbo.Role WHERE @TableName = 'Role' AND qRole = ISNULL(@Key, qRole)
-    UNION ALL SELECT qPermission, CtrlDesc FROM dbo.Permission WHERE @TableName = 'Permission' AND qPermission = ISNULL(@Key, qPermission)
-    UNION ALL SELECT qUserID, CONCAT(FirstName, ' ', LastName) FROM dbo._Users WHERE @TableName = '_Users' AND qUserID = ISNULL(@Key, qUserID)
-    UNION ALL SELECT S_Type, S_TypeDesc FROM dbo._SettingCategory WHERE @TableName = '_SettingCategory' AND S_Type = ISNULL(@Key, S_Type)
-    UNION ALL SELECT qScriptID, ScriptDesc FROM dbo.ProcessSequenceSdf WHERE @TableName = 'ProcessSequenceSdf' AND qScriptID = ISNULL(@Key, qScriptID)
-    ORDER BY Code
+    DECLARE @Code nvarchar(max) = LTRIM(RTRIM(LEFT(@ColumnsList, CHARINDEX(',', @ColumnsList + ',') - 1)))
+    DECLARE @Rest nvarchar(max) = SUBSTRING(@ColumnsList + ',', CHARINDEX(',', @ColumnsList + ',') + 1, 4000)
+    DECLARE @sql nvarchar(max) = 'SELECT ' + @Code + ' AS Code, ' + LTRIM(RTRIM(LEFT(@Rest, CHARINDEX(',', @Rest + ',') - 1))) + ' AS Description FROM '
+        + QUOTENAME(@TableName) + ' WHERE 1 = 1'
+        + CASE WHEN ISNULL(@Key, '') = '' THEN '' ELSE ' AND ' + @Code + ' = @Key' END
+        + CASE WHEN ISNULL(@Criteria, '') = '' THEN '' ELSE ' AND (' + @Criteria + ')' END
+        + CASE WHEN ISNULL(@FilterBy, '') = '' THEN '' ELSE ' AND (' + @FilterBy + ')' END
+        + ' ORDER BY ' + ISNULL(NULLIF(@OrderBy, ''), 'Code')
+    EXEC sp_executesql @sql, N'@Key nvarchar(100)', @Key
 END
 GO
 
--- Plain form without dynamic SQL, as sp_ComponentDefaultLookUp, with the table name in each row.
+-- As sp_ComponentDefaultLookUp, with the table name in each row.
 CREATE PROCEDURE dbo.sp_DynamicLoopUp @ColumnsList nvarchar(max) = NULL, @TableName nvarchar(100),
     @Key nvarchar(100) = NULL, @Criteria nvarchar(max) = NULL, @OrderBy nvarchar(200) = NULL, @FilterBy nvarchar(200) = NULL
 AS
 BEGIN
     SET NOCOUNT ON
-    SELECT CAST(@TableName AS nvarchar(100)) AS TableName, qCompanyID AS Code, CompanyName AS Description FROM dbo.aaAAACompanySdf WHERE @TableName = 'aaAAACompanySdf' AND qCompanyID = ISNULL(@Key, qCompanyID)
-    UNION ALL SELECT CAST(@TableName AS nvarchar(100)), qRole, Title FROM dbo.Role WHERE @TableName = 'Role' AND qRole = ISNULL(@Key, qRole)
-    UNION ALL SELECT CAST(@TableName AS nvarchar(100)), qPermission, CtrlDesc FROM dbo.Permission WHERE @TableName = 'Permission' AND qPermission = ISNULL(@Key, qPermission)
-    UNION ALL SELECT CAST(@TableName AS nvarchar(100)), qUserID, CONCAT(FirstName, ' ', LastName) FROM dbo._Users WHERE @TableName = '_Users' AND qUserID = ISNULL(@Key, qUserID)
-    UNION ALL SELECT CAST(@TableName AS nvarchar(100)), S_Type, S_TypeDesc FROM dbo._SettingCategory WHERE @TableName = '_SettingCategory' AND S_Type = ISNULL(@Key, S_Type)
-    UNION ALL SELECT CAST(@TableName AS nvarchar(100)), qScriptID, ScriptDesc FROM dbo.ProcessSequenceSdf WHERE @TableName = 'ProcessSequenceSdf' AND qScriptID = ISNULL(@Key, qScriptID)
-    ORDER BY Code
+    DECLARE @Code nvarchar(max) = LTRIM(RTRIM(LEFT(@ColumnsList, CHARINDEX(',', @ColumnsList + ',') - 1)))
+    DECLARE @Rest nvarchar(max) = SUBSTRING(@ColumnsList + ',', CHARINDEX(',', @ColumnsList + ',') + 1, 4000)
+    DECLARE @sql nvarchar(max) = 'SELECT CAST(@TableName AS nvarchar(100)) AS TableName, ' + @Code + ' AS Code, '
+        + LTRIM(RTRIM(LEFT(@Rest, CHARINDEX(',', @Rest + ',') - 1))) + ' AS Description FROM ' + QUOTENAME(@TableName) + ' WHERE 1 = 1'
+        + CASE WHEN ISNULL(@Key, '') = '' THEN '' ELSE ' AND ' + @Code + ' = @Key' END
+        + CASE WHEN ISNULL(@Criteria, '') = '' THEN '' ELSE ' AND (' + @Criteria + ')' END
+        + CASE WHEN ISNULL(@FilterBy, '') = '' THEN '' ELSE ' AND (' + @FilterBy + ')' END
+        + ' ORDER BY ' + ISNULL(NULLIF(@OrderBy, ''), 'Code')
+    EXEC sp_executesql @sql, N'@Key nvarchar(100), @TableName nvarchar(100)', @Key, @TableName
 END
 GO
 
--- Plain form without dynamic SQL: deletes the row whose key column @Col equals @Key from @TableName, for the
--- single-key tables listed here; @Criteria is not applied. Any other table or column deletes nothing.
+-- Deletes the rows of @TableName whose column @Col equals @Key, with @Criteria added as a condition when given.
 CREATE PROCEDURE dbo.sp_DeleteTableRow @TableName nvarchar(100), @Col nvarchar(100), @Key nvarchar(100), @Criteria nvarchar(max) = NULL
 AS
 BEGIN
     SET NOCOUNT ON
-    DELETE FROM dbo.Role WHERE @TableName = 'Role' AND @Col = 'qRole' AND qRole = @Key
-    DELETE FROM dbo.Permission WHERE @TableName = 'Permission' AND @Col = 'qPermission' AND qPermission = @Key
-    DELETE FROM dbo._UserRestrictedPassword WHERE @TableName = '_UserRestrictedPassword' AND @Col = 'Password' AND Password = @Key
-    DELETE FROM dbo._SettingCategory WHERE @TableName = '_SettingCategory' AND @Col = 'S_Type' AND S_Type = @Key
-    DELETE FROM dbo._Setting WHERE @TableName = '_Setting' AND @Col = 'S_Name' AND S_Name = @Key
-    DELETE FROM dbo.aaAAACompanySdf WHERE @TableName = 'aaAAACompanySdf' AND @Col = 'qCompanyID' AND qCompanyID = @Key
-    DELETE FROM dbo.aaAAACommonHolidaySdf WHERE @TableName = 'aaAAACommonHolidaySdf' AND @Col = 'qComHolidayID' AND qComHolidayID = @Key
-    DELETE FROM dbo.aaAAAHolidaySdf WHERE @TableName = 'aaAAAHolidaySdf' AND @Col = 'qHolidayCodeID' AND qHolidayCodeID = @Key
-    DELETE FROM dbo.ProcessSequenceSdf WHERE @TableName = 'ProcessSequenceSdf' AND @Col = 'qScriptID' AND qScriptID = @Key
-    DELETE FROM dbo.aaAAARunningNoPrefSdf WHERE @TableName = 'aaAAARunningNoPrefSdf' AND @Col = 'qPrefix' AND qPrefix = @Key
+    DECLARE @sql nvarchar(max) = 'DELETE FROM ' + QUOTENAME(@TableName) + ' WHERE ' + QUOTENAME(@Col) + ' = @Key'
+        + CASE WHEN ISNULL(@Criteria, '') = '' THEN '' ELSE ' AND (' + @Criteria + ')' END
+    EXEC sp_executesql @sql, N'@Key nvarchar(100)', @Key
 END
 GO
 

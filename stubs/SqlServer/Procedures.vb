@@ -180,6 +180,9 @@ Public Class Session
             End If
             Return Nothing
         End If
+        If f.IsW("EXEC", "EXECUTE") AndAlso st.Count > 2 AndAlso st(1).IsW("sp_executesql") Then
+            ExecuteDynamic(st, vars, w, doneTok) : Return Nothing
+        End If
         If f.IsW("RETURN") Then Return If(st.Count > 1, CInt(Convert.ToInt64(Eval(st.GetRange(1, st.Count - 1), vars))), 0)
         If f.IsW("SELECT") AndAlso st.Count > 2 AndAlso st(1).Kind = "v"c AndAlso st(2).IsP("=") Then
             AssignSelect(st, vars) : Return Nothing
@@ -210,6 +213,23 @@ Public Class Session
         End Using
         Return Nothing
     End Function
+
+    ''' <summary>EXEC sp_executesql @stmt [, N'@p type, …', value, …]: the statement runs with the parameters it
+    ''' declares (values by position) and none of the caller's variables; a NULL statement runs nothing.</summary>
+    Private Sub ExecuteDynamic(st As List(Of Tok), vars As Dictionary(Of String, Var), w As TokenWriter, doneTok As Byte)
+        Dim args = SplitArgs(st, 2, st.Count)
+        Dim Arg = Function(i As Integer) Eval(st.GetRange(args(i)(0), args(i)(1) - args(i)(0)), vars)
+        Dim sql = Arg(0), inner = NewVars()
+        If IsDBNull(sql) Then Return
+        If args.Count > 1 Then
+            Dim decl = Lex(CStr(Arg(1))), k = 2
+            For Each d In SplitArgs(decl, 0, decl.Count)
+                inner(decl(d(0)).Text) = New Var With {.Type = ColType.FromSql(Raw(decl, d(0) + 1, d(1))), .Value = If(k < args.Count, Arg(k), DBNull.Value)}
+                k += 1
+            Next
+        End If
+        Run(CStr(sql), inner, w, doneTok)
+    End Sub
 
     Private Sub KeepViewTypes(view As String, hints As List(Of String))
         If hints Is Nothing Then Return

@@ -27,7 +27,7 @@ End Class
 
 Public Module SqlText
     Public ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
-    Private ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "DECLARE", "SET", "RETURN", "CREATE", "DROP", "WITH"}
+    Private ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "DECLARE", "SET", "RETURN", "CREATE", "DROP", "WITH", "EXEC", "EXECUTE"}
 
     Public Function Lex(s As String) As List(Of Tok)
         Dim r As New List(Of Tok), i = 0, n = s.Length
@@ -193,7 +193,7 @@ Public Class Translator
 
     Private Const NowSql = "strftime('%Y-%m-%d %H:%M:%f','now','localtime')"
     Private Shared ReadOnly NotOperand As String() = {"SELECT", "WHERE", "AND", "OR", "NOT", "WHEN", "THEN", "ELSE", "ON", "SET", "RETURN", "BY", "AS", "IN", "LIKE", "IS", "CASE", "BETWEEN", "VALUES", "HAVING"}
-    Private Shared ReadOnly StringFuncs As String() = {"LTRIM", "RTRIM", "UPPER", "LOWER", "SUBSTRING", "LEFT", "RIGHT", "REPLACE", "CONCAT"}
+    Private Shared ReadOnly StringFuncs As String() = {"LTRIM", "RTRIM", "UPPER", "LOWER", "SUBSTRING", "LEFT", "RIGHT", "REPLACE", "CONCAT", "QUOTENAME"}
 
     Public Function Translate(src As List(Of Tok)) As String
         Dim t = Prepare(src)
@@ -512,6 +512,7 @@ Public Class Translator
             Case "SCOPE_IDENTITY" : Return "last_insert_rowid()"
             Case "ISNULL" : Return "ifnull(" & All(0) & ")"
             Case "SUBSTRING" : Return "substr(" & All(0) & ")"
+            Case "QUOTENAME" : Return "('[' || replace(" & A_(0) & ", ']', ']]') || ']')"
             Case "LEN", "CHARINDEX", "LEFT", "RIGHT", "CONCAT", "ROUND", "EOMONTH" : Return "t_" & name.ToLowerInvariant() & "(" & All(0) & ")"
             Case "YEAR", "MONTH", "DAY" : Return "t_datepart('" & name.ToLowerInvariant() & "', " & All(0) & ")"
             Case "DATEPART", "DATEADD", "DATEDIFF" : Return "t_" & name.ToLowerInvariant() & "(" & Part() & ", " & All(1) & ")"

@@ -45,18 +45,23 @@ Public Class UtilitiesTests
 
     <Fact>
     Public Sub J42_LookUpDescribeQueryAndDeleteARow()
-        Exec("INSERT INTO dbo.Role (qRole, Title, Description) VALUES ('UTLROLE', 'Utilities role', '')")
+        Exec("INSERT INTO dbo.FundTypeSdf (qFundType, Description) VALUES ('U', 'Utilities type'), ('V', 'Other type')")
         Dim s = Svc()
-        Assert.Equal("Utilities role", s.GetLookUpData("", "Role", "UTLROLE")(0)("Description"))
-        Assert.Equal("UTLROLE", s.GetALLColDT("", "Role", "UTLROLE")(0)("Code"))
-        Assert.Equal("Utilities role", s.GetDesc("Title", "Role", "qRole", "UTLROLE", ""))
+        Assert.Equal("Utilities type", s.GetLookUpData("qFundType, Description", "FundTypeSdf", "U")(0)("Description"))
+        ' Criteria and filter narrow the rows, ordered by the given order.
+        Dim all = s.GetALLColDT("qFundType, Description", "FundTypeSdf", Nothing, "qFundType IN ('U', 'V', 'E')", "qFundType <> 'E'", "Description")
+        Assert.Equal({"V", "U"}, all.Select(Function(r) CStr(r("Code"))))
+        Assert.Equal("FundTypeSdf", all(0)("TableName"))
+        Assert.Equal("Utilities type", s.GetDesc("Description", "FundTypeSdf", "qFundType", "U", ""))
         Dim err As String = ""
-        Assert.Equal(1, s.RunSQL("SELECT qRole FROM dbo.Role WHERE qRole = 'UTLROLE'", err).Tables(0).Rows.Count)
+        Assert.Equal(1, s.RunSQL("SELECT qFundType FROM dbo.FundTypeSdf WHERE qFundType = 'U'", err).Tables(0).Rows.Count)
         Assert.Equal("", err)
         s.RunSQL("SELECT qRole FROM dbo.NoSuchTable", err)
         Assert.NotEqual("", err)
-        s.DeleteTableRow("Role", "qRole", "UTLROLE", "")
-        Assert.Equal("0", s.GetDesc("Title", "Role", "qRole", "UTLROLE", ""))
+        s.DeleteTableRow("FundTypeSdf", "qFundType", "U", "Description = 'Other type'")
+        Assert.Equal("Utilities type", s.GetDesc("Description", "FundTypeSdf", "qFundType", "U", ""))
+        s.DeleteTableRow("FundTypeSdf", "qFundType", "U", "")
+        Assert.Equal("0", s.GetDesc("Description", "FundTypeSdf", "qFundType", "U", ""))
     End Sub
 
     <Fact>
