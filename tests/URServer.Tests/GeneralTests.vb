@@ -216,7 +216,7 @@ Public Class GeneralTests
             Assert.Equal("P", row.Status)
             Dim sent = File.ReadAllText(Path.Combine(Fixture.DataDir, "webapi", row.MsgId & ".json"))
             Assert.Contains("eve@example.com", sent)
-            Assert.DoesNotContain("N/A", sent)
+            Assert.DoesNotContain("""N/A""", sent) ' as a quoted address; the base64 attachment may hold the letters
             Assert.Equal(1, Text.RegularExpressions.Regex.Matches(sent, "dan@example.com").Count)
         Finally
             setting = svc.GetEmailSettingbyID("DEFAULT")
