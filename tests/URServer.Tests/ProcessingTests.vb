@@ -3,7 +3,16 @@
 Public Class ProcessingTests
 
     Private Shared Function Sql(text As String, ParamArray values As Object()) As Object
-        Using cn = FendarenCommon.GetConnection(), cmd As New SqlCommand(text, cn)
+        Return Scalar(FendarenCommon.GetConnection(), text, values)
+    End Function
+
+    ''' <summary>As Sql, on the OnePortfolio database.</summary>
+    Private Shared Function OnePort(text As String, ParamArray values As Object()) As Object
+        Return Scalar(FendarenCommon.GetConnectionOnePort(), text, values)
+    End Function
+
+    Private Shared Function Scalar(connection As SqlConnection, text As String, values As Object()) As Object
+        Using cn = connection, cmd As New SqlCommand(text, cn)
             cn.Open()
             For i = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, values(i))
@@ -77,12 +86,6 @@ Public Class ProcessingTests
         Trn("PRG-1", "PRG1", "PRGA1", #1/5/2026#, 100)
         Sql("INSERT INTO FundSdf (qFundCode, AltFundCode, qCompanyID) VALUES ('PRG1', 'OPPRG1', 'UR01')")
         Sql("INSERT INTO IncomeDistributionEvent (qEventID, qFundCode, ExDate, EntitlementDate, ReInvestDate, DistributionPerUnit, NewUnitPrice, Status) VALUES ('PRGE1', 'PRG1', @p0, @p0, @p1, 0.1, 0.5, 'N'), ('PRGE2', 'PRG1', @p0, @p0, @p1, 0.1, 0.5, 'N')", #1/31/2026#, #2/2/2026#)
-        Dim OnePort = Function(text As String)
-                          Using cn = FendarenCommon.GetConnectionOnePort(), cmd As New SqlCommand(text, cn)
-                              cn.Open()
-                              Return cmd.ExecuteScalar()
-                          End Using
-                      End Function
         OnePort("INSERT INTO aaAAAFundSdf (qFundCode) VALUES ('OPPRG1')")
         Sql("UPDATE _Setting SET S_Value = 'True' WHERE S_Name = 'AutoOPReInvIntegration'")
         Try
@@ -245,11 +248,7 @@ Public Class ProcessingTests
         Dim seeded = {Sql("SELECT BizDate FROM GlobalSdf"), Sql("SELECT LstBizDate FROM GlobalSdf"), Sql("SELECT EODLock FROM GlobalSdf"), Sql("SELECT CurrSequence FROM GlobalSdf"), Sql("SELECT CurrCloseSequence FROM GlobalSdf")}
         Sql("UPDATE GlobalSdf SET BizDate = @p0, LstBizDate = @p1, EODLock = 0, CurrSequence = 5, CurrCloseSequence = 1", #12/31/2026#, #12/30/2026#)
         Sql("INSERT INTO FundSdf (qFundCode, AltFundCode, qCompanyID, UnitRounding, Status, MaturityDate) VALUES ('STP1', 'OPSTP1', 'UR01', 2, 'A', @p0)", #1/4/2027#)
-        Using cn = FendarenCommon.GetConnectionOnePort(), cmd As New SqlCommand("INSERT INTO BoAAAUPricingTrn (qValDate, qFundCode, BuyPrice, SellPrice, ValPrice, HWM, GrossPerfFeePrice) VALUES (@p0, 'OPSTP1', 1.5, 1.4, 1.45, 0, 0); INSERT INTO aaAAAFundSdf (qFundCode) VALUES ('OPSTP1')", cn)
-            cn.Open()
-            cmd.Parameters.AddWithValue("@p0", #12/31/2026#)
-            cmd.ExecuteNonQuery()
-        End Using
+        OnePort("INSERT INTO BoAAAUPricingTrn (qValDate, qFundCode, BuyPrice, SellPrice, ValPrice, HWM, GrossPerfFeePrice) VALUES (@p0, 'OPSTP1', 1.5, 1.4, 1.45, 0, 0); INSERT INTO aaAAAFundSdf (qFundCode) VALUES ('OPSTP1')", #12/31/2026#)
         Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, GrossProceed, NetProceed, Status) VALUES ('STP-O', @p0, @p0, 'UP', 'STP1', 'STPA1', 'STPG', 150, 150, 'A')", #12/31/2026#)
         Dim steps = Service(Of IUtilitiesService)("UtilitiesService")
         Dim msg As String = ""
@@ -269,10 +268,7 @@ Public Class ProcessingTests
             ' The batch step posts the approved order at the imported price: 150.00 at 1.50.
             Assert.Equal(100D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'STP-O'")))
             ' Its 100 units go to OnePortfolio; on the next working day the fund matures: a full redemption order awaits approval.
-            Using cn = FendarenCommon.GetConnectionOnePort(), cmd As New SqlCommand("SELECT UnitsCreated FROM BoAAAUPricingInputTrn WHERE qFundCode = 'OPSTP1'", cn)
-                cn.Open()
-                Assert.Equal(100D, CDec(cmd.ExecuteScalar()))
-            End Using
+            Assert.Equal(100D, CDec(OnePort("SELECT UnitsCreated FROM BoAAAUPricingInputTrn WHERE qFundCode = 'OPSTP1'")))
             Assert.Equal("N", Sql("SELECT Status FROM UnitOrder WHERE qOrderID = 'MSTP1STPA1' AND qTrnCode = 'UR'"))
             ' EomPP is no month-end step: the close sequence stops after EomUpdateClosingDate.
             Assert.Equal(9, CInt(Sql("SELECT CurrCloseSequence FROM GlobalSdf")))
