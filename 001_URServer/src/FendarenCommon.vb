@@ -63,9 +63,10 @@ Public Class FendarenCommon
         Dim _salt As String = "YOUR_PASSWORD_SALT"
         Using hash = CType(SHA512.Create(), SHA512Managed)
             Dim Usernamehash = hash.ComputeHash(UTF8Encoding.UTF8.GetBytes(username & _salt))
-            Dim bytes = New Byte(Usernamehash.Length + password.Length) {}
+            Dim passwordBytes = UTF8Encoding.UTF8.GetBytes(password)
+            Dim bytes = New Byte(Usernamehash.Length + passwordBytes.Length) {}
             Array.Copy(Usernamehash, bytes, Usernamehash.Length)
-            Array.Copy(UTF8Encoding.UTF8.GetBytes(password), 0, bytes, 64, password.Length)
+            Array.Copy(passwordBytes, 0, bytes, 64, passwordBytes.Length)
 
             Dim hashValue = hash.ComputeHash(bytes)
             Dim sb As New StringBuilder
