@@ -17,7 +17,7 @@ Public Class FendarenUtility
             rsSysdate = taSysDate.GetSystemDate()
             If rsSysdate.Count > 0 Then g_dtSysNow = rsSysdate(0)(0)
         Catch ex As Exception
-            If ex.Message = "[Microsoft][ODBC SQL Server Driver][SQL Server]Could not find stored procedure 'sp_SysDate'." Then
+            If ex.Message.EndsWith("Could not find stored procedure 'sp_SysDate'.") Then
                 g_dtSysNow = ConvertStrToDate("01-01-1900 00:00:00")
                 Return g_dtSysNow
             Else
