@@ -35,10 +35,10 @@ Public Module MdlGlobal
                 Case 0
                     Return myDataTable(0).BizDate
                 Case Else
-                    Return CDate("")
+                    Return Date.MinValue
             End Select
         End If
-        Return CDate("")
+        Return Date.MinValue
     End Function
 
     Function g_bEODLock() As Boolean
@@ -53,7 +53,7 @@ Public Module MdlGlobal
         If myDataTable.Rows.Count > 0 Then
             Return myDataTable(0).EODLock
         End If
-        Return CBool("")
+        Return False
     End Function
 
     Function g_iSequence() As Integer

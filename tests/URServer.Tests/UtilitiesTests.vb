@@ -85,7 +85,7 @@ Public Class UtilitiesTests
         Assert.Equal("UR01", g(0).qCompanyID)
         Assert.Equal(g(0).BizDate, s.GetBizDate(0))
         Assert.Equal(g(0).LstBizDate, s.GetBizDate(-1))
-        Assert.ThrowsAny(Of FaultException)(Function() s.GetBizDate(1))
+        Assert.Equal(Date.MinValue, s.GetBizDate(1))
         Assert.Equal("UR01", s.GetGlobalSdf("UR01")(0).qCompanyID)
         Assert.Equal("Unit Registry Company", s.GetGlobalCustomColumn()(0)("CompanyName"))
         Assert.InRange(s.G_dtSysNow(), Now.AddMinutes(-5), Now.AddMinutes(5))
