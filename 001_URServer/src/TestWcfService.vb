@@ -78,7 +78,7 @@ Public Class FendarenURServer
         Get
             ' Created on first access; later calls return the same dictionary.
             If _userSessionList Is Nothing Then
-                _userSessionList = New Concurrent.ConcurrentDictionary(Of String, UserSecurityInfo)
+                System.Threading.Interlocked.CompareExchange(_userSessionList, New Concurrent.ConcurrentDictionary(Of String, UserSecurityInfo), Nothing)
             End If
             Return _userSessionList
         End Get
@@ -92,7 +92,7 @@ Public Class FendarenURServer
     Public Shared ReadOnly Property userSessionKicked() As Concurrent.ConcurrentDictionary(Of String, String)
         Get
             If _userSessionKicked Is Nothing Then
-                _userSessionKicked = New Concurrent.ConcurrentDictionary(Of String, String)
+                System.Threading.Interlocked.CompareExchange(_userSessionKicked, New Concurrent.ConcurrentDictionary(Of String, String), Nothing)
             End If
             Return _userSessionKicked
         End Get
@@ -107,7 +107,7 @@ Public Class FendarenURServer
     Public Shared ReadOnly Property userSessionConcurrentLogin() As List(Of UserSecurityInfo)
         Get
             If _userSessionConcurrentLogin Is Nothing Then
-                _userSessionConcurrentLogin = New List(Of UserSecurityInfo)
+                System.Threading.Interlocked.CompareExchange(_userSessionConcurrentLogin, New List(Of UserSecurityInfo), Nothing)
             End If
             Return _userSessionConcurrentLogin
         End Get
@@ -272,7 +272,7 @@ Public Class FendarenURServer
             Dim validator As New ClassValidator
 
             Dim Ba As New ServiceMetadataBehavior
-            Ba.HttpGetEnabled = True
+            Ba.HttpGetEnabled = Not _HttpsEnabled
 
 
             ' The encoder must be added before the transport element, which has to be the last
@@ -443,6 +443,9 @@ Public Class FendarenURServer
                 eventLog.WriteEntry("All Service started at " + tbindName)
             End Using
         Catch e As Exception
+            For Each h As ServiceHost In New ServiceHost() {svAccountService, svAgentService, svUtilitiesService, svTransactionService, svGeneralService, svProcessingService, svSettingService, svSecurityService, svReportingService}
+                If h IsNot Nothing Then h.Abort()
+            Next
             Using eventLog As New EventLog("Application")
                 eventLog.Source = "FendarenUnitRegService"
                 eventLog.WriteEntry("Error happened when starting service : " + e.Message)
@@ -493,6 +496,8 @@ Public Class FendarenURServer
     ''' Call only after Run has completed; a host left unset by a failed Run makes this throw.
     ''' </summary>
     Public Sub StopService()
+        TmrSession.Stop()
+        RemoveHandler TmrSession.Elapsed, AddressOf CheckSessionTimer
         svAccountService.Close()
         svAgentService.Close()
         svUtilitiesService.Close()
