@@ -382,6 +382,7 @@ Public Class UtilitiesService
         End If
 
         Dim targetFile As String = Path.Combine(uploadPath, fileInfo.FileName)
+        If Not IsUnderFolder(uploadPath, targetFile) Then Throw New ArgumentException("Error when UploadFile - invalid file name : '" & fileInfo.FileName & "'")
 
         If (File.Exists(targetFile)) Then
             File.SetAttributes(targetFile, FileAttributes.Normal)
@@ -414,6 +415,7 @@ Public Class UtilitiesService
         'download file
         Dim rptPath As String = GlobalData().Item(0).RptPathStr
         If DownloadType.Contains(".zip") Then
+            If Not IsUnderFolder(rptPath, Path.Combine(rptPath, fileName)) Then Return Stream.Null
 
             If (File.Exists(Path.Combine(rptPath, fileName & ".zip"))) Then
                 File.SetAttributes(Path.Combine(rptPath, fileName & ".zip"), FileAttributes.Normal)
@@ -424,7 +426,7 @@ Public Class UtilitiesService
         End If
 
         Dim path2 = Path.Combine(rptPath, fileName)
-        If (Not String.IsNullOrEmpty(fileName)) AndAlso File.Exists(path2) Then
+        If (Not String.IsNullOrEmpty(fileName)) AndAlso IsUnderFolder(rptPath, path2) AndAlso File.Exists(path2) Then
             Return File.Open(path2, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
         Else
             Return Stream.Null
@@ -539,6 +541,11 @@ Public Class UtilitiesService
                 SQLConn.Close()
             End If
         End Try
+    End Function
+
+    Private Function IsUnderFolder(folder As String, target As String) As Boolean
+        Dim root As String = Path.GetFullPath(folder).TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar) & Path.DirectorySeparatorChar
+        Return Path.GetFullPath(target).StartsWith(root, StringComparison.OrdinalIgnoreCase)
     End Function
 
     Private Function RemoveEscapeCharacter(paramName As String) As String
