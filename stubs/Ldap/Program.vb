@@ -1,5 +1,5 @@
 ' Stand-in for the Windows domain's directory (Active Directory over LDAPv3) that SecurityService.AuthenticationByDomain
-' (J06) signs users in against through System.DirectoryServices. It answers only what Mono's DirectoryEntry and
+' signs users in against through System.DirectoryServices. It answers only what Mono's DirectoryEntry and
 ' DirectorySearcher send: a simple BindRequest (bare sAMAccountName, DOMAIN\name, name@domain or DN; empty name and
 ' password = anonymous), a SearchRequest (scope base/one/subtree; filters and/or/not/equality/present, attribute names
 ' and values compared without case), UnbindRequest and AbandonRequest. Other requests get unwillingToPerform (53).

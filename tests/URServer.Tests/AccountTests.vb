@@ -1,4 +1,4 @@
-''' <summary>J15–J24: clients, accounts, funds and holdings (AccountService and the few Utilities, Processing and
+''' <summary>Clients, accounts, funds and holdings (AccountService and the few Utilities, Processing and
 ''' Transaction operations over dsAccount), through the running server. Codes start with "AC".</summary>
 <Collection("Server")>
 Public Class AccountTests
@@ -32,7 +32,7 @@ Public Class AccountTests
     End Function
 
     <Fact>
-    Public Sub J15_ClientsAndClientTypesAreSavedAndFound()
+    Public Sub ClientsAndClientTypesAreSavedAndFound()
         Acc.UpdateClientSdf(AddRow(New dsAccount.ClientSdfDataTable, "qClientCode", "ACCL1", "Surname", "Tanaka", "ICNumber", "AC-IC-1", "AutoEmail", 1S))
         Assert.Equal("Tanaka", Acc.GetClientSdfbyClientCode("ACCL1")(0)("Surname"))
         Assert.Equal("ACCL1", Acc.GetClientSdfbyICNo("AC-IC-1")(0)("qClientCode"))
@@ -44,7 +44,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J16_AccountsAndCategoriesAreSavedAndFound()
+    Public Sub AccountsAndCategoriesAreSavedAndFound()
         Acc.UpdateClientSdf(AddRow(New dsAccount.ClientSdfDataTable, "qClientCode", "ACCL2", "Surname", "Lim"))
         Acc.UpdateAccountSdf(AddRow(New dsAccount.AccountSdfDataTable, "qAccountCode", "ACA1", "qClientCode", "ACCL2", "OriAccCode", "AC-ORI-1",
                                     "qCompanyID", "UR01", "BankAccountNo", "AC-BANK-1", "DistBankAccNo1", "AC-DIST-1"))
@@ -80,7 +80,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J17_BeneficiariesAreSavedAndFoundByClientAndFlag()
+    Public Sub BeneficiariesAreSavedAndFoundByClientAndFlag()
         Acc.UpdateAccountBeneficial(AddRow(AddRow(New dsAccount.AccountBeneficialSdfDataTable, "qAccountCode", "ACB1", "qClientCode", "ACCLB1", "BeneficialFlag", 1),
                                            "qAccountCode", "ACB1", "qClientCode", "ACCLB2", "BeneficialFlag", 0))
         Assert.Equal(0, CInt(Acc.GetAccountBeneficialbyAccountClient("ACB1", "ACCLB2").Single()("BeneficialFlag")))
@@ -90,7 +90,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J18_ServiceLogGivesTheLatestCallAndAttachmentsAreKept()
+    Public Sub ServiceLogGivesTheLatestCallAndAttachmentsAreKept()
         Dim log = AddRow(New dsAccount.ClientViewDataTable, "qAccountCode", "ACS1", "ServiceDate", #3/1/2024#, "Caller", "Old")
         Acc.UpdateClientView(AddRow(log, "qAccountCode", "ACS1", "ServiceDate", #3/5/2024#, "Caller", "New", "Remarks", "call back"))
         Dim latest = Acc.GetClientViewbyAccountTop1orderbyServiceDate("ACS1")
@@ -101,7 +101,7 @@ Public Class AccountTests
 
     ' The audited saves write one [audit Wizard] row per added, changed or deleted row, under the caller and the adapter's table.
     <Fact>
-    Public Sub J19_BankAccountSaveIsAuditedUnderTheCaller()
+    Public Sub BankAccountSaveIsAuditedUnderTheCaller()
         Acc.UpdateBankAccountSdf(AddRow(New dsAccount.BankAccountSdfDataTable, "qBankAccount", "AC-BA-1", "BankName", "AC Bank"))
         Dim bank = Acc.GetBankAccountsdfbyBankAcc("AC-BA-1")
         Assert.Equal("AC Bank", bank(0)("BankName"))
@@ -119,7 +119,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J20_FundsAndTheirCodesAreSavedAndFound()
+    Public Sub FundsAndTheirCodesAreSavedAndFound()
         Acc.UpdateFundClass(AddRow(New dsAccount.FundClassSdfDataTable, "qFundClassCode", "ACFC", "Description", "AC class"))
         Acc.UpdateFundStructure(AddRow(New dsAccount.FundStructureSdfDataTable, "qFundStructure", "X", "Description", "AC structure"))
         Acc.UpdateFundType(AddRow(New dsAccount.FundTypeSdfDataTable, "qFundType", "X", "Description", "AC type"))
@@ -136,7 +136,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J21_FundAndSwitchGroupsAreSavedAndFound()
+    Public Sub FundAndSwitchGroupsAreSavedAndFound()
         Acc.UpdateFundGrp(AddRow(New dsAccount.FundGrpSdfDataTable, "qFundGrpCode", "ACG1", "Description", "AC group"))
         Assert.Equal("AC group", Acc.GetFundGrpSdfbyFundGrpCode("ACG1")(0)("Description"))
         Acc.UpdateFundGrpAssign(AddRow(New dsAccount.FundGrpAssignSdfDataTable, "qFundGrpCode", "ACG1", "qFundCode", "ACF1"), "ACG1")
@@ -146,7 +146,7 @@ Public Class AccountTests
         Assert.Contains(Acc.GetSwitchGroup(), Function(g) g("qSwitchGroup") = "ACSW")
     End Sub
 
-    ' UpdateFundGrpAssign(table, group) replaces the group's stored assignments with the table's rows (slip S7).
+    ' UpdateFundGrpAssign(table, group) replaces the group's stored assignments with the table's rows.
     <Fact>
     Public Sub FundGroupAssignmentReplacesTheGroupsRows()
         Acc.UpdateFundGrpAssign(AddRow(AddRow(New dsAccount.FundGrpAssignSdfDataTable, "qFundGrpCode", "ACG2", "qFundCode", "ACFA"), "qFundGrpCode", "ACG2", "qFundCode", "ACFB"), "ACG2")
@@ -155,7 +155,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J22_CommissionCategoriesAndTrailerTypesAreSavedAndFound()
+    Public Sub CommissionCategoriesAndTrailerTypesAreSavedAndFound()
         Acc.UpdateFundComCategory(AddRow(New dsAccount.FundComCategorySdfDataTable, "qFundComCategory", "ACC", "Description", "AC category"))
         Assert.Equal("AC category", Acc.GetFundCommCatbyFundComCat("ACC")(0)("Description"))
         Acc.UpdateTrailerComType(AddRow(New dsAccount.TrailerComTypeSdfDataTable, "qTrailerComType", "ACTR", "Description", "AC trailer"))
@@ -163,7 +163,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J23_HoldingsComeFromTheTransactionsAndTheHistory()
+    Public Sub HoldingsComeFromTheTransactionsAndTheHistory()
         Dim insert = "INSERT INTO UnitTrn (qTranID, qTrnCode, qFundCode, qAccountCode, qAgentCode, AccDate, TranUnits, TransCost) VALUES (@p0, @p1, 'ACHF', 'ACHA', 'ACHG', @p2, @p3, @p4)"
         Sql(insert, "ACH-1", "UP", #12/1/2026#, 100D, 150D)
         Sql(insert, "ACH-2", "UR", #12/10/2026#, -40D, -60D)
@@ -182,7 +182,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J24_EpfAccountsAndOrdersAreLoadedForTheUser()
+    Public Sub EpfAccountsAndOrdersAreLoadedForTheUser()
         Acc.UpdateAccountSdf(AddRow(New dsAccount.AccountSdfDataTable, "qAccountCode", "ACEPF1", "EPFFlag", True))
         Acc.EPF_LoadAccount("ac-epf-user")
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM AccountSdfHst WHERE qAccountCode = 'ACEPF1' AND LastKeyInBy = @p0", "ac-epf-user")))

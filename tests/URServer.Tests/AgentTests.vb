@@ -1,4 +1,4 @@
-''' <summary>J25–J31: agents and their set-up through AgentService, the agent history, AUM, trailer and payment statements
+''' <summary>Agents and their set-up through AgentService, the agent history, AUM, trailer and payment statements
 ''' that ClassAgent builds through ProcessingService. Codes start with "TAG"; dates are in 2037.</summary>
 <Collection("Server")>
 Public Class AgentTests
@@ -31,7 +31,7 @@ Public Class AgentTests
     End Function
 
     <Fact>
-    Public Sub J25_AgentsAndAgenciesAreSavedListedAndDeleted()
+    Public Sub AgentsAndAgenciesAreSavedListedAndDeleted()
         Dim client = Agents()
         Dim agency As New dsAgent.AgencySdfDataTable
         agency.Rows.Add("TAGY", "Agency TAG", "t", Nothing)
@@ -53,7 +53,7 @@ Public Class AgentTests
     End Sub
 
     <Fact>
-    Public Sub J26_AgentTypesAndSubAgentTypesAreSaved()
+    Public Sub AgentTypesAndSubAgentTypesAreSaved()
         Dim client = Agents()
         Dim types As New dsAgent.AgentTypeSdfDataTable
         types.Rows.Add("TAGT", "Type TAG", "t", Nothing)
@@ -66,7 +66,7 @@ Public Class AgentTests
     End Sub
 
     <Fact>
-    Public Sub J27_CommissionChartIsCompletedAgentsPairedAndCategoryDeletedWithItsRates()
+    Public Sub CommissionChartIsCompletedAgentsPairedAndCategoryDeletedWithItsRates()
         Dim client = Agents()
         Dim category As New dsAgent.AgentComCategorySdfDataTable
         category.Rows.Add("TAGC", "Category TAG", "t", Nothing)
@@ -100,7 +100,7 @@ Public Class AgentTests
     End Sub
 
     <Fact>
-    Public Sub J28_J31_GroupTrailerRateWinsOverTheChartRate()
+    Public Sub GroupTrailerRateWinsOverTheChartRate()
         Dim client = Agents()
         Dim group As New dsAgent.AgentGroupSdfDataTable
         group.Rows.Add("TAGG", "Group TAG", "t", Nothing)
@@ -144,7 +144,7 @@ Public Class AgentTests
     ''' units bought in January; the fund's last price before the close is 1.5, the sub-agent's trailer rate 1.2 % a
     ''' year and the master's override 10 % of the sub-agent's purchases.</summary>
     <Fact>
-    Public Sub J29_J31_MonthEndRecalcBuildsHistoryAumTrailerAndStatements()
+    Public Sub MonthEndRecalcBuildsHistoryAumTrailerAndStatements()
         Db("INSERT INTO ClosingDateHst (ClosingDate) VALUES (@p0)", #1/31/2037#)
         Db("INSERT INTO ClosingDateHst (ClosingDate) VALUES (@p0)", #2/28/2037#)
         Db("INSERT INTO FundSdf (qFundCode, qFundComCategory) VALUES ('TAG31F', 'T31')")
@@ -187,7 +187,7 @@ Public Class AgentTests
     End Sub
 
     <Fact>
-    Public Sub J30_PaymentLowersTheBalanceAndItsReversalRestoresIt()
+    Public Sub PaymentLowersTheBalanceAndItsReversalRestoresIt()
         Db("INSERT INTO UnitTrn (qTranID, AccDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, GrossProceed, BaseCommAmt) " &
            "VALUES ('TAG30-1', @p0, 'UP', 'TAG30F', 'TAG30ACC', 'TAG30', 2000, 100)", #4/10/2037#)
         Service(Of IProcessingService)("ProcessingService").AgentAccountProcess(#4/30/2037#, "TAG30")

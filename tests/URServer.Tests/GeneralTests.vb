@@ -1,4 +1,4 @@
-''' <summary>J32–J41: GeneralService's reference lists, charges quote, report catalogue and e-mails, through the running server.</summary>
+''' <summary>GeneralService's reference lists, charges quote, report catalogue and e-mails, through the running server.</summary>
 <Collection("Server")>
 Public Class GeneralTests
     Private ReadOnly Fixture As ServerFixture
@@ -44,7 +44,7 @@ Public Class GeneralTests
     End Function
 
     <Fact>
-    Public Sub J32_ReferenceListsAreSavedAndFound()
+    Public Sub ReferenceListsAreSavedAndFound()
         Dim svc = General()
         svc.UpdateCounterParty(Rows(New dsGeneralSDF.CounterPartySdfDataTable, {"GENCP", "Gen Bank"}))
         svc.UpdateCurrency(Rows(New dsGeneralSDF.CurrencySdfDataTable, {"GUSD", "Gen dollar"}))
@@ -59,7 +59,7 @@ Public Class GeneralTests
     End Sub
 
     <Fact>
-    Public Sub J33_CampaignActiveForItsPeriodAndChargeCodeAndPlanSaved()
+    Public Sub CampaignActiveForItsPeriodAndChargeCodeAndPlanSaved()
         Dim svc = General()
         svc.UpdateCampaignSdf(Rows(New dsGeneralSDF.CampaignSdfDataTable, {"GENCMP", "Gen promo", "GENF1", "GENA1", "", #1/1/2026#, #6/30/2026#, 0.01, 0.005}))
         Assert.Equal("Gen promo", svc.GetCampaignSdfbyCampaignCode("GENCMP")(0)("CampaignDesc"))
@@ -79,14 +79,14 @@ Public Class GeneralTests
     End Sub
 
     <Fact>
-    Public Sub J34_ChargesQuoteAndComplianceCheck()
+    Public Sub ChargesQuoteAndComplianceCheck()
         Dim svc = General()
         SaveChargeCode(svc)
         Exec("INSERT INTO FundSdf (qFundCode, FundName, qFundComCategory, MinInitInvAmt) VALUES ('GENF2', 'Gen fund', 'GF', 1000);
               INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, qAgentComCategory) VALUES ('GENA2', 'Gen agent', 'X', 'X', 'X', 'GA');
               INSERT INTO AccountSdf (qAccountCode, qClientCode, AccountCAT) VALUES ('GENACC2', 'GENC0', 'GCAT');
               INSERT INTO CampaignSdf (qCampaignCode, qFundCode, qAgentCode, StartDate, EndDate, CampaignUpfrontRate, CampaignCommRate) VALUES ('GENCMP2', 'GENF2', 'GENA2', '2026-01-01', '2026-12-31', 0.01, 0.005)")
-        ' The chart row's rates and charge code are saved through the agent service (J27).
+        ' The chart row's rates and charge code are saved through the agent service.
         Service(Of IAgentService)("AgentService").UpdateCommChart(Rows(New dsAgent.CommChartSdfDataTable, {"GF", "GA", "GCAT", 0.0, "t", Nothing, 0.05, 0.01, "GENCC"}))
         Dim quote = svc.GetUnitOrderChargesDetails("GENF2", "GENA2", 10000, "", "GENCMP2", "GENACC2", "B", 0, False)(0)
         Assert.Equal({500.0, 0.05, 200.0, 0.02, -100.0, 50.0}, {"UpFrontAmount", "UpfrontRate", "CommAmount", "CommRate", "CpgUpFrontAmt", "CpgCommAmt"}.Select(Function(c) CDbl(quote(c))))
@@ -102,7 +102,7 @@ Public Class GeneralTests
 
     ''' <summary>IRR-style upfront (UpFrontCalcMethod 1); commission on the gross sales charge, capped at the maximum.</summary>
     <Fact>
-    Public Sub J34_IrrUpfrontAndCommissionOnSalesChargeCappedAtMaximum()
+    Public Sub IrrUpfrontAndCommissionOnSalesChargeCappedAtMaximum()
         Exec("INSERT INTO FundSdf (qFundCode, qFundComCategory, UpFrontCalcMethod) VALUES ('GENF3', 'GF3', 1);
               INSERT INTO AgentSdf (qAgentCode, AgentName, qAgencyCode, qAgentType, qSubAgentType, qAgentComCategory) VALUES ('GENA3', 'Gen agent', 'X', 'X', 'X', 'GA3');
               INSERT INTO AccountSdf (qAccountCode, qClientCode, AccountCAT) VALUES ('GENACC3', 'GENC0', 'GCAT3');
@@ -113,7 +113,7 @@ Public Class GeneralTests
     End Sub
 
     <Fact>
-    Public Sub J35_AttributesSavedAndFound()
+    Public Sub AttributesSavedAndFound()
         Dim svc = General()
         svc.UpdateAttributeCode(Rows(New dsGeneralSDF.AttributeCodeSdfDataTable, {"GENAT", "Gen attribute"}))
         svc.UpdateAttribute(Rows(New dsGeneralSDF.AttributeSdfDataTable, {"GENAT", "V1", "Value one"}))
@@ -122,7 +122,7 @@ Public Class GeneralTests
     End Sub
 
     <Fact>
-    Public Sub J37_ReportCatalogueAndReportLogon()
+    Public Sub ReportCatalogueAndReportLogon()
         Dim svc = General()
         svc.UpdateReportWizardSdf(Rows(New dsGeneralSDF.ReportWizardSdfDataTable, {"GENR1", "GENG", "Gen report", "gen.rpt", "GEN", 1}, {"GENR2", "GENG-SUB", "Gen sub", "sub.rpt", "GEN", 2}))
         Assert.Equal({"GENR1", "GENR2"}, svc.GetReportTreeView("GENG").Select(Function(r) r.qRepID))
@@ -133,7 +133,7 @@ Public Class GeneralTests
     End Sub
 
     <Fact>
-    Public Sub J38_EmailSettingsAndBodyTemplate()
+    Public Sub EmailSettingsAndBodyTemplate()
         Dim svc = General()
         Assert.Equal("localhost", svc.GetEmailSettingbyID("DEFAULT")(0).EmailHost)
         svc.UpdateEmailSetting(Rows(New dsGeneralSDF._EmailSettingDataTable, {"GENSET", "gen@localhost", "gen", "", "mail.example", 25}))
@@ -151,13 +151,13 @@ Public Class GeneralTests
     End Function
 
     <Fact>
-    Public Sub J40_OneMailGoesOutThroughSmtp()
+    Public Sub OneMailGoesOutThroughSmtp()
         Dim svc = General()
-        svc.SendMailWithAttachments("localhost", "registry", "StandIn1", "registry@localhost", 2525, "one@example.com;two@example.com", "", "J40 notice", "Hello", Encoding.ASCII.GetBytes("attached"), "notice.txt", Nothing)
-        Dim mail = SmtpMails().Single(Function(m) m.Contains("J40 notice"))
+        svc.SendMailWithAttachments("localhost", "registry", "StandIn1", "registry@localhost", 2525, "one@example.com;two@example.com", "", "Smtp notice", "Hello", Encoding.ASCII.GetBytes("attached"), "notice.txt", Nothing)
+        Dim mail = SmtpMails().Single(Function(m) m.Contains("Smtp notice"))
         Assert.Contains("X-Envelope-To: <one@example.com>, <two@example.com>", mail)
         Assert.Contains("notice.txt", mail)
-        Assert.ThrowsAny(Of FaultException)(Sub() svc.SendMailWithAttachments("localhost", "registry", "wrong", "registry@localhost", 2525, "one@example.com", "", "J40 refused", "Hello"))
+        Assert.ThrowsAny(Of FaultException)(Sub() svc.SendMailWithAttachments("localhost", "registry", "wrong", "registry@localhost", 2525, "one@example.com", "", "Smtp refused", "Hello"))
     End Sub
 
     Private Shared Sub AddClients(ParamArray codes As String())
@@ -184,7 +184,7 @@ Public Class GeneralTests
     End Function
 
     <Fact>
-    Public Sub J39_ClientStatementsGoOutEncryptedAndAClientWithoutAddressIsLogged()
+    Public Sub ClientStatementsGoOutEncryptedAndAClientWithoutAddressIsLogged()
         AddClients("GENC1", "GENC2", "GENC3")
         Dim terms As New FileUploadContent With {.fileName = "terms.txt", .fileByte = Encoding.ASCII.GetBytes("terms")}
         General().SendMailListWithGenerateCrystalReport(Report(), "Statement", {Mail("GENC1", "ann@example.com"), Mail("GENC2", "bob@example.com"), Mail("GENC3", "")}, {terms})
@@ -202,7 +202,7 @@ Public Class GeneralTests
     End Sub
 
     <Fact>
-    Public Sub J41_SendGridMailIsLoggedPendingAndRefreshedToSent()
+    Public Sub SendGridMailIsLoggedPendingAndRefreshedToSent()
         AddClients("GENC4")
         Dim svc = General()
         Dim setting = svc.GetEmailSettingbyID("DEFAULT")

@@ -1,9 +1,9 @@
-''' <summary>J01–J05: the host, its session checks, Service1 and the log-in, through the running server.</summary>
+''' <summary>The host, its session checks, Service1 and the log-in, through the running server.</summary>
 <Collection("Server")>
 Public Class HostTests
 
     <Fact>
-    Public Sub J04_Service1AnswersAtItsAddress()
+    Public Sub Service1AnswersAtItsAddress()
         Dim client = Basic(Of IService1)("Service1")
         Assert.Equal("You entered: 5", client.GetData(5))
         Dim composite = client.GetDataUsingDataContract(New CompositeType With {.BoolValue = True, .StringValue = "A"})
@@ -11,7 +11,7 @@ Public Class HostTests
     End Sub
 
     <Fact>
-    Public Sub J05_AdminSignsInWithTheSeededPassword()
+    Public Sub AdminSignsInWithTheSeededPassword()
         Dim client = Basic(Of ISecurityService)("SecurityService")
         Dim message As String = ""
         Assert.Equal(ClassSecurity.AuthenticationResult.Authorized, client.Authentication(LoginString("admin", "admin123"), "127.0.0.1", "test", message))
@@ -19,7 +19,7 @@ Public Class HostTests
     End Sub
 
     <Fact>
-    Public Sub J14_SettingIsReadThroughTheSecuredGzipHost()
+    Public Sub SettingIsReadThroughTheSecuredGzipHost()
         Dim client = Service(Of ISettingService)("SettingService")
         Dim setting = client.GetSettingBySettingName("PasswordBarPreviousGen")
         Assert.Equal(1, setting.Count)

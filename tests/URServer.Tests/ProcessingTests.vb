@@ -1,4 +1,4 @@
-''' <summary>J61–J67: income distribution, equalisation, batch posting, holdings and cost roll, SOD/EOD and month-end steps.</summary>
+''' <summary>Income distribution, equalisation, batch posting, holdings and cost roll, SOD/EOD and month-end steps.</summary>
 <Collection("Server")>
 Public Class ProcessingTests
 
@@ -55,7 +55,7 @@ Public Class ProcessingTests
     End Function
 
     <Fact>
-    Public Sub J61_DistributionSetupAndUnitsHeldAtTheExDate()
+    Public Sub DistributionSetupAndUnitsHeldAtTheExDate()
         Trn("PRD-1", "PRD1", "PRDA1", #1/5/2026#, 100)
         Trn("PRD-2", "PRD1", "PRDA2", #1/6/2026#, 50)
         Trn("PRD-3", "PRD1", "PRDA2", #2/10/2026#, -20)
@@ -82,7 +82,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J62_GenerateReinvestCancelAndReset()
+    Public Sub GenerateReinvestCancelAndReset()
         Trn("PRG-1", "PRG1", "PRGA1", #1/5/2026#, 100)
         Sql("INSERT INTO FundSdf (qFundCode, AltFundCode, qCompanyID) VALUES ('PRG1', 'OPPRG1', 'UR01')")
         Sql("INSERT INTO IncomeDistributionEvent (qEventID, qFundCode, ExDate, EntitlementDate, ReInvestDate, DistributionPerUnit, NewUnitPrice, Status) VALUES ('PRGE1', 'PRG1', @p0, @p0, @p1, 0.1, 0.5, 'N'), ('PRGE2', 'PRG1', @p0, @p0, @p1, 0.1, 0.5, 'N')", #1/31/2026#, #2/2/2026#)
@@ -115,7 +115,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J63_EqualisationGeneratedPostedReversedAndCancelled()
+    Public Sub EqualisationGeneratedPostedReversedAndCancelled()
         Sql("INSERT INTO FundSdf (qFundCode, PerfFeeRate) VALUES ('PRP1', 20)")
         Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, ValuePrice, HWM, GrossPerfFeePrice) VALUES ('PRP1', @p0, 1.1, 1.0, 1.2)", #3/31/2026#)
         Trn("PRP-1", "PRP1", "PRPA1", #3/2/2026#, 1000)
@@ -140,7 +140,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J64_FifoRedemptionSplitsItsChargeOverTheLotsItDraws()
+    Public Sub FifoRedemptionSplitsItsChargeOverTheLotsItDraws()
         FifoLots("PRR")
         Sql("INSERT INTO UnitOrder (qOrderID, TradeDate, ValueDate, qTrnCode, qFundCode, qAccountCode, qAgentCode, OrderUnits, UPFrCharRate, Status) VALUES ('PRR-O', @p0, @p0, 'UR', 'PRR1', 'PRRA1', 'PRCG', -150, 0.01, 'A')", #12/10/2026#)
         Dim msg As String = ""
@@ -156,7 +156,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J64_FifoSwitchPostsBothLegsAndSplitsItsFeeOverTheLots()
+    Public Sub FifoSwitchPostsBothLegsAndSplitsItsFeeOverTheLots()
         FifoLots("PRW")
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRW2', 'UR01', 2)")
         Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice) VALUES ('PRW2', @p0, 4)", #12/10/2026#)
@@ -171,7 +171,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J64_EachTransferInARunTakesItsOwnFundPrice()
+    Public Sub EachTransferInARunTakesItsOwnFundPrice()
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRT1', 'UR01', 2), ('PRT2', 'UR01', 2)")
         Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, ValuePrice) VALUES ('PRT1', @p0, 1), ('PRT2', @p0, 3)", #12/10/2026#)
         For Each t In {"PRT1", "PRT2"}
@@ -185,7 +185,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J64_FifoTransferOpensALotAtItsOwnDateAndSplitsItsFee()
+    Public Sub FifoTransferOpensALotAtItsOwnDateAndSplitsItsFee()
         FifoLots("PRX")
         Sql("INSERT INTO TransferPad (qTranID, qFundCode, AccountFrom, AgentFrom, AccountTo, AgentTo, ValueDate, AccDate, Units, Value, TransferFee, FullTransfer, ExcludeCost, status, Remarks) VALUES ('PRX-X', 'PRX1', 'PRXA1', 'PRCG', 'PRXA2', 'PRCG', @p0, @p0, 150, 0, 3, 0, 0, 'A', '')", #12/10/2026#)
         Dim msg As String = ""
@@ -197,7 +197,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J64_ReUnitisationReversesTheDayAndPostsItsOrdersAgain()
+    Public Sub ReUnitisationReversesTheDayAndPostsItsOrdersAgain()
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRU1', 'UR01', 2)")
         Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice, RedeemPrice, ValuePrice) VALUES ('PRU1', @p0, 0.8, 0.8, 0.8)", #12/9/2026#)
         Trn("PRU-1", "PRU1", "PRUA1", #12/9/2026#, 1000, 1000)
@@ -209,7 +209,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J65_RollCostAveragesTheOutgoingUnitsAndHoldingsAreRebuilt()
+    Public Sub RollCostAveragesTheOutgoingUnitsAndHoldingsAreRebuilt()
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, RedeemMethod) VALUES ('PRF1', 'UR01', 1)")
         Trn("PRF-1", "PRF1", "PRFA1", #1/5/2026#, 200, 250)
         Trn("PRF-2", "PRF1", "PRFA1", #1/6/2026#, 300, 450)
@@ -223,7 +223,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J66_J67_EndOfDayAndMonthEndStepsAdvanceTheirSequences()
+    Public Sub EndOfDayAndMonthEndStepsAdvanceTheirSequences()
         Dim seq = CInt(Sql("SELECT CurrSequence FROM GlobalSdf")), bizDate = CDate(Sql("SELECT BizDate FROM GlobalSdf"))
         Dim msg As String = ""
         Try
@@ -243,7 +243,7 @@ Public Class ProcessingTests
     End Sub
 
     <Fact>
-    Public Sub J66_J67_AnEndOfDayMonthEndAndStartOfDayCycleRunsEveryStep()
+    Public Sub AnEndOfDayMonthEndAndStartOfDayCycleRunsEveryStep()
         ' Moved to 31 Dec 2026, a month end clear of other tests' orders pending approval on the seeded date.
         Dim seeded = {Sql("SELECT BizDate FROM GlobalSdf"), Sql("SELECT LstBizDate FROM GlobalSdf"), Sql("SELECT EODLock FROM GlobalSdf"), Sql("SELECT CurrSequence FROM GlobalSdf"), Sql("SELECT CurrCloseSequence FROM GlobalSdf")}
         Sql("UPDATE GlobalSdf SET BizDate = @p0, LstBizDate = @p1, EODLock = 0, CurrSequence = 5, CurrCloseSequence = 1", #12/31/2026#, #12/30/2026#)

@@ -1,4 +1,4 @@
-''' <summary>J05, J07–J14: log-in rules, the OnePortfolio variant, login and error events, users, passwords, roles and
+''' <summary>Log-in rules, the OnePortfolio variant, login and error events, users, passwords, roles and
 ''' permissions, report permissions and settings. Keys start with "SEC".</summary>
 <Collection("Server")>
 Public Class SecurityTests
@@ -19,7 +19,7 @@ Public Class SecurityTests
         End Using
     End Function
 
-    ' J10: a new active local user, saved through SettingService.Update_User.
+    ' A new active local user, saved through SettingService.Update_User.
     Private Shared Sub AddUser(id As String, password As String, Optional lastLogin As Date = #12/1/2026#)
         Dim dt As New dsCISecurity._UsersDataTable
         Dim r = dt.New_UsersRow()
@@ -34,7 +34,7 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
-    Public Sub J05_WrongPasswordsAreCountedUpToTheLimitThenTheUserIsLocked()
+    Public Sub WrongPasswordsAreCountedUpToTheLimitThenTheUserIsLocked()
         AddUser("SEC5A", "Right5A")
         For i = 1 To 3 ' Security_MaxWrongPasswordCount = 3
             Assert.Equal(ClassSecurity.AuthenticationResult.WrongUserPass, LogIn("SEC5A", "wrong"))
@@ -46,7 +46,7 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
-    Public Sub J05_UserUnseenLongerThanTheInactivityPeriodIsLocked()
+    Public Sub UserUnseenLongerThanTheInactivityPeriodIsLocked()
         AddUser("SEC5B", "Right5B", #1/1/2010#) ' Security_InactiveAutoLockPeriod = 3650 days
         Assert.Equal(ClassSecurity.AuthenticationResult.ExceedInactivePeriod, LogIn("SEC5B", "Right5B"))
         Assert.True(Setting().GetUserByID("SEC5B")(0).Locked)
@@ -55,7 +55,7 @@ Public Class SecurityTests
     ' SecurityServiceOnePortFolio is the host's SecurityService when UseFendarenServerAuthentication is on; it is
     ' made here in the test process, whose App.config holds the OnePortfolio client endpoints.
     <Fact>
-    Public Sub J05_OnePortfolioUserSignsInAndIsCopiedIntoUsers()
+    Public Sub OnePortfolioUserSignsInAndIsCopiedIntoUsers()
         Scalar("DELETE FROM _Users WHERE qUserID = 'opuser'")
         Dim service As New SecurityServiceOnePortFolio
         Dim message As String = ""
@@ -65,7 +65,7 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
-    Public Sub J07_ImportCopiesOnlyTheOnePortfolioUsersMissingLocally()
+    Public Sub ImportCopiesOnlyTheOnePortfolioUsersMissingLocally()
         Scalar("DELETE FROM _Users WHERE qUserID = 'opuser'")
         Assert.Equal("", New SecurityServiceOnePortFolio().ImportUsersFromExternalServer("SEC7"))
         Dim imported = Setting().GetUserByID("opuser")(0)
@@ -76,7 +76,7 @@ Public Class SecurityTests
 
     ' Both logs take their keys from FendarenRunNo: prefix, then the number zero-filled to RunNoLength (10).
     <Fact>
-    Public Sub J08_LogoutAndClientErrorsAreLoggedUnderRunningNumbers()
+    Public Sub LogoutAndClientErrorsAreLoggedUnderRunningNumbers()
         Dim client = Basic(Of ISecurityService)("SecurityService")
         client.Update_UserAuthenticationLog(ClassSecurity.AuthenticationResult.Logout, "SEC8", "10.0.0.8", "pc8")
         client.DBEventLog("Error", "pc8", "at Form1", "Save", "Boom", "Client", "SEC8")
@@ -89,9 +89,9 @@ Public Class SecurityTests
         Assert.Equal("ErrorMessage:Boom again StackTrace:at Form1", CStr(Scalar("SELECT EventDesc FROM aaAAAEventLog WHERE qEventId = '" & last & "'")))
     End Sub
 
-    ' J12 writes roles, permissions and their links; J09 reads a user's permissions for one form through them.
+    ' Roles, permissions and their links are written; a user's permissions for one form are read through them.
     <Fact>
-    Public Sub J12_J09_RolePermissionsReachTheUsersForm()
+    Public Sub RolePermissionsReachTheUsersForm()
         Dim s = Setting()
         Dim role As New dsCISecurity.RoleDataTable : role.Rows.Add("SEC12R", "Sec role", "")
         s.UpdateRole(role)
@@ -124,7 +124,7 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
-    Public Sub J10_ChangedUserIsSavedAndAuditedUnderTheCaller()
+    Public Sub ChangedUserIsSavedAndAuditedUnderTheCaller()
         AddUser("SEC10", "Pass10")
         Dim s = Setting()
         Dim user = s.GetUserByID("SEC10")
@@ -135,7 +135,7 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
-    Public Sub J11_PasswordChangeNeedsTheOldPasswordAndRestrictedListIsServed()
+    Public Sub PasswordChangeNeedsTheOldPasswordAndRestrictedListIsServed()
         AddUser("SEC11", "Old11")
         Dim s = Setting()
         Assert.False(s.User_ChangePassword("SEC11", "wrong", "New11"))
@@ -148,7 +148,7 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
-    Public Sub J11_PasswordHistoryGivesOnlyTheLatestBarredGenerations()
+    Public Sub PasswordHistoryGivesOnlyTheLatestBarredGenerations()
         Dim hst As New dsCISecurity._UserPasswordHstDataTable
         For i = 1 To 7
             hst.Rows.Add("SEC11H", #1/1/2026#.AddDays(i), "hash" & i)
@@ -161,7 +161,7 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
-    Public Sub J13_UserGetsOnlyTheReportsItsRoleAllows()
+    Public Sub UserGetsOnlyTheReportsItsRoleAllows()
         Scalar("INSERT INTO ReportWizardSdf (qRepID, qRepGrp, RepName, ReportType) VALUES ('SEC13A', 'G', 'A', 'SEC13'), ('SEC13B', 'G', 'B', 'SEC13')")
         Scalar("INSERT INTO UserRole (qUserID, qRole) VALUES ('SEC13U', 'SEC13R')")
         Dim s = Setting()
@@ -175,7 +175,7 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
-    Public Sub J14_SettingIsAddedChangedAndReadByTypeAndName()
+    Public Sub SettingIsAddedChangedAndReadByTypeAndName()
         Dim s = Setting()
         Assert.Contains(s.GetSettingCategory().Rows.Cast(Of DataRow), Function(r) CStr(r("S_Type")) = "Security")
         Dim dt As New dsCISecurity._SettingDataTable

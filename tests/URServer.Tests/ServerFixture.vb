@@ -93,7 +93,7 @@ Public Class ServerFixture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         SqlConnection.ClearAllPools()
-        ' J01: Enter stops the server (StopService) and the program ends.
+        ' Enter stops the server (StopService) and the program ends.
         Dim stopped As Boolean = True
         If Server IsNot Nothing AndAlso Not Server.HasExited Then
             Server.StandardInput.WriteLine()

@@ -1,4 +1,4 @@
-''' <summary>J01–J03, J06: the host's addresses and stop, the session checks on every call, live sessions, the
+''' <summary>The host's addresses and stop, the session checks on every call, live sessions, the
 ''' directory sign-in, through the running server.</summary>
 <Collection("Server")>
 Public Class SessionTests
@@ -52,7 +52,7 @@ Public Class SessionTests
     End Function
 
     <Fact>
-    Public Sub J01_EveryServiceAddressAnswers()
+    Public Sub EveryServiceAddressAnswers()
         Assert.NotNull(Service(Of IAccountService)("AccountService").GetSwitchGroup())
         Assert.Equal(0, Service(Of IAgentService)("AgentService").GetAgentbyAgentCode("HOST0").Count)
         Assert.True(Service(Of IUtilitiesService)("UtilitiesService").GlobalData().Count > 0)
@@ -67,14 +67,14 @@ Public Class SessionTests
     End Sub
 
     <Fact>
-    Public Sub J02_CallsWithoutALiveSessionAreRefused()
+    Public Sub CallsWithoutALiveSessionAreRefused()
         Assert.False(Passes("HOST2", "10.2.0.1"))
         Assert.Equal(ClassSecurity.AuthenticationResult.Authorized, LogIn("admin", "admin123", "10.2.0.1"))
         Assert.True(Passes("admin", "10.2.0.1"))
     End Sub
 
     <Fact>
-    Public Sub J02_SessionIsRefusedAfterItsTimeout()
+    Public Sub SessionIsRefusedAfterItsTimeout()
         SetSetting("Security_SessionExpiredPeriod", "1")
         Try
             LogIn("admin", "admin123", "10.2.1.1")
@@ -88,7 +88,7 @@ Public Class SessionTests
     End Sub
 
     <Fact>
-    Public Sub J02_SessionKickedByALogInElsewhereIsRefused()
+    Public Sub SessionKickedByALogInElsewhereIsRefused()
         ' A user of its own: the host keeps one kicked entry per user, from any earlier log-in elsewhere.
         AddUser("HOSTK", "Kick1")
         SetSetting("Security_ConSession", "False")
@@ -103,7 +103,7 @@ Public Class SessionTests
     End Sub
 
     <Fact>
-    Public Sub J03_LiveSessionIsListedAndRemoved()
+    Public Sub LiveSessionIsListedAndRemoved()
         LogIn("admin", "admin123", "10.3.0.1")
         Assert.True(HasSession("admin", "10.3.0.1"))
         Dim client = Service(Of ISettingService)("SettingService")
@@ -114,7 +114,7 @@ Public Class SessionTests
     End Sub
 
     <Fact>
-    Public Sub J06_NewDirectoryUserIsCreatedWithItsGroupsAsRoles()
+    Public Sub NewDirectoryUserIsCreatedWithItsGroupsAsRoles()
         Dim settings = Service(Of ISettingService)("SettingService")
         Assert.Equal(0, settings.GetUserByID("jdoe").Count)
         Assert.Equal(ClassSecurity.AuthenticationResult.Authorized, LogIn("jdoe", "Secret1", "10.6.0.1", True))
@@ -125,7 +125,7 @@ Public Class SessionTests
     End Sub
 
     <Fact>
-    Public Sub J06_KnownDirectoryUserSignsIn()
+    Public Sub KnownDirectoryUserSignsIn()
         AddUser("mroe", "")
         Assert.Equal(ClassSecurity.AuthenticationResult.Authorized, LogIn("mroe", "Secret2", "10.6.0.2", True))
         Dim settings = Service(Of ISettingService)("SettingService")
@@ -134,7 +134,7 @@ Public Class SessionTests
     End Sub
 
     <Fact>
-    Public Sub J06_WrongDirectoryPasswordIsRefusedWithTheMessage()
+    Public Sub WrongDirectoryPasswordIsRefusedWithTheMessage()
         Dim message As String = ""
         Dim result = Basic(Of ISecurityService)("SecurityService").AuthenticationByDomain(LoginString("jdoe", "wrong"), "10.6.0.3", "test", message, False)
         Assert.Equal(ClassSecurity.AuthenticationResult.ErrorHappened, result)

@@ -1,4 +1,4 @@
-''' <summary>J50–J60: orders, pads, approval, the unit ledger, codes and unit prices, through the running host.</summary>
+''' <summary>Orders, pads, approval, the unit ledger, codes and unit prices, through the running host.</summary>
 <Collection("Server")>
 Public Class TransactionTests
     Private ReadOnly Fixture As ServerFixture
@@ -61,7 +61,7 @@ Public Class TransactionTests
     End Function
 
     <Fact>
-    Public Sub J50_SavedOrderGetsARunningNumberAndRoundedUnits()
+    Public Sub SavedOrderGetsARunningNumberAndRoundedUnits()
         Dim msg As String = ""
         Assert.True(Trn.SaveUnitOrder(OrderTable("", 10.125D), msg), msg)
         Dim orders = Trn.GetOrdersbyAccFundAgentTradeDateStatus("TRNA1", "TRNF1", "TRNG1", BizDate, "N")
@@ -72,7 +72,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J51_J52_SwitchAndTransferPadsAreSavedAndListed()
+    Public Sub SwitchAndTransferPadsAreSavedAndListed()
         Dim sw As New dsTransaction.SwitchPadWrkDataTable
         Dim s = sw.NewSwitchPadWrkRow
         SetAll(s, "qSwitchID", "TRNS1", "qAccountCode", "TRNA1", "qAgentCode", "TRNG1", "qFundFrom", "TRNF1", "qFundTo", "TRNF2", "AccDate", BizDate, "UnitFrom", 50D, "status", "N")
@@ -91,7 +91,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J53_ApprovedOrderIsLockedAndARejectedTransferMarked()
+    Public Sub ApprovedOrderIsLockedAndARejectedTransferMarked()
         Dim msg As String = ""
         Assert.True(Trn.SaveUnitOrder(OrderTable("", 7D), msg), msg)
         Dim id = Trn.GetOrdersbyAccFundAgentTradeDateStatus("TRNA1", "TRNF1", "TRNG1", BizDate, "N").First(Function(o) o.OrderUnits = 7D).qOrderID
@@ -119,7 +119,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J53_SwitchStatusesChangeByIDListWithTheirReferences()
+    Public Sub SwitchStatusesChangeByIDListWithTheirReferences()
         Exec("INSERT INTO SwitchPadWrk (qSwitchID, qAccountCode, qFundFrom, AccDate, status) VALUES ('TRNS3', 'TRNA2', 'TRNF2', @p0, 'N'), ('TRNS4', 'TRNA2', 'TRNF2', @p0, 'N')", BizDate)
         Trn.UpdateOrderSwitchTransferStatusbyIDArray("TRNS3|TRNS4", "X", "SWITCH", "R3|R4")
         Dim s4 = Trn.GetSwitchpadbySwitchID("TRNS4").Single()
@@ -137,7 +137,7 @@ Public Class TransactionTests
     End Function
 
     <Fact>
-    Public Sub J54_J55_ReversalRestoresTheHolding()
+    Public Sub ReversalRestoresTheHolding()
         Trn.UpdateUnitTrn(Purchase("TRNT1", 100D, 100D))
         Service(Of IProcessingService)("ProcessingService").AccountByFundProcess(BizDate, "TRNF2", "TRNA1", "TRNG3", 0)
         Assert.Equal(100D, Trn.GetHoldingByFundAccountAgent("TRNF2", "TRNA1", "TRNG3").Single().Units)
@@ -152,7 +152,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J55_CancelPostsAUCContraAtTheCancelPrice()
+    Public Sub CancelPostsAUCContraAtTheCancelPrice()
         Trn.UpdateUnitTrn(Purchase("TRNT2", 40D, 40D))
         Dim dt As New DataTable("Cancel")
         dt.Rows.Add(dt.NewRow)
@@ -164,7 +164,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J55_EditPostsAReplacementCostedWithItsUpfrontCharges()
+    Public Sub EditPostsAReplacementCostedWithItsUpfrontCharges()
         Dim original = Purchase("UTPTRN01", 100D, 100D)
         original(0).qAgentCode = "TRNG4"
         Trn.UpdateUnitTrn(original)
@@ -183,7 +183,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J56_TransactionCodeIsSavedAndRead()
+    Public Sub TransactionCodeIsSavedAndRead()
         Dim dt As New dsTransaction.TransactionCodeSdfDataTable
         Dim r = dt.NewTransactionCodeSdfRow
         SetAll(r, "qTrnCode", "TRC", "TrnDesc", "Test code", "RunNoPrefix", "TC")
@@ -193,7 +193,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J57_PricesAreKeptAndShownBesideTheEarlierDate()
+    Public Sub PricesAreKeptAndShownBesideTheEarlierDate()
         Dim dt As New dsTransaction.UnitPricesTrnDataTable
         For Each d In {#11/2/2026#, #11/3/2026#}
             Dim r = dt.NewUnitPricesTrnRow
@@ -214,7 +214,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J58_EodUploadTakesTheBusinessDateRowsOfTheWorkbook()
+    Public Sub EodUploadTakesTheBusinessDateRowsOfTheWorkbook()
         PointPriceUploadAtTestData()
         Assert.Equal("3 Price Record Uploaded", Trn.PriceUpload("", "EOD", New DataTable("None")))
         Assert.Equal(3.3, Trn.GetUnitPricesTrnbyFundValuedate("TRNP3", BizDate).Single().BuyPrice)
@@ -223,7 +223,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J58_UnknownFundInTheWorkbookStopsTheUpload()
+    Public Sub UnknownFundInTheWorkbookStopsTheUpload()
         PointPriceUploadAtTestData()
         Dim fault = Assert.ThrowsAny(Of FaultException)(Function() Trn.PriceUpload("", "File", New DataTable("None")))
         Assert.Contains("Fund Code (TRNX9) didn't exist at FundSdf. 0 Record Uploaded.", fault.Message)
@@ -231,7 +231,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J58_ManualPricesAreRoundedAndARepeatedRowUpdatesTheFirst()
+    Public Sub ManualPricesAreRoundedAndARepeatedRowUpdatesTheFirst()
         Dim dt As New DataTable("Manual")
         For Each p In {1.1234567891, 1.5}
             Dim r = dt.NewRow
@@ -248,7 +248,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J59_PricesAreImportedFromOnePortfolioUnderTheRegistryFundCode()
+    Public Sub PricesAreImportedFromOnePortfolioUnderTheRegistryFundCode()
         ExecOP("INSERT INTO BoAAAUPricingTrn (qValDate, qFundCode, BuyPrice, SellPrice, ValPrice, HWM, GrossPerfFeePrice) VALUES (@p0, 'OPTRNF1', 1.5, 1.4, 1.45, 1.6, 0.02), (@p0, 'OPTRNF2', 0, 0, 0, 0, 0)", BizDate)
         Dim msg As String = ""
         Service(Of IProcessingService)("ProcessingService").ImportUnitPrices(BizDate, msg)
@@ -259,7 +259,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub J60_CreationTotalsGoToOnePortfolioUnlessTheDateIsClosed()
+    Public Sub CreationTotalsGoToOnePortfolioUnlessTheDateIsClosed()
         Dim d1 = #11/16/2026#, d2 = #11/17/2026#
         Trn.UpdateUnitTrn(Purchase("TRNT3", 30D, 33D, "TRNF1", d1))
         Trn.UpdateUnitTrn(Purchase("TRNT4", 12D, 12D, "TRNF1", d2))

@@ -1,4 +1,4 @@
-''' <summary>J36, J42–J49: UtilitiesService (and GeneralService's running-number and month-end ops) through the running
+''' <summary>UtilitiesService (and GeneralService's running-number and month-end ops) through the running
 ''' server. Own keys: prefix "UTL", country "UT", root script "UTLR", company "UTL1", upload option "UTLUP".</summary>
 <Collection("Server")>
 Public Class UtilitiesTests
@@ -18,7 +18,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J36_RunningNumberRestartsInANewYearAndMonthThenCountsOn()
+    Public Sub RunningNumberRestartsInANewYearAndMonthThenCountsOn()
         Dim general = Service(Of IGeneralService)("GeneralService")
         Dim pref As New dsGeneralSDF.aaAAARunningNoPrefSdfDataTable
         pref.Rows.Add("UTL", "-", 1, 2001, 2, 1, 1, 42, 4)
@@ -44,7 +44,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J42_LookUpDescribeQueryAndDeleteARow()
+    Public Sub LookUpDescribeQueryAndDeleteARow()
         Exec("INSERT INTO dbo.FundTypeSdf (qFundType, Description) VALUES ('U', 'Utilities type'), ('V', 'Other type')")
         Dim s = Svc()
         Assert.Equal("Utilities type", s.GetLookUpData("qFundType, Description", "FundTypeSdf", "U")(0)("Description"))
@@ -65,7 +65,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J43_TableShapeHandedOutAndRowsInserted()
+    Public Sub TableShapeHandedOutAndRowsInserted()
         Dim s = Svc()
         Dim dt = s.CreateDataTableByTableName("aaAAAHolidaySdf")
         Assert.Equal(0, dt.Rows.Count)
@@ -79,7 +79,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J44_GlobalParametersReadAndSaved()
+    Public Sub GlobalParametersReadAndSaved()
         Dim s = Svc()
         Dim g = s.GlobalData()
         Assert.Equal("UR01", g(0).qCompanyID)
@@ -116,7 +116,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J45_ClosingDatesAndMonthEndControlData()
+    Public Sub ClosingDatesAndMonthEndControlData()
         Exec("INSERT INTO dbo.ClosingDateHst (ClosingDate) VALUES (@p0), (@p1)", #1/31/2001#, #2/28/2001#)
         Dim s = Svc()
         Assert.Equal("28-Feb-2001", s.GetClosingDateHstInString("Feb-2001")(0)("ClosingDateString"))
@@ -137,7 +137,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J46_ScriptsReorderedForARootScript()
+    Public Sub ScriptsReorderedForARootScript()
         For Each r In {({"UtlA", 1}), ({"UtlB", 2}), ({"UtlC", 0})}
             Exec("INSERT INTO dbo.ProcessSequenceSdf (qScriptID, RootScript, ScriptDesc, Sequence, LastKeyInDate, LastKeyInBy) VALUES (@p0, 'UTLR', '', @p1, @p2, '')", r(0), r(1), #1/1/2026#)
         Next
@@ -154,7 +154,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J47_CompanyProfileAddedAndSaved()
+    Public Sub CompanyProfileAddedAndSaved()
         Dim s = Svc()
         Assert.Equal("Unit Registry Company", s.GetCompanysdfbyCompanyID("UR01")(0)("CompanyName"))
         Dim co As New dsCommonSdf.aaAAACompanySdfDataTable
@@ -167,7 +167,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J48_HolidaysAddedFoundSavedAndDeleted()
+    Public Sub HolidaysAddedFoundSavedAndDeleted()
         Dim s = Svc()
         s.AddCommonHoliday("UT", #3/10/2027#, "Utility day")
         Dim c = s.GetSingleCommonHoliday("UT", #3/10/2030#)
@@ -191,7 +191,7 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
-    Public Sub J49_FileUploadedToItsFolderAndReportFolderDownloadedZipped()
+    Public Sub FileUploadedToItsFolderAndReportFolderDownloadedZipped()
         Dim dir = Path.Combine(Path.GetTempPath(), "utl-upload-" & Guid.NewGuid().ToString("N"))
         Exec("INSERT INTO dbo.aaAAAFileUploadOptionSdf (qOptionCode, OptionDesc, UploadPath) VALUES ('UTLUP', 'Utilities', @p0)", dir)
         Dim s = Svc()
