@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 'Written for this port, not by the DataSet designer: the members of dsAccount that no existing piece
-'(dsAccount.vb, dsAccount.Designer.vb, dsAccount.2-.5.Designer.vb) holds and that the code or those pieces use.
+'(dsAccount.vb, dsAccount.Designer.vb, the other dsAccount.*.Designer.vb) holds and that the code or those pieces use.
 Partial Public Class dsAccount
     Inherits Global.System.Data.DataSet
 
