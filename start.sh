@@ -12,12 +12,12 @@ mkdir -p data
 bin=bin/Debug/net48
 pids=()
 trap 'kill "${pids[@]}" 2>/dev/null' EXIT
-mono stubs/SqlServer/$bin/SqlServer.exe 14330 data/sql UNITREG=001_URServer/database/UNITREG.sql OnePort=stubs/OnePortfolio/OnePort.sql & pids+=($!)
+mono stubs/SqlServer/$bin/SqlServer.exe 14330 data/sql UNITREG=URServer/database/UNITREG.sql OnePort=stubs/OnePortfolio/OnePort.sql & pids+=($!)
 mono stubs/WebApi/$bin/WebApi.exe 8095 data/webapi & pids+=($!)
 mono stubs/Ldap/$bin/Ldap.exe 3890 & pids+=($!)
 mono stubs/Smtp/$bin/Smtp.exe 2525 /var/lib/urserver/smtp/localhost.pfx registry StandIn1 data/smtp & pids+=($!)
-if grep -qi 'key="UseFendarenServerAuthentication" value="true"' 001_URServer/src/$bin/URServer.exe.config; then
+if grep -qi 'key="UseFendarenServerAuthentication" value="true"' URServer/src/$bin/URServer.exe.config; then
   mono stubs/OnePortfolio/$bin/OnePortfolio.exe 8091 & pids+=($!)
 fi
-cd 001_URServer/src/$bin
+cd URServer/src/$bin
 mono URServer.exe

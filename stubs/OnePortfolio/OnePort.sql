@@ -1,5 +1,5 @@
 -- Stand-in for the outside OnePortfolio database (catalog OnePort), for the SQL Server stand-in (stubs/SqlServer).
--- Only what the DSOnePortfolio adapters in 001_URServer/src use. T-SQL, batches separated by GO.
+-- Only what the DSOnePortfolio adapters in URServer/src use. T-SQL, batches separated by GO.
 -- DEFAULTs (not known from the adapters) let seed rows and tests name only the columns they need.
 
 -- ==== BoAAAUPricingTrn (DSOnePortfolioTableAdapters/BoAAAUPricingTrnTableAdapter*.vb) ====

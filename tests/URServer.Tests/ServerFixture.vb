@@ -20,12 +20,12 @@ Public Class ServerFixture
         For Each port In {14330, 8095, 3890, 2525, 8091, 8090}
             If PortAnswers(port) Then Throw New InvalidOperationException("Port " & port & " is already taken (a server or stand-in still running?)")
         Next
-        StartStandIn(14330, "SqlServer", Q(Path.Combine(DataDir, "sql")), "UNITREG=" & Q(Path.Combine(Root, "001_URServer/database/UNITREG.sql")), "OnePort=" & Q(Path.Combine(Root, "stubs/OnePortfolio/OnePort.sql")))
+        StartStandIn(14330, "SqlServer", Q(Path.Combine(DataDir, "sql")), "UNITREG=" & Q(Path.Combine(Root, "URServer/database/UNITREG.sql")), "OnePort=" & Q(Path.Combine(Root, "stubs/OnePortfolio/OnePort.sql")))
         StartStandIn(8095, "WebApi", Q(Path.Combine(DataDir, "webapi")))
         StartStandIn(3890, "Ldap")
         StartStandIn(2525, "Smtp", "/var/lib/urserver/smtp/localhost.pfx", "registry", "StandIn1", Q(Path.Combine(DataDir, "smtp")))
         StartStandIn(8091, "OnePortfolio")
-        Server = Start(Path.Combine(Root, "001_URServer/src/bin/Debug/net48/URServer.exe"))
+        Server = Start(Path.Combine(Root, "URServer/src/bin/Debug/net48/URServer.exe"))
         WaitFor(Function() Log.ToString().Contains("All Services are active"), Server, "URServer")
     End Sub
 

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-' Typed DataSet dsGeneralSDF over UNITREG (001_URServer/database/UNITREG.sql, section dsGeneralSDF): the
+' Typed DataSet dsGeneralSDF over UNITREG (URServer/database/UNITREG.sql, section dsGeneralSDF): the
 ' general reference tables of GeneralService and the lookups of ClassChargesCalc, ClassProcessing,
 ' FendarenUtility and UtilitiesService. Only the columns the code reads or writes are typed; Fill adds the rest.
 
