@@ -61,7 +61,7 @@ Public Class FendarenCommon
         Dim sTempPass As String = ""
 
         Dim _salt As String = "YOUR_PASSWORD_SALT"
-        Using hash = CType(SHA512.Create(), SHA512Managed)
+        Using hash = SHA512.Create()
             Dim Usernamehash = hash.ComputeHash(UTF8Encoding.UTF8.GetBytes(username & _salt))
             Dim passwordBytes = UTF8Encoding.UTF8.GetBytes(password)
             Dim bytes = New Byte(Usernamehash.Length + passwordBytes.Length) {}

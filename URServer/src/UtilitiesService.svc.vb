@@ -410,8 +410,6 @@ Public Class UtilitiesService
     End Sub
 
     Public Function DownloadFile(DownloadType As String, fileName As String) As Stream Implements IUtilitiesService.DownloadFile
-        Dim dummy As New SettingService()
-
         'download file
         Dim rptPath As String = GlobalData().Item(0).RptPathStr
         If DownloadType.Contains(".zip") Then
