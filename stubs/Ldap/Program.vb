@@ -162,7 +162,7 @@ Module Program
     Private Function ReadMessage(stream As Stream) As Byte()
         Dim tag = stream.ReadByte()
         If tag < 0 Then Return Nothing
-        Dim head As New List(Of Byte) From {CByte(tag), CByte(ReadExactly(stream, 1)(0))}
+        Dim head As New List(Of Byte) From {CByte(tag), ReadExactly(stream, 1)(0)}
         Dim length = CInt(head(1))
         If (length And &H80) <> 0 Then
             Dim lb = ReadExactly(stream, length And &H7F)

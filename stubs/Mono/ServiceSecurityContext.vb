@@ -24,8 +24,8 @@ Public Class ServiceSecurityContext
             Dim context = Global.System.ServiceModel.OperationContext.Current
             If context Is Nothing OrElse context.IncomingMessageProperties.Security Is Nothing Then Return Nothing
             For Each token In context.IncomingMessageProperties.Security.IncomingSupportingTokens
-                Dim userName = TryCast(token.SecurityToken, Global.System.IdentityModel.Tokens.UserNameSecurityToken)
-                If userName IsNot Nothing Then Return New ServiceSecurityContext(userName.UserName)
+                Dim userNameToken = TryCast(token.SecurityToken, Global.System.IdentityModel.Tokens.UserNameSecurityToken)
+                If userNameToken IsNot Nothing Then Return New ServiceSecurityContext(userNameToken.UserName)
             Next
             Return Nothing
         End Get

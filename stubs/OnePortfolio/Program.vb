@@ -1,5 +1,5 @@
 ' Stand-in for the outside OnePortfolio server (a sign-in service, not rebuilt here): the operations of its security
-' and setting services that this server's 002 clients call, over basic HTTP on 127.0.0.1. Its users come from
+' and setting services that this server's URServiceRef clients call, over basic HTTP on 127.0.0.1. Its users come from
 ' users.txt beside the program (or the file named as the second argument). Authentication reads the user and password
 ' from the client's authentication string as this server does (ClassSecurity.GetUserInfo) and refuses a wrong
 ' password; the setting service does not check the caller's credentials.

@@ -504,7 +504,7 @@ Public Class Translator
 
     Private Function Func(name As String, t As List(Of Tok), a As Integer, c As Integer) As String
         Dim args = SplitArgs(t, a, c)
-        Dim A_ = Function(n As Integer) Emit(t, args(n)(0), args(n)(1))
+        Dim Arg = Function(n As Integer) Emit(t, args(n)(0), args(n)(1))
         Dim All = Function(from As Integer) String.Join(", ", args.Skip(from).Select(Function(r) Emit(t, r(0), r(1))))
         Dim Part = Function() "'" & Raw(t, args(0)(0), args(0)(1)).ToLowerInvariant().Trim("'"c) & "'"
         Select Case name
@@ -512,7 +512,7 @@ Public Class Translator
             Case "SCOPE_IDENTITY" : Return "last_insert_rowid()"
             Case "ISNULL" : Return "ifnull(" & All(0) & ")"
             Case "SUBSTRING" : Return "substr(" & All(0) & ")"
-            Case "QUOTENAME" : Return "('[' || replace(" & A_(0) & ", ']', ']]') || ']')"
+            Case "QUOTENAME" : Return "('[' || replace(" & Arg(0) & ", ']', ']]') || ']')"
             Case "LEN", "CHARINDEX", "LEFT", "RIGHT", "CONCAT", "ROUND", "EOMONTH" : Return "t_" & name.ToLowerInvariant() & "(" & All(0) & ")"
             Case "YEAR", "MONTH", "DAY" : Return "t_datepart('" & name.ToLowerInvariant() & "', " & All(0) & ")"
             Case "DATEPART", "DATEADD", "DATEDIFF" : Return "t_" & name.ToLowerInvariant() & "(" & Part() & ", " & All(1) & ")"
@@ -521,9 +521,9 @@ Public Class Translator
                     If t(i).IsW("AS") Then Return "t_convert(" & Emit(t, a, i) & ", '" & Raw(t, i + 1, c) & "')"
                 Next
             Case "CONVERT"
-                Return "t_convert(" & A_(1) & ", '" & Raw(t, args(0)(0), args(0)(1)) & "'" & If(args.Count > 2, ", " & A_(2), "") & ")"
+                Return "t_convert(" & Arg(1) & ", '" & Raw(t, args(0)(0), args(0)(1)) & "'" & If(args.Count > 2, ", " & Arg(2), "") & ")"
             Case "FN_GETLISTARRAY"
-                Return "(WITH RECURSIVE __s(Item, rest, n) AS (SELECT NULL, replace(" & A_(0) & ", '|', ',') || ',', 0 UNION ALL " &
+                Return "(WITH RECURSIVE __s(Item, rest, n) AS (SELECT NULL, replace(" & Arg(0) & ", '|', ',') || ',', 0 UNION ALL " &
                        "SELECT trim(substr(rest, 1, instr(rest, ',') - 1)), substr(rest, instr(rest, ',') + 1), n + 1 FROM __s WHERE rest <> '') " &
                        "SELECT Item FROM __s WHERE n > 0 AND Item <> '')"
         End Select

@@ -4,7 +4,7 @@ Public Class TransactionTests
     Private ReadOnly Fixture As ServerFixture
     Private ReadOnly Trn As ITransactionService = Service(Of ITransactionService)("TransactionService")
     Private Shared Arranged As Boolean
-    Private Shared ReadOnly BizDate As Date = #12/14/2026#
+    Private Const BizDate As Date = #12/14/2026#
 
     Public Sub New(fixture As ServerFixture)
         Me.Fixture = fixture
@@ -127,7 +127,7 @@ Public Class TransactionTests
         Assert.Equal("R3", Trn.GetSwitchpadbySwitchID("TRNS3").Single().Remarks)
     End Sub
 
-    Private Function Purchase(id As String, units As Decimal, cost As Decimal, Optional fund As String = "TRNF2", Optional day As Date = #12/14/2026#) As dsTransaction.UnitTrnDataTable
+    Private Function Purchase(id As String, units As Decimal, cost As Decimal, Optional fund As String = "TRNF2", Optional day As Date = BizDate) As dsTransaction.UnitTrnDataTable
         Dim dt As New dsTransaction.UnitTrnDataTable
         Dim r = New ClassTransaction().InitTranDR(dt)
         r.qTranID = id : r.qTrnCode = "UP" : r.qFundCode = fund : r.qAccountCode = "TRNA1" : r.qAgentCode = "TRNG3"
