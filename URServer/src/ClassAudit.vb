@@ -163,7 +163,7 @@ Public Class ClassAudit
     End Sub
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)> Public Function GetStatement() As String
-        Dim method As System.Diagnostics.StackFrame = New System.Diagnostics.StackTrace().GetFrame(2)
+        Dim method As System.Diagnostics.StackFrame = New System.Diagnostics.StackTrace().GetFrames().First(Function(f) f.GetMethod().DeclaringType IsNot GetType(ClassAudit))
 
         Dim valueString As String = Nothing
 
@@ -178,7 +178,7 @@ Public Class ClassAudit
         Return method.GetMethod().Name & "(" & valueString & ")"
     End Function
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)> Public Function GetMethodName() As String
-        Dim method As System.Diagnostics.StackFrame = New System.Diagnostics.StackTrace().GetFrame(2)
+        Dim method As System.Diagnostics.StackFrame = New System.Diagnostics.StackTrace().GetFrames().First(Function(f) f.GetMethod().DeclaringType IsNot GetType(ClassAudit))
         Return method.GetMethod().Name
     End Function
 

@@ -112,7 +112,7 @@ Public Class AccountTests
         bank(0).Delete()
         Acc.UpdateBankAccountSdf(bank)
         Assert.Equal(0, Acc.GetBankAccountsdfbyBankAcc("AC-BA-1").Count)
-        Dim audit = "SELECT COUNT(*) FROM aaAAAAuditLog WHERE Category = 'Wizard' AND TableName = 'BankAccountSdf' AND UserID = 'admin' AND ActionType = @p0 AND StatementValues LIKE '%AC-BA-1%'"
+        Dim audit = "SELECT COUNT(*) FROM aaAAAAuditLog WHERE Category = 'Wizard' AND TableName = 'BankAccountSdf' AND UserID = 'admin' AND ActionType = @p0 AND StatementValues LIKE '%AC-BA-1%' AND StatementQuery = 'UpdateBankAccountSdf(v_DT)'"
         Assert.Equal(1, CInt(Sql(audit, "INSERT")))
         Assert.Equal(1, CInt(Sql(audit, "UPDATE")))
         Assert.Equal(1, CInt(Sql(audit, "DELETE")))
