@@ -516,6 +516,7 @@ NextOrder:
                                         dtAcct(j).Units = 0
                                         dtAcct(j).Value = 0
                                         daAcct.Update(dtAcct(j))
+                                        iInc = j + 1
                                     End If
                                 Next
                                 ' iInc counts the lots touched. When row 0 is the SI leg, the SO
@@ -817,6 +818,7 @@ NextOrder:
                                     dtAcct(j).Units = 0
                                     dtAcct(j).Value = 0
                                     daAcct.Update(dtAcct(j))
+                                    iInc = j + 1
                                 End If
                             Next
                             'Rebalancing for Gross/Net Value and the fees

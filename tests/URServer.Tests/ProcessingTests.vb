@@ -161,9 +161,14 @@ Public Class ProcessingTests
         Sql("INSERT INTO FundSdf (qFundCode, qCompanyID, UnitRounding) VALUES ('PRW2', 'UR01', 2)")
         Sql("INSERT INTO UnitPricesTrn (qFundCode, ValueDate, BuyPrice) VALUES ('PRW2', @p0, 4)", #12/10/2026#)
         Sql("INSERT INTO SwitchPadWrk (qSwitchID, qAccountCode, qAgentCode, qFundFrom, qFundTo, ValueDate, ValueDateTo, AccDate, AccDateTo, SettleDate, SettleDateTo, UnitFrom, UnitTo, ValueFrom, SwitchFee, UPFrCharRate, BaseCommRate, FullSwitch, status, statusTo, Remarks) VALUES ('PRW-W', 'PRWA1', 'PRCG', 'PRW1', 'PRW2', @p0, @p0, @p0, @p0, @p0, @p0, 150, 0, 0, 3, 0, 0, 0, 'A', 'A', '')", #12/10/2026#)
+        ' A switch-out of more units than the lots hold, its switch-in not yet due.
+        FifoLots("PRV")
+        Sql("INSERT INTO SwitchPadWrk (qSwitchID, qAccountCode, qAgentCode, qFundFrom, qFundTo, ValueDate, ValueDateTo, AccDate, AccDateTo, SettleDate, SettleDateTo, UnitFrom, UnitTo, ValueFrom, SwitchFee, UPFrCharRate, BaseCommRate, FullSwitch, status, statusTo, Remarks) VALUES ('PRV-W', 'PRVA1', 'PRCG', 'PRV1', 'PRW2', @p0, @p0, @p0, @p1, @p0, @p1, 250, 0, 0, 3, 0, 0, 0, 'A', 'A', '')", #12/10/2026#, #12/31/2027#)
         Dim msg As String = ""
         Assert.True(Processing().FundSwitchProcess(msg))
         Assert.Contains("PRW-W - Processed!", msg)
+        Assert.Contains("PRV-W - Processed!", msg)
+        Assert.Equal(-500D, CDec(Sql("SELECT SUM(GrossProceed) FROM UnitTrn WHERE qOrderID = 'PRV-W'")))
         ' 150 units at 2.00 buy 75 units at 4.00; the 3.00 fee follows the units drawn from each lot.
         Assert.Equal(75D, CDec(Sql("SELECT TranUnits FROM UnitTrn WHERE qOrderID = 'PRW-W' AND qTrnCode = 'SI'")))
         Assert.Equal(2D, CDec(Sql("SELECT ServiceFee FROM UnitTrn WHERE qOrderID = 'PRW-W' AND TranUnits = -100")))
@@ -188,12 +193,16 @@ Public Class ProcessingTests
     Public Sub FifoTransferOpensALotAtItsOwnDateAndSplitsItsFee()
         FifoLots("PRX")
         Sql("INSERT INTO TransferPad (qTranID, qFundCode, AccountFrom, AgentFrom, AccountTo, AgentTo, ValueDate, AccDate, Units, Value, TransferFee, FullTransfer, ExcludeCost, status, Remarks) VALUES ('PRX-X', 'PRX1', 'PRXA1', 'PRCG', 'PRXA2', 'PRCG', @p0, @p0, 150, 0, 3, 0, 0, 'A', '')", #12/10/2026#)
+        ' A transfer of more units than the lots hold still carries its whole fee.
+        FifoLots("PRY")
+        Sql("INSERT INTO TransferPad (qTranID, qFundCode, AccountFrom, AgentFrom, AccountTo, AgentTo, ValueDate, AccDate, Units, Value, TransferFee, FullTransfer, ExcludeCost, status, Remarks) VALUES ('PRY-X', 'PRY1', 'PRYA1', 'PRCG', 'PRYA2', 'PRCG', @p0, @p0, 250, 0, 3, 0, 0, 'A', '')", #12/10/2026#)
         Dim msg As String = ""
         Processing().UnitTransferProcess(msg)
         Assert.StartsWith("20261210~", CStr(Sql("SELECT qMasterID FROM UnitTrn WHERE qOrderID = 'PRX-X' AND qTrnCode = 'TI'")))
         ' The 3.00 fee follows the units drawn from each lot: 100 and 50 of 150.
         Assert.Equal(2D, CDec(Sql("SELECT ServiceFee FROM UnitTrn WHERE qOrderID = 'PRX-X' AND TranUnits = -100")))
         Assert.Equal(1D, CDec(Sql("SELECT ServiceFee FROM UnitTrn WHERE qOrderID = 'PRX-X' AND TranUnits = -50")))
+        Assert.Equal(3D, CDec(Sql("SELECT SUM(ServiceFee) FROM UnitTrn WHERE qOrderID = 'PRY-X' AND qTrnCode = 'TO'")))
     End Sub
 
     <Fact>
