@@ -93,12 +93,13 @@ Public Class ServerFixture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         SqlConnection.ClearAllPools()
-        ' Enter stops the server (StopService) and the program ends.
+        ' Enter stops the server (StopService) and the program ends. Mono's HTTP listener may take a host's whole close
+        ' timeout (one minute) to close; a server still running after that gets its threads printed (SIGQUIT), then ends.
         Dim stopped As Boolean = True
         If Server IsNot Nothing AndAlso Not Server.HasExited Then
             Server.StandardInput.WriteLine()
-            stopped = Server.WaitForExit(10000)
-            If Not stopped Then Server.Kill()
+            stopped = Server.WaitForExit(120000)
+            If Not stopped Then Process.Start("kill", "-QUIT " & Server.Id).WaitForExit() : Server.WaitForExit(3000) : Server.Kill()
         End If
         For Each p In StandIns
             If Not p.HasExited Then p.Kill() : p.WaitForExit(5000)
@@ -107,7 +108,7 @@ Public Class ServerFixture
             Directory.Delete(DataDir, True)
         Catch ex As IOException
         End Try
-        If Not stopped Then Throw New InvalidOperationException("URServer did not stop on Enter")
+        If Not stopped Then Throw New InvalidOperationException("URServer did not stop on Enter: " & Right(Output, 8000))
     End Sub
 End Class
 
